@@ -79,9 +79,9 @@ Public Class Koses
     End Set
   End Property
 
-  Default Public ReadOnly Property kose(ByVal i As Integer) As AKose
+  Default Public ReadOnly Overloads Property Item(ByVal i As Integer) As AKose
     Get
-      kose = myKose(i)
+      Item = myKose(i)
     End Get
   End Property
 

@@ -1,6 +1,6 @@
 Imports Microsoft.VisualBasic
 Imports System.Drawing.Drawing2D
-Imports TenmonLib
+Imports tenshogi.TenmonLib
 ''' <summary>
 ''' Draws the 24-hour dial ring: a background ring, a white inner disc, a mark every 10 minutes, and
 ''' hour and minute labels turned along the ring.

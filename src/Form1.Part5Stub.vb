@@ -1,0 +1,4 @@
+Partial Class Form1
+    Private Sub InitializeComponentPart5()
+    End Sub
+End Class
