@@ -134,8 +134,7 @@ Public Class Tenkyu
     ''' 太陽・月・惑星の順。
     ''' </summary>
     Public Sub draw(ByVal g As Graphics, ByVal zoom As Double)
-        Dim z As Single = CSng(zoom)
-        g.FillRectangle(New SolidBrush(Color), myZahyo.x0 * z, (myZahyo.y0 - myZahyo.planeL * 1.5F) * z, myZahyo.planeL * 8 * z, myZahyo.planeL * 3 * z)
+        drawNet(g, zoom)
         myAmanogawa.draw(g, zoom)
         mySeiza.drawSekkei(g, zoom)
         mySeiza.drawSekii(g, zoom)
@@ -145,12 +144,28 @@ Public Class Tenkyu
         myKoses.draw(g, zoom)
         myMessiers.draw(g, zoom)
         myNames.draw(g, zoom)
+        drawDated(g, zoom)
     End Sub
 
     ''' <summary>
     ''' 差分の図：展開図の輪郭と、日付で変わる太陽・月・惑星。
     ''' </summary>
     Public Sub drawDifference(ByVal g As Graphics, ByVal zoom As Double)
+        drawDated(g, zoom)
+    End Sub
+
+    ''' <summary>
+    ''' 展開図の面（Color）と輪郭、のりしろ。
+    ''' </summary>
+    Private Sub drawNet(ByVal g As Graphics, ByVal zoom As Double)
+        Dim z As Single = CSng(zoom)
+        g.FillRectangle(New SolidBrush(Color), myZahyo.x0 * z, (myZahyo.y0 - myZahyo.planeL * 1.5F) * z, myZahyo.planeL * 8 * z, myZahyo.planeL * 3 * z)
+    End Sub
+
+    ''' <summary>
+    ''' 日付で変わるもの：太陽・月・惑星。
+    ''' </summary>
+    Private Sub drawDated(ByVal g As Graphics, ByVal zoom As Double)
     End Sub
 
     ''' <summary>
