@@ -27,7 +27,8 @@ Public Class Tenkyu
     Public Sub New(ByVal zahyo As TenkyuZahyo)
         myZahyo = zahyo
         myKoses = New Koses(zahyo, "yale")
-        mySeiza = New Seiza(myKoses)
+        '星座線は星表を替えても HR 番号で引けるよう、イェール輝星目録で持つ。
+        mySeiza = New Seiza(New Koses(zahyo, "yale"))
         myMessiers = New Messiers(zahyo)
         mySun = New Sun(zahyo)
         myMoon = New Moon(zahyo)

@@ -62,6 +62,16 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub TheHipparcosCatalogueReplacesTheStarsAndStillDraws()
+        Dim f = openForm()
+        Dim before = pixels(f.PictureBoxTenkyu)
+        f.RadioButtonCatalogHip.Checked = True
+        Assert.Equal("hip_main", model(f).koses.catalogName)
+        Assert.NotEqual(before, pixels(f.PictureBoxTenkyu))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub PlainColoursSetBlackOnWhite()
         Dim f = openForm()
         f.TabControlLeft.SelectedTab = f.TabPageStand
