@@ -47,13 +47,11 @@ Public Class AUserLine
         End Set
     End Property
     ''' <summary>終点Ｙ座標</summary>
-    Public Property y2 As Integer
+    Public Property y2 As Single
         Get
-            ' Unlike the other coordinates this is Integer; CInt rounds half to even, so a stored
-            ' 2.5 reads as 2.
-            Return CInt(pntP2.Y)
+            Return pntP2.Y
         End Get
-        Set(value As Integer)
+        Set(value As Single)
             pntP2.Y = value
         End Set
     End Property

@@ -136,6 +136,11 @@ Public Class Tenkyu
     ''' </summary>
     Public Sub draw(ByVal g As Graphics, ByVal zoom As Double)
         drawNet(g, zoom)
+        '空に描くものは面の内側に切り抜く
+        Dim oldClip As Region = g.Clip
+        Dim path As GraphicsPath = menPath(zoom)
+        g.SetClip(path, CombineMode.Intersect)
+        path.Dispose()
         myAmanogawa.draw(g, zoom)
         mySeiza.drawSekkei(g, zoom)
         mySeiza.drawSekii(g, zoom)
@@ -146,27 +151,213 @@ Public Class Tenkyu
         myMessiers.draw(g, zoom)
         myNames.draw(g, zoom)
         drawDated(g, zoom)
+        g.Clip = oldClip
     End Sub
 
     ''' <summary>
     ''' 差分の図：展開図の輪郭と、日付で変わる太陽・月・惑星。
     ''' </summary>
     Public Sub drawDifference(ByVal g As Graphics, ByVal zoom As Double)
+        drawNetOutline(g, zoom)
+        ' Tenkyu.draw と同じく面の内側に切り抜く
+        Dim oldClip As Region = g.Clip
+        Dim path As GraphicsPath = menPath(zoom)
+        g.SetClip(path, CombineMode.Intersect)
+        path.Dispose()
         drawDated(g, zoom)
+        g.Clip = oldClip
     End Sub
 
     ''' <summary>
-    ''' 展開図の面（Color）と輪郭、のりしろ。
+    ''' 展開図の面（Color）と輪郭、のりしろ。輪郭とのりしろの線は lineColor、lineWidth、
+    ''' lineStyle（0 実線、1 点線、2 破線）。
     ''' </summary>
     Private Sub drawNet(ByVal g As Graphics, ByVal zoom As Double)
-        Dim z As Single = CSng(zoom)
-        g.FillRectangle(New SolidBrush(Color), myZahyo.x0 * z, (myZahyo.y0 - myZahyo.planeL * 1.5F) * z, myZahyo.planeL * 8 * z, myZahyo.planeL * 3 * z)
+        Dim brush As New SolidBrush(Color)
+        Dim pen As New Pen(lineColor, lineWidth)
+        Dim p() As PointF
+        Select Case lineStyle
+            Case 1
+                pen.DashStyle = DashStyle.Dot
+            Case 2
+                pen.DashStyle = DashStyle.Dash
+        End Select
+        For Each p In menPolygons(zoom)
+            g.FillPolygon(brush, p)
+        Next
+        For Each p In menPolygons(zoom)
+            g.DrawPolygon(pen, p)
+        Next
+        For Each p In norishiroPolygons(zoom)
+            g.DrawPolygon(pen, p)
+        Next
+        brush.Dispose()
+        pen.Dispose()
     End Sub
 
     ''' <summary>
-    ''' 日付で変わるもの：太陽・月・惑星。
+    ''' 26 の面を合わせた形（拡大率をかけた座標）。空に描くものをこの内側に切り抜く。
+    ''' </summary>
+    Private Function menPath(ByVal zoom As Double) As GraphicsPath
+        Dim path As New GraphicsPath(FillMode.Winding)
+        For Each p As PointF() In menPolygons(zoom)
+            path.AddPolygon(p)
+        Next
+        Return path
+    End Function
+
+    '列 k の左のＸ（２ページのときは列 4～7 が半列右へずれる）
+    Private Function retsuLeftX(ByVal k As Integer) As Single
+        Dim x As Single = myZahyo.x0 + k * myZahyo.planeL
+        If myZahyo.twoPages And k >= 4 Then x += myZahyo.planeL / 2
+        Return x
+    End Function
+
+    ''' <summary>
+    ''' 面の多角形：列ごとに赤道帯の正方形、偶数列はその上下の正方形、奇数列は上下の三角形
+    ''' （底辺で赤道帯につながる）、列 2 の上下に極の正方形。
+    ''' </summary>
+    Private Function menPolygons(ByVal zoom As Double) As List(Of PointF())
+        Dim list As New List(Of PointF())
+        Dim l As Single = myZahyo.planeL
+        Dim y0 As Single = myZahyo.y0
+        Dim h3 As Single = CSng(l * Math.Sqrt(3) / 2)
+        Dim x As Single
+        Dim k As Integer
+        For k = 0 To 7
+            x = retsuLeftX(k)
+            list.Add(shikaku(x, y0 - l / 2, l, zoom))
+            If k Mod 2 = 0 Then
+                list.Add(shikaku(x, y0 - l * 1.5F, l, zoom))
+                list.Add(shikaku(x, y0 + l / 2, l, zoom))
+            Else
+                list.Add(tenZoom(zoom, New PointF(x, y0 - l / 2), New PointF(x + l / 2, y0 - l / 2 - h3), New PointF(x + l, y0 - l / 2)))
+                list.Add(tenZoom(zoom, New PointF(x, y0 + l / 2), New PointF(x + l, y0 + l / 2), New PointF(x + l / 2, y0 + l / 2 + h3)))
+            End If
+        Next
+        x = retsuLeftX(2)
+        list.Add(shikaku(x, y0 - l * 2.5F, l, zoom))
+        list.Add(shikaku(x, y0 + l * 1.5F, l, zoom))
+        Return list
+    End Function
+
+    ''' <summary>
+    ''' のりしろ：三角形の斜めの辺（隣の列の正方形に貼る）、列 0・4・6 の上下の正方形の外の辺
+    ''' （極の正方形に貼る）、赤道帯の継ぎ目（１ページは列 7 の右、２ページは列 3 の右のすき間）。
+    ''' 三角形の辺の角の側は、隣の正方形との 30°のすき間に収まるよう 25°で細くする。
+    ''' </summary>
+    Private Function norishiroPolygons(ByVal zoom As Double) As List(Of PointF())
+        Dim list As New List(Of PointF())
+        Dim l As Single = myZahyo.planeL
+        Dim y0 As Single = myZahyo.y0
+        Dim h3 As Single = CSng(l * Math.Sqrt(3) / 2)
+        Dim h As Single = l / 8
+        Dim x As Single
+        Dim k As Integer
+        For k = 0 To 7
+            x = retsuLeftX(k)
+            If k Mod 2 = 1 Then
+                Dim t1 As New PointF(x + l / 2, y0 - l / 2 - h3)
+                Dim t2 As New PointF(x + l / 2, y0 + l / 2 + h3)
+                list.Add(norishiro(New PointF(x, y0 - l / 2), t1, h, 25, 45, zoom))
+                list.Add(norishiro(t1, New PointF(x + l, y0 - l / 2), h, 45, 25, zoom))
+                list.Add(norishiro(t2, New PointF(x, y0 + l / 2), h, 45, 25, zoom))
+                list.Add(norishiro(New PointF(x + l, y0 + l / 2), t2, h, 25, 45, zoom))
+            ElseIf k <> 2 Then
+                list.Add(norishiro(New PointF(x, y0 - l * 1.5F), New PointF(x + l, y0 - l * 1.5F), h, 45, 45, zoom))
+                list.Add(norishiro(New PointF(x + l, y0 + l * 1.5F), New PointF(x, y0 + l * 1.5F), h, 45, 45, zoom))
+            End If
+        Next
+        If myZahyo.twoPages Then
+            x = retsuLeftX(3) + l
+        Else
+            x = retsuLeftX(7) + l
+        End If
+        list.Add(norishiro(New PointF(x, y0 - l / 2), New PointF(x, y0 + l / 2), h, 45, 45, zoom))
+        Return list
+    End Function
+
+    ''' <summary>
+    ''' 辺 a→b の左側（画面で見て。a→b が右向きなら上）に高さ h の台形ののりしろ。両端を
+    ''' 辺から angA、angB 度の線で切る。
+    ''' </summary>
+    Private Function norishiro(ByVal a As PointF, ByVal b As PointF, ByVal h As Single, _
+                               ByVal angA As Double, ByVal angB As Double, ByVal zoom As Double) As PointF()
+        Dim len As Single = CSng(Math.Sqrt((b.X - a.X) ^ 2 + (b.Y - a.Y) ^ 2))
+        Dim ex As Single = (b.X - a.X) / len
+        Dim ey As Single = (b.Y - a.Y) / len
+        Dim nx As Single = ey
+        Dim ny As Single = -ex
+        Dim da As Single = CSng(h / Math.Tan(angA * Math.PI / 180))
+        Dim db As Single = CSng(h / Math.Tan(angB * Math.PI / 180))
+        Return tenZoom(zoom, a, New PointF(a.X + ex * da + nx * h, a.Y + ey * da + ny * h), _
+                       New PointF(b.X - ex * db + nx * h, b.Y - ey * db + ny * h), b)
+    End Function
+
+    '左上 (x, y)、一辺 l の正方形
+    Private Function shikaku(ByVal x As Single, ByVal y As Single, ByVal l As Single, ByVal zoom As Double) As PointF()
+        Return tenZoom(zoom, New PointF(x, y), New PointF(x + l, y), New PointF(x + l, y + l), New PointF(x, y + l))
+    End Function
+
+    Private Function tenZoom(ByVal zoom As Double, ByVal ParamArray p() As PointF) As PointF()
+        Dim q(p.GetUpperBound(0)) As PointF
+        For i As Integer = 0 To p.GetUpperBound(0)
+            q(i) = New PointF(CSng(p(i).X * zoom), CSng(p(i).Y * zoom))
+        Next
+        Return q
+    End Function
+
+    ''' <summary>
+    ''' 日付で変わるもの：太陽・月・惑星。太陽は year の二十四節気（黄経 15°ごと）の日時に、
+    ''' 惑星は tukiShow の月の１日（13 は 12月31日）の、月は year・month の毎日の、観測時刻
+    ''' 20 時の位置に描く。月が上になるよう、太陽・惑星・月の順。
     ''' </summary>
     Private Sub drawDated(ByVal g As Graphics, ByVal zoom As Double)
+        Dim i, tuki As Integer
+        If year < 1 Or year > 9998 Then Exit Sub
+
+        For i = 0 To 23
+            mySun.gdayJst = mySun.t.getGdayJstFromKoke(year, i * 15)
+            mySun.draw(g, zoom)
+        Next i
+
+        For Each w As Wakuse In New Wakuse() {myMercury, myVenus, myMars, myJupiter, mySaturn}
+            For tuki = 1 To 13
+                If w.tukiShow(tuki) Then
+                    If tuki <= 12 Then
+                        w.gdayJst = New Date(year, tuki, 1, 20, 0, 0)
+                    Else
+                        w.gdayJst = New Date(year, 12, 31, 20, 0, 0)
+                    End If
+                    w.draw(g, zoom)
+                End If
+            Next tuki
+        Next w
+
+        If month >= 1 And month <= 12 Then
+            For i = 1 To Date.DaysInMonth(year, month)
+                myMoon.gdayJst = New Date(year, month, i, 20, 0, 0)
+                myMoon.draw(g, zoom)
+            Next i
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' 展開図の輪郭だけ（面の多角形の線。塗りとのりしろはなし）を lineColor・lineWidth・
+    ''' lineStyle で描く。差分の図に使う。
+    ''' </summary>
+    Private Sub drawNetOutline(ByVal g As Graphics, ByVal zoom As Double)
+        Dim pen As New Pen(lineColor, lineWidth)
+        Select Case lineStyle
+            Case 1
+                pen.DashStyle = DashStyle.Dot
+            Case 2
+                pen.DashStyle = DashStyle.Dash
+        End Select
+        For Each p As PointF() In menPolygons(zoom)
+            g.DrawPolygon(pen, p)
+        Next
+        pen.Dispose()
     End Sub
 
     ''' <summary>

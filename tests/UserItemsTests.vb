@@ -1,0 +1,267 @@
+Imports System.Reflection
+
+''' <summary>
+''' 書き込み：線・文字（90度回転も）・画像を図の上のマウスで書き込み、元に戻す・全消去、HDML への出し入れ。
+''' マウスは図の PictureBox のイベントを起こして（OnMouseDown などを呼んで）動かす。
+''' </summary>
+Public Class UserItemsTests
+    Private Shared Function model(ByVal f As tenshogi.Form1) As tenshogi.TenshogiMain
+        Return MainWindowTests.model(f)
+    End Function
+
+    ''' <summary>ctl の OnMouseDown / OnMouseMove / OnMouseUp を呼んで、そのイベントを起こす。</summary>
+    Private Shared Sub mouse(ByVal ctl As Control, ByVal what As String, ByVal button As MouseButtons, ByVal x As Integer, ByVal y As Integer)
+        Dim clicks As Integer = If(what = "Move", 0, 1)
+        GetType(Control).GetMethod("OnMouse" & what, BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .Invoke(ctl, New Object() {New MouseEventArgs(button, clicks, x, y, 0)})
+    End Sub
+
+    Private Shared Sub drag(ByVal pb As PictureBox, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer)
+        mouse(pb, "Down", MouseButtons.Left, x1, y1)
+        mouse(pb, "Move", MouseButtons.Left, (x1 + x2) \ 2, (y1 + y2) \ 2)
+        mouse(pb, "Move", MouseButtons.Left, x2, y2)
+        mouse(pb, "Up", MouseButtons.Left, x2, y2)
+    End Sub
+
+    Private Shared Sub click(ByVal pb As PictureBox, ByVal x As Integer, ByVal y As Integer)
+        mouse(pb, "Down", MouseButtons.Left, x, y)
+        mouse(pb, "Up", MouseButtons.Left, x, y)
+    End Sub
+
+    <Fact>
+    Public Sub ALineDraggedAtZoom2IsStoredUnzoomedOnItsPage()
+        Dim f = MainWindowTests.openForm()
+        f.ComboBoxZoom.SelectedItem = "200%"
+        Assert.Equal(2.0F, model(f).zoom)
+        f.UsrOdCombo1.selectedColor = Color.Red
+        f.ComboBoxLineStyleOnBar.SelectedIndex = 2 '破線
+        f.NumericUpDownLineWidthOnBar.Value = 3
+        f.TabControlRight.SelectedTab = f.TabPageKadai
+        f.ToolStripButtonLine.PerformClick()
+        Dim before = MainWindowTests.pixels(f.PictureBoxKadai)
+
+        drag(f.PictureBoxKadai, 100, 60, 300, 260)
+
+        Dim lines = model(f).userLines
+        Assert.Equal(1, lines.linesNum)
+        Assert.Equal(2, lines(1).page)
+        Assert.Equal(New PointF(50, 30), lines(1).p1)
+        Assert.Equal(New PointF(150, 130), lines(1).p2)
+        Assert.Equal(Color.Red.ToArgb, lines(1).color.ToArgb)
+        Assert.Equal(3, lines(1).width)
+        Assert.Equal(CInt(tenshogi.LineStyle.dash), lines(1).style)
+        Assert.NotEqual(before, MainWindowTests.pixels(f.PictureBoxKadai))
+
+        'ほかの図には書き込まない。倍率を変えても線の座標は変わらない。
+        Assert.Equal(0, model(f).userTexts.textsNum)
+        f.ComboBoxZoom.SelectedItem = "100%"
+        Assert.Equal(New PointF(50, 30), model(f).userLines(1).p1)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub UndoFollowsUserDrawsOrderAcrossKinds()
+        Dim f = MainWindowTests.openForm()
+        f.ComboBoxZoom.SelectedItem = "100%"
+        Dim tg = model(f)
+        f.ToolStripButtonLine.PerformClick()
+        drag(f.PictureBoxTenkyu, 10, 10, 200, 10)
+        f.ToolStripButtonImage2.PerformClick()
+        f.ComboBoxImageSize.SelectedItem = "50%"
+        click(f.PictureBoxKadai, 40, 50)
+        f.ToolStripButtonText.PerformClick()
+        f.TextBox1.Text = "テスト"
+        click(f.PictureBoxTenkyu, 40, 50)
+
+        Assert.Equal(1, tg.userLines.linesNum)
+        Assert.Equal(1, tg.userImages.imageNum)
+        Assert.Equal(2, tg.userImages(1).imageNum)
+        Assert.Equal(2, tg.userImages(1).page)
+        Assert.Equal(0.5, tg.userImages(1).zoom)
+        Assert.Equal(1, tg.userTexts.textsNum)
+        Assert.Equal("テスト", tg.userTexts(1).text)
+        Assert.Equal(New PointF(40, 50), tg.userTexts(1).p1)
+
+        f.ToolStripButtonUnDo.PerformClick()
+        Assert.Equal(0, tg.userTexts.textsNum)
+        Assert.Equal(1, tg.userImages.imageNum)
+        Assert.Equal(1, tg.userLines.linesNum)
+        f.ToolStripMenuUndo.PerformClick()
+        Assert.Equal(0, tg.userImages.imageNum)
+        Assert.Equal(1, tg.userLines.linesNum)
+        f.ToolStripButtonUnDo.PerformClick()
+        Assert.Equal(0, tg.userLines.linesNum)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OneToolAtATimeShownPressedAndChecked()
+        Dim f = MainWindowTests.openForm()
+        f.ToolStripButtonLine.PerformClick()
+        Assert.True(f.ToolStripButtonLine.Checked)
+        Assert.True(f.ToolStripMenuLine.Checked)
+        f.ToolStripMenuImage1.PerformClick()
+        Assert.False(f.ToolStripButtonLine.Checked)
+        Assert.False(f.ToolStripMenuLine.Checked)
+        Assert.True(f.ToolStripButtonImage1.Checked)
+        Assert.True(f.ToolStripMenuImage1.Checked)
+        f.ToolStripButtonTextR90.PerformClick()
+        Assert.False(f.ToolStripButtonImage1.Checked)
+        Assert.True(f.ToolStripButtonTextR90.Checked)
+        Assert.True(f.ToolStripMenuTextR90.Checked)
+        Assert.False(f.ToolStripButtonText.Checked)
+        'もう一度選ぶと外れ、クリックしても何も書き込まない
+        f.ToolStripButtonTextR90.PerformClick()
+        Assert.False(f.ToolStripButtonTextR90.Checked)
+        Assert.False(f.ToolStripMenuTextR90.Checked)
+        f.TextBox1.Text = "x"
+        click(f.PictureBoxTenkyu, 20, 20)
+        drag(f.PictureBoxTenkyu, 20, 20, 90, 90)
+        Assert.Equal(0, model(f).userTexts.textsNum)
+        Assert.Equal(0, model(f).userLines.linesNum)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ATurnedTextGoesWhereItsLabelShows()
+        Dim f = MainWindowTests.openForm()
+        f.ComboBoxZoom.SelectedItem = "200%"
+        f.TabControlRight.SelectedTab = f.TabPageKadai
+        f.UsrOdCombo1.selectedColor = Color.Blue
+        f.NumericUpDownFontSizeOnBar.Value = 14
+        f.ToolStripButtonTextR90.PerformClick()
+        f.TextBox2.Text = "天象儀"
+        mouse(f.PictureBoxKadai, "Move", MouseButtons.None, 120, 80)
+        Assert.True(f.LabelUserText2.Visible)
+        Assert.Equal("天象儀", f.LabelUserText2.Text)
+        Assert.Equal(New Point(f.PictureBoxKadai.Left + 120, f.PictureBoxKadai.Top + 80), f.LabelUserText2.Location)
+
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.LabelUserText2, New Object() {EventArgs.Empty})
+
+        Dim t = model(f).userTexts
+        Assert.Equal(1, t.textsNum)
+        Assert.Equal(2, t(1).page)
+        Assert.True(t(1).rotate90)
+        Assert.Equal(New PointF(60, 40), t(1).p1)
+        Assert.Equal(Color.Blue.ToArgb, t(1).color.ToArgb)
+        Assert.Equal(14, t(1).fontSize)
+        Assert.Equal(f.ComboBoxFontNameOnBar.Text, t(1).fontName)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ClearRemovesEveryItem()
+        Dim f = MainWindowTests.openForm()
+        Dim tg = model(f)
+        f.ToolStripButtonLine.PerformClick()
+        drag(f.PictureBoxSabun, 10, 10, 60, 80)
+        f.ToolStripButtonImage0.PerformClick()
+        click(f.PictureBoxTenkyu, 30, 30)
+        f.ToolStripButtonText.PerformClick()
+        f.TextBox3.Text = "差分"
+        click(f.PictureBoxSabun, 30, 30)
+        Assert.Equal(3, tg.userLines.linesNum + tg.userImages.imageNum + tg.userTexts.textsNum)
+        Assert.Equal(3, tg.userLines(1).page)
+
+        f.clearUserItems()
+        Assert.Equal(0, tg.userLines.linesNum)
+        Assert.Equal(0, tg.userImages.imageNum)
+        Assert.Equal(0, tg.userTexts.textsNum)
+        '順番も消えているので、次の書き込みと元に戻すが合う
+        click(f.PictureBoxSabun, 50, 50)
+        f.ToolStripButtonUnDo.PerformClick()
+        Assert.Equal(0, tg.userTexts.textsNum)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TheRightButtonDragsTheView()
+        Dim f = MainWindowTests.openForm()
+        f.ComboBoxZoom.SelectedItem = "300%"
+        f.PanelTenkyu.AutoScrollPosition = New Point(0, 0)
+        mouse(f.PictureBoxTenkyu, "Down", MouseButtons.Right, 300, 300)
+        mouse(f.PictureBoxTenkyu, "Move", MouseButtons.Right, 200, 250)
+        mouse(f.PictureBoxTenkyu, "Up", MouseButtons.Right, 200, 250)
+        Assert.Equal(New Point(-100, -50), f.PanelTenkyu.AutoScrollPosition)
+        Assert.Equal(0, model(f).userLines.linesNum)
+        f.Close()
+    End Sub
+
+    ''' <summary>
+    ''' 書き込んだ項目は Hdml.getParam でファイルに書き、開いて setParam すると、新しい TenshogiMain に
+    ''' 同じ頁・位置（ミリ単位に切り捨てるので 1mm 以内）・種類・文字で戻る。
+    ''' </summary>
+    <Fact>
+    Public Sub ItemsGoThroughHdmlAndComeBack()
+        Dim f = MainWindowTests.openForm()
+        Dim tg = model(f)
+        f.ComboBoxZoom.SelectedItem = "100%"
+        f.UsrOdCombo1.selectedColor = Color.Red
+        f.ComboBoxLineStyleOnBar.SelectedIndex = 5 '破線矢印
+        f.NumericUpDownLineWidthOnBar.Value = 2
+        f.ToolStripButtonLine.PerformClick()
+        drag(f.PictureBoxTenkyu, 50, 123, 400, 123)
+        f.UsrOdCombo1.selectedColor = Color.Green
+        f.ToolStripButtonText.PerformClick()
+        f.TextBox1.Text = "天球の文字"
+        click(f.PictureBoxTenkyu, 70, 90)
+        f.ToolStripButtonTextR90.PerformClick()
+        f.TextBox2.Text = "回転"
+        click(f.PictureBoxKadai, 300, 200)
+        f.ComboBoxImageSize.SelectedItem = "25%"
+        f.ToolStripButtonImage2.PerformClick()
+        click(f.PictureBoxKadai, 150, 160)
+
+        Dim h As New tenshogi.Hdml
+        h.getParam(tg)
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "useritems-" & Guid.NewGuid().ToString("N") & ".hdml")
+        h.saveHdml(file)
+        Dim h2 As New tenshogi.Hdml
+        h2.openHdml(IO.Path.GetDirectoryName(file), IO.Path.GetFileName(file))
+        IO.File.Delete(file)
+        Dim tg2 As New tenshogi.TenshogiMain
+        h2.setParam(New tenshogi.Options, tg2, New tenshogi.Locations)
+
+        Const mm As Single = 96.0F / 25.4F
+        Assert.Equal(1, tg2.userLines.linesNum)
+        With tg2.userLines(1)
+            Assert.Equal(1, .page)
+            Assert.Equal(Color.Red.ToArgb, .color.ToArgb)
+            Assert.Equal(2, .width)
+            Assert.Equal(CInt(tenshogi.LineStyle.dashArrow), .style)
+            Assert.InRange(.p1.X, 50 - mm, 50.0F)
+            Assert.InRange(.p2.X, 400 - mm, 400.0F)
+            Assert.InRange(.p1.Y, 123 - mm, 123.0F)
+            '横に引いた線は横のまま
+            Assert.Equal(.p1.Y, .p2.Y)
+        End With
+        Assert.Equal(2, tg2.userTexts.textsNum)
+        With tg2.userTexts(1)
+            Assert.Equal("天球の文字", .text)
+            Assert.Equal(1, .page)
+            Assert.False(.rotate90)
+            Assert.Equal(Color.Green.ToArgb, .color.ToArgb)
+            Assert.Equal(tg.userTexts(1).fontName, .fontName)
+            Assert.Equal(tg.userTexts(1).fontSize, .fontSize)
+            Assert.InRange(.x, 70 - mm, 70.0F)
+            Assert.InRange(.y, 90 - mm, 90.0F)
+        End With
+        With tg2.userTexts(2)
+            Assert.Equal("回転", .text)
+            Assert.Equal(2, .page)
+            Assert.True(.rotate90)
+            Assert.InRange(.x, 300 - mm, 300.0F)
+            Assert.InRange(.y, 200 - mm, 200.0F)
+        End With
+        Assert.Equal(1, tg2.userImages.imageNum)
+        With tg2.userImages(1)
+            Assert.Equal(2, .imageNum)
+            Assert.Equal(2, .page)
+            Assert.Equal(0.25, .zoom)
+            Assert.Equal(tg.userImages(1).width, .width)
+            Assert.InRange(.x, 150 - mm, 150.0F)
+            Assert.InRange(.y, 160 - mm, 160.0F)
+        End With
+        f.Close()
+    End Sub
+End Class
