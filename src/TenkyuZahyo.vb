@@ -23,7 +23,6 @@ Public Class TenkyuZahyo
     Private sngOffset As Single
     Private bolHayamiMode As Boolean
     Private bolTwoPages As Boolean
-    Private sngMemoriR As Single
     Private sngMemorikanWidth As Single
     Private sngMemorikanYohaku As Single
     Private myTani As New Tani
@@ -35,7 +34,6 @@ Public Class TenkyuZahyo
         x0 = 0
         y0 = CInt(height / 2)
         bolTwoPages = True
-        sngMemoriR = tenkyuR
         sngMemorikanWidth = 10 * myTani.mmToPx
         sngMemorikanYohaku = 5 * myTani.mmToPx
     End Sub
@@ -123,14 +121,11 @@ Public Class TenkyuZahyo
         End Set
     End Property
 
-    '架台の目盛の内円の半径[pixel]
-    Public Property memoriR() As Single
+    '架台の目盛の内円の半径[pixel]：天球が回るとき赤道帯の正方形の角が描く円の半径
+    Public ReadOnly Property memoriR() As Single
         Get
-            Return sngMemoriR
+            Return CSng(planeL / 2 * Math.Sqrt(1 + (1 + Math.Sqrt(2)) ^ 2))
         End Get
-        Set(ByVal value As Single)
-            sngMemoriR = value
-        End Set
     End Property
 
     '目盛環の幅[pixel]
@@ -271,7 +266,7 @@ Public Class TenkyuZahyo
     ''' 12 時（t = 18）が北の切れ目のある左に来る。
     ''' </summary>
     Public Function toMemori(ByVal p As TenmonLib.stcSekkeiSekiiZahyo) As PointF
-        Dim r As Double = (sngMemoriR + sngMemorikanWidth) * (90.0 - p.sekiiDo) / 180.0
+        Dim r As Double = (memoriR + sngMemorikanWidth) * (90.0 - p.sekiiDo) / 180.0
         Dim a As Double = p.sekkeiJi * 15.0 * Math.PI / 180.0
         Return New PointF(CSng(r * Math.Sin(a)), CSng(-r * Math.Cos(a)))
     End Function

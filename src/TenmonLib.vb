@@ -549,11 +549,11 @@ Public Class TenmonLib
 		ri = 1
 		For tuki = 1 To 12
 			dblKokeTwo = getTaiyoKoke2(intYear, tuki, 1, 0, 0, 0)
-			If dblKokeTwo < dblKoke Then
+			If kokeSa(dblKokeTwo, dblKoke) < 0 Then
 				kof = True
 			End If
 			
-			If kof And dblKokeTwo > dblKoke Then
+			If kof And kokeSa(dblKokeTwo, dblKoke) > 0 Then
 				Exit For
 			End If
 			ri = tuki
@@ -561,7 +561,7 @@ Public Class TenmonLib
 		
 		For i = 1 To 31
 			dblKokeTwo = getTaiyoKoke2(intYear, ri, i, 0, 0, 0)
-			If dblKokeTwo > dblKoke Then
+			If kokeSa(dblKokeTwo, dblKoke) > 0 Then
 				Exit For
 			End If
 			hi = i
@@ -569,7 +569,7 @@ Public Class TenmonLib
 		
 		For i = 0 To 23
 			dblKokeTwo = getTaiyoKoke2(intYear, ri, hi, i, 0, 0)
-			If dblKokeTwo > dblKoke Then
+			If kokeSa(dblKokeTwo, dblKoke) > 0 Then
 				Exit For
 			End If
 			ji = i
@@ -577,13 +577,22 @@ Public Class TenmonLib
 		
 		For i = 0 To 59
 			dblKokeTwo = getTaiyoKoke2(intYear, ri, hi, ji, i, 0)
-			If dblKokeTwo > dblKoke Then
+			If kokeSa(dblKokeTwo, dblKoke) > 0 Then
 				Exit For
 			End If
 			hun = i
 		Next 
 		' Built from a year/month/day hour:minute string, so the seconds are always 0.
 		getGdayJstFromKoke = Date.Parse(intYear.ToString & "/" & ri.ToString & "/" & hi.ToString & " " & ji.ToString & ":" & hun.ToString)
+	End Function
+	
+	''' <summary>
+	''' 黄経の差 a − b を -180 以上 180 未満にする。春分（0°）の前後で 360°から 0°へ戻っても
+	''' 前後を比べられるように。例：a = 350、b = 0 は -10。
+	''' </summary>
+	Private Function kokeSa(ByVal a As Double, ByVal b As Double) As Double
+		Dim d As Double = a - b
+		Return d - Math.Floor((d + 180) / 360) * 360
 	End Function
 	
 	Function getJ2000(ByVal intYear As Integer, ByVal intMonth As Integer, ByVal intDay As Integer) As Double

@@ -1,0 +1,490 @@
+Imports System.Drawing.Printing
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>PageSetting1 の用紙を合わせた用紙の名前（myTenshogi.paper）</summary>
+    Dim strPaperOfPageSetting1 As String = ""
+    ''' <summary>PageSetting2 を A4 縦にしたか</summary>
+    Dim F_PageSetting2Set As Boolean
+    ''' <summary>サポートページの履歴（表示エンジンのないとき、Mono など）</summary>
+    Dim listHomeHistory As New List(Of String)
+    Dim intHomeHistory As Integer = -1
+    ''' <summary>プリンタなしでプレビューの画像を描いている（用紙の余白の補正をしない）</summary>
+    Dim F_PreviewImages As Boolean
+
+#Region "印刷"
+    ''' <summary>
+    ''' 印刷：PrintDialog1 でプリンタを選んで、天球・架台（・差分）を印刷する。
+    ''' </summary>
+    Private Sub ToolStripButtonPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonPrint.Click, ToolStripMenuPrint.Click
+        preparePageSetting1()
+        Try
+            If PrintDialog1.ShowDialog() = DialogResult.OK Then PrintDocument1.Print()
+        Catch ex As Exception
+            MsgBox("印刷できません。" & ex.Message, MsgBoxStyle.Exclamation, "印刷")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' 印刷プレビュー：PrintPreviewDialog1 に天球・架台（・差分）を出す。
+    ''' </summary>
+    Private Sub ToolStripButtonView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonView.Click, ToolStripMenuView.Click
+        preparePageSetting1()
+        showPreview(PrintPreviewDialog1)
+    End Sub
+
+    ''' <summary>
+    ''' ページ設定：PageSetupDialog1 で PageSetting1 を設定する。
+    ''' </summary>
+    Private Sub ToolStripMenuItemPageSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemPageSet.Click
+        preparePageSetting1()
+        showPageSetup(PageSetupDialog1, PageSetting1)
+    End Sub
+
+    ''' <summary>
+    ''' 用紙が変わったら PageSetting1 をその用紙（"*2" は縦、ほかは横）にする。
+    ''' ページ設定で選んだ用紙は、用紙を変えるまでそのまま使う。
+    ''' </summary>
+    Private Sub preparePageSetting1()
+        If myTenshogi.paper <> strPaperOfPageSetting1 Then
+            Dim kind As PaperKind
+            Select Case myTenshogi.paper.Replace("*2", "")
+                Case "A3" : kind = PaperKind.A3
+                Case "B4" : kind = PaperKind.B4
+                Case "B5" : kind = PaperKind.B5
+                Case Else : kind = PaperKind.A4
+            End Select
+            choosePaper(PageSetting1, kind, Not myTenshogi.zahyo.twoPages)
+            strPaperOfPageSetting1 = myTenshogi.paper
+        End If
+        PrintDocument1.DefaultPageSettings = PageSetting1
+    End Sub
+
+    ''' <summary>
+    ''' プリンタにその用紙があれば ps をその用紙と向きにする。
+    ''' </summary>
+    Private Sub choosePaper(ByVal ps As PageSettings, ByVal kind As PaperKind, ByVal landscape As Boolean)
+        If Not ps.PrinterSettings.IsValid Then Exit Sub
+        For Each size As PaperSize In ps.PrinterSettings.PaperSizes
+            If size.Kind = kind Then
+                ps.PaperSize = size
+                ps.Landscape = landscape
+                Exit For
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' プリンタがないとき（Mono では PrintDocument が動かない）の用紙の大きさ[1/100インチ]。
+    ''' </summary>
+    Private Function paperBounds(ByVal doc As PrintDocument) As Rectangle
+        Dim w, h As Double
+        Select Case If(doc Is PrintDocument1, myTenshogi.paper.Replace("*2", ""), "A4")
+            Case "A3" : w = 297 : h = 420
+            Case "B4" : w = 257 : h = 364
+            Case "B5" : w = 182 : h = 257
+            Case Else : w = 210 : h = 297
+        End Select
+        If doc Is PrintDocument1 And Not myTenshogi.zahyo.twoPages Then
+            Dim t As Double = w : w = h : h = t
+        End If
+        Return New Rectangle(0, 0, CInt(w / 25.4 * 100), CInt(h / 25.4 * 100))
+    End Function
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        Next_Page = 0
+        F_MorePage = True
+    End Sub
+
+    ''' <summary>
+    ''' 一ページ印刷する。天球、架台、（差分）の順。２ページに分ける用紙（"*2"）では、それぞれ左半分、右半分の順。
+    ''' 図は実寸（図の1ピクセル＝1/96インチ）で用紙の中央に置く。
+    ''' </summary>
+    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Dim parts As Integer = If(myTenshogi.zahyo.twoPages, 2, 1)
+        Dim sheets As New List(Of Integer)(New Integer() {1, 2})
+        If CheckBoxSabun.Checked Then sheets.Add(3)
+        Dim sheet As Integer = sheets(Math.Min(Next_Page \ parts, sheets.Count - 1))
+        Dim half As Integer = Next_Page Mod parts
+        zoomForPrint = pxTomm * 100.0F / 25.4F   '図のピクセル → mm → 1/100インチ
+        Dim w As Single = myTenshogi.zahyo.width * zoomForPrint / parts
+        Dim h As Single = myTenshogi.zahyo.height * zoomForPrint
+        Dim g As Graphics = e.Graphics
+        Dim state As Drawing2D.GraphicsState = g.Save()
+        Dim keep As Single = myTenshogi.zoom
+        Try
+            g.PageUnit = GraphicsUnit.Display
+            toPaperCorner(sender, e)
+            g.TranslateTransform((e.PageBounds.Width - w) / 2 - w * half, (e.PageBounds.Height - h) / 2)
+            g.SetClip(New RectangleF(w * half, 0, w, h))
+            myTenshogi.zoom = zoomForPrint
+            drawPage(g, sheet)
+        Finally
+            myTenshogi.zoom = keep
+            g.Restore(state)
+        End Try
+        Next_Page += 1
+        F_MorePage = Next_Page < sheets.Count * parts
+        e.HasMorePages = F_MorePage
+    End Sub
+
+    ''' <summary>
+    ''' プリンタへの印刷では原点が印刷できる範囲の左上なので、用紙の左上に戻す（プレビューは用紙の左上）。
+    ''' </summary>
+    Private Sub toPaperCorner(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        If F_PreviewImages OrElse CType(sender, PrintDocument).PrintController.IsPreview Then Exit Sub
+        e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY)
+    End Sub
+#End Region
+
+#Region "印刷プレビュー（共通）"
+    ''' <summary>
+    ''' プレビューを出す。プリンタがないとき（Mono の PrintDocument はプリンタがないと動かない）は、
+    ''' ページを画像に描いて並べたウィンドウを出す。
+    ''' </summary>
+    Private Sub showPreview(ByVal dialog As PrintPreviewDialog)
+        If dialog.Document.PrinterSettings.IsValid Then
+            dialog.ShowDialog()
+            Exit Sub
+        End If
+        Dim pages() As Image = previewPages(dialog.Document)
+        Using frm As New Form
+            frm.Text = dialog.Text & " - " & dialog.Document.DocumentName
+            frm.Icon = Me.Icon
+            frm.Size = New Size(900, 700)
+            frm.StartPosition = FormStartPosition.CenterParent
+            Dim flow As New FlowLayoutPanel
+            flow.Dock = DockStyle.Fill
+            flow.AutoScroll = True
+            flow.BackColor = Color.DarkGray
+            For Each img As Image In pages
+                Dim pb As New PictureBox
+                pb.SizeMode = PictureBoxSizeMode.Zoom
+                pb.Size = New Size(img.Width * 2 \ 5, img.Height * 2 \ 5)
+                pb.Margin = New Padding(8)
+                pb.Image = img
+                flow.Controls.Add(pb)
+            Next
+            Dim bar As New ToolStrip
+            Dim btnClose As New ToolStripButton("閉じる")
+            AddHandler btnClose.Click, Sub() frm.Close()
+            bar.Items.Add(btnClose)
+            frm.Controls.Add(flow)
+            frm.Controls.Add(bar)
+            frm.ShowDialog(Me)
+        End Using
+        For Each img As Image In pages
+            img.Dispose()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' doc の全ページの画像。プリンタがあれば PreviewPrintController で、なければ同じ
+    ''' BeginPrint・PrintPage の処理で 1/100インチ＝1ピクセルの画像に描く。
+    ''' </summary>
+    Friend Function previewPages(ByVal doc As PrintDocument) As Image()
+        Dim list As New List(Of Image)
+        If doc.PrinterSettings.IsValid Then
+            Dim pc As New PreviewPrintController
+            Dim keep As PrintController = doc.PrintController
+            doc.PrintController = pc
+            Try
+                doc.Print()
+            Finally
+                doc.PrintController = keep
+            End Try
+            For Each info As PreviewPageInfo In pc.GetPreviewPageInfo()
+                list.Add(info.Image)
+            Next
+            Return list.ToArray()
+        End If
+        Dim bounds As Rectangle = paperBounds(doc)
+        If doc Is PrintDocument1 Then PrintDocument1_BeginPrint(doc, New PrintEventArgs) Else PrintDocument2_BeginPrint(doc, New PrintEventArgs)
+        Dim more As Boolean = True
+        F_PreviewImages = True
+        Try
+            While more And list.Count < 100
+                Dim bmp As New Bitmap(bounds.Width, bounds.Height)
+                bmp.SetResolution(100, 100)
+                Using g As Graphics = Graphics.FromImage(bmp)
+                    g.Clear(Color.White)
+                    g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+                    Dim margin As Rectangle = Rectangle.Inflate(bounds, -100, -100)
+                    Dim e As New PrintPageEventArgs(g, margin, bounds, doc.DefaultPageSettings)
+                    If doc Is PrintDocument1 Then PrintDocument1_PrintPage(doc, e) Else PrintDocument2_PrintPage(doc, e)
+                    more = e.HasMorePages
+                End Using
+                list.Add(bmp)
+            End While
+        Finally
+            F_PreviewImages = False
+        End Try
+        Return list.ToArray()
+    End Function
+
+    ''' <summary>
+    ''' ページ設定のダイアログ。プリンタがないときは知らせる。
+    ''' </summary>
+    Private Sub showPageSetup(ByVal dialog As PageSetupDialog, ByVal ps As PageSettings)
+        If Not ps.PrinterSettings.IsValid Then
+            MsgBox("プリンタがないため、ページ設定はできません。", MsgBoxStyle.Exclamation, "ページ設定")
+            Exit Sub
+        End If
+        Try
+            dialog.PageSettings = ps
+            dialog.ShowDialog()
+        Catch ex As Exception
+            MsgBox("ページ設定ができません。" & ex.Message, MsgBoxStyle.Exclamation, "ページ設定")
+        End Try
+    End Sub
+#End Region
+
+#Region "組み立て方"
+    ''' <summary>
+    ''' 組み立て方のタブを開いて、組み立て方を描く。
+    ''' </summary>
+    Private Sub ToolStripMenuHowToMake_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuHowToMake.Click
+        openHelpTab(TabPageMake, F_tabPageHowto_exist)
+        drawHowtoMake()
+    End Sub
+
+    Private Sub ToolStripButtonHowtoClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonHowtoClose.Click
+        closeHelpTab(TabPageMake, F_tabPageHowto_exist)
+    End Sub
+
+    ''' <summary>
+    ''' タブを選び直したときも、今の大きさで描き直す。
+    ''' </summary>
+    Private Sub TabControlRight_SelectedHowtoMake(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles TabControlRight.Selected
+        If e.TabPage Is TabPageMake Then drawHowtoMake()
+    End Sub
+
+    ''' <summary>
+    ''' 組み立て方の全ページを縦に並べて PictureBoxHowtoMake に描く。
+    ''' </summary>
+    Private Sub drawHowtoMake()
+        Const gap As Integer = 20
+        Dim w As Integer = CInt(myHowtoMake.width)
+        Dim h As Integer = CInt(myHowtoMake.height)
+        Dim bmp As New Bitmap(w, (h + gap) * myHowtoMake.pageCount - gap)
+        Using g As Graphics = Graphics.FromImage(bmp)
+            g.Clear(Color.Gainsboro)
+            g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+            For page As Integer = 1 To myHowtoMake.pageCount
+                g.ResetTransform()
+                g.TranslateTransform(0, (h + gap) * (page - 1))
+                g.FillRectangle(Brushes.White, 0, 0, w, h)
+                myHowtoMake.draw(g, 1.0, page)
+            Next
+        End Using
+        If PictureBoxHowtoMake.Image IsNot Nothing Then PictureBoxHowtoMake.Image.Dispose()
+        PictureBoxHowtoMake.Image = bmp
+        PictureBoxHowtoMake.Size = bmp.Size
+        PanelHowtoMakeKage.Size = bmp.Size
+        PanelHowtoMakeKage.Location = New Point(PictureBoxHowtoMake.Left + 5, PictureBoxHowtoMake.Top + 5)
+    End Sub
+
+    Private Sub ToolStripButtonHowtoPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonHowtoPrint.Click, ToolStripMenuPrintHowto.Click
+        preparePageSetting2()
+        Try
+            If PrintDialog2.ShowDialog() = DialogResult.OK Then PrintDocument2.Print()
+        Catch ex As Exception
+            MsgBox("印刷できません。" & ex.Message, MsgBoxStyle.Exclamation, "組み立て方の印刷")
+        End Try
+    End Sub
+
+    Private Sub ToolStripButtonHowtoPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonHowtoPreview.Click, ToolStripMenuViewHowto.Click
+        preparePageSetting2()
+        PrintPreviewDialog2.Document = PrintDocument2
+        showPreview(PrintPreviewDialog2)
+    End Sub
+
+    Private Sub ToolStripButtonHowtoSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonHowtoSetting.Click, ToolStripMenuPageSetHowto.Click
+        preparePageSetting2()
+        showPageSetup(PageSetupDialog2, PageSetting2)
+    End Sub
+
+    ''' <summary>
+    ''' PageSetting2 を一度だけ A4 縦にして PrintDocument2 に渡す。
+    ''' </summary>
+    Private Sub preparePageSetting2()
+        If Not F_PageSetting2Set Then
+            choosePaper(PageSetting2, PaperKind.A4, False)
+            F_PageSetting2Set = True
+        End If
+        PrintDocument2.DefaultPageSettings = PageSetting2
+    End Sub
+
+    Private Sub PrintDocument2_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument2.BeginPrint
+        Next_Page_Howto = 1
+    End Sub
+
+    ''' <summary>
+    ''' 組み立て方を一ページずつ、実寸で用紙の中央に印刷する。
+    ''' </summary>
+    Private Sub PrintDocument2_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument2.PrintPage
+        zoomForPrint = pxTomm * 100.0F / 25.4F   '図のピクセル → mm → 1/100インチ
+        Dim z As Single = zoomForPrint
+        Dim g As Graphics = e.Graphics
+        Dim state As Drawing2D.GraphicsState = g.Save()
+        Try
+            g.PageUnit = GraphicsUnit.Display
+            toPaperCorner(sender, e)
+            g.TranslateTransform((e.PageBounds.Width - myHowtoMake.width * z) / 2, (e.PageBounds.Height - myHowtoMake.height * z) / 2)
+            myHowtoMake.draw(g, z, Next_Page_Howto)
+        Finally
+            g.Restore(state)
+        End Try
+        Next_Page_Howto += 1
+        e.HasMorePages = Next_Page_Howto <= myHowtoMake.pageCount
+    End Sub
+#End Region
+
+#Region "ドキュメント"
+    Private Sub ToolStripMenuDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuDoc.Click
+        TextBoxDoc.Text = My.Resources.Readme.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
+        TextBoxDoc.SelectionStart = 0
+        TextBoxDoc.SelectionLength = 0
+        openHelpTab(TabPageDoc, F_tabPageDoc_exist)
+    End Sub
+
+    Private Sub ToolStripDocButtonClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripDocButtonClose.Click
+        closeHelpTab(TabPageDoc, F_tabPageDoc_exist)
+    End Sub
+#End Region
+
+#Region "サポートページ"
+    Private Sub ToolStripMenuHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuHome.Click
+        openHelpTab(TabPageHome, F_tabPageHome_exist)
+        browse(homeAddress(), True)
+    End Sub
+
+    Private Sub ToolStripHomeButtonClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripHomeButtonClose.Click
+        closeHelpTab(TabPageHome, F_tabPageHome_exist)
+    End Sub
+
+    Private Sub ToolStripHomeButtonHm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripHomeButtonHm.Click
+        browse(homeAddress(), True)
+    End Sub
+
+    Private Sub ToolStripHomeButtonGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripHomeButtonGo.Click
+        If ToolStripHomeTextBoxAdrs.Text.Trim <> "" Then browse(toAddress(ToolStripHomeTextBoxAdrs.Text.Trim), True)
+    End Sub
+
+    ''' <summary>
+    ''' 戻る・進む：表示エンジンの履歴を使う。エンジンがないとき（Mono）は自分の履歴のアドレスへ行く。
+    ''' </summary>
+    Private Sub ToolStripHomeButtonBck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripHomeButtonBck.Click
+        If WebBrowser1.Url IsNot Nothing AndAlso WebBrowser1.CanGoBack Then
+            WebBrowser1.GoBack()
+        ElseIf WebBrowser1.Url Is Nothing And intHomeHistory > 0 Then
+            intHomeHistory -= 1
+            browse(listHomeHistory(intHomeHistory), False)
+        End If
+    End Sub
+
+    Private Sub ToolStripHomeButtonFwd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripHomeButtonFwd.Click
+        If WebBrowser1.Url IsNot Nothing AndAlso WebBrowser1.CanGoForward Then
+            WebBrowser1.GoForward()
+        ElseIf WebBrowser1.Url Is Nothing And intHomeHistory < listHomeHistory.Count - 1 Then
+            intHomeHistory += 1
+            browse(listHomeHistory(intHomeHistory), False)
+        End If
+    End Sub
+
+    Private Sub ToolStripHomeButtonRld_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripHomeButtonRld.Click
+        Try
+            WebBrowser1.Refresh()
+        Catch ex As Exception
+            ToolStripStatusLabel1.Text = ex.Message
+        End Try
+    End Sub
+
+    Private Sub ToolStripHomeButtonStp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripHomeButtonStp.Click
+        Try
+            WebBrowser1.Stop()
+        Catch ex As Exception
+            ToolStripStatusLabel1.Text = ex.Message
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' 表示エンジンが移動したら、そのアドレスをアドレス欄に出す。
+    ''' </summary>
+    Private Sub WebBrowser1_Navigated(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs) Handles WebBrowser1.Navigated
+        If e.Url IsNot Nothing Then showAddress(e.Url.ToString)
+    End Sub
+
+    ''' <summary>
+    ''' アドレス欄に出す。Mono ではアドレス欄の幅が文字に合わせて変わり、中の TextBox がずれるので、
+    ''' 大きさを決め直して並べ直す。
+    ''' </summary>
+    Private Sub showAddress(ByVal address As String)
+        ToolStripHomeTextBoxAdrs.Text = address
+        ToolStripHomeTextBoxAdrs.Size = New Size(400, ToolStripHomeTextBoxAdrs.Height)
+        ToolStripHome.PerformLayout()
+    End Sub
+
+    ''' <summary>
+    ''' address へ行き、アドレス欄に出す。history が True なら自分の履歴に足す（進む側は捨てる）。
+    ''' </summary>
+    Private Sub browse(ByVal address As String, ByVal history As Boolean)
+        If history Then
+            If intHomeHistory < listHomeHistory.Count - 1 Then listHomeHistory.RemoveRange(intHomeHistory + 1, listHomeHistory.Count - intHomeHistory - 1)
+            listHomeHistory.Add(address)
+            intHomeHistory = listHomeHistory.Count - 1
+        End If
+        showAddress(address)
+        Try
+            WebBrowser1.Navigate(address)
+        Catch ex As Exception
+            ToolStripStatusLabel1.Text = "ページを表示できません：" & ex.Message
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' サポートページのアドレス（Options.urlHome。未設定なら本プログラムの home.html）。
+    ''' 相対パスは本プログラム（exe）と同じフォルダのファイル。
+    ''' </summary>
+    Private Function homeAddress() As String
+        Dim url As String = ""
+        If myOp IsNot Nothing AndAlso myOp.urlHome IsNot Nothing Then url = myOp.urlHome.Trim
+        If url = "" Then url = "home.html"
+        Dim u As Uri = Nothing
+        If Uri.TryCreate(url, UriKind.Absolute, u) Then Return u.AbsoluteUri
+        Return New Uri(IO.Path.Combine(programFolder(), url)).AbsoluteUri
+    End Function
+
+    ''' <summary>
+    ''' アドレス欄の文字：絶対アドレスはそのまま、本プログラムのフォルダにあるファイルはそのアドレス、ほかは書いたまま。
+    ''' </summary>
+    Private Function toAddress(ByVal url As String) As String
+        Dim u As Uri = Nothing
+        If Uri.TryCreate(url, UriKind.Absolute, u) Then Return u.AbsoluteUri
+        Dim file As String = IO.Path.Combine(programFolder(), url)
+        If IO.File.Exists(file) Then Return New Uri(file).AbsoluteUri
+        Return url
+    End Function
+
+    Private Function programFolder() As String
+        Return IO.Path.GetDirectoryName(GetType(Form1).Assembly.Location)
+    End Function
+#End Region
+
+#Region "右のタブの開閉"
+    ''' <summary>
+    ''' タブページを TabControlRight に加えて（既にあればそのまま）選ぶ。
+    ''' </summary>
+    Private Sub openHelpTab(ByVal page As TabPage, ByRef exist As Boolean)
+        If Not TabControlRight.TabPages.Contains(page) Then TabControlRight.TabPages.Add(page)
+        exist = True
+        TabControlRight.SelectedTab = page
+    End Sub
+
+    Private Sub closeHelpTab(ByVal page As TabPage, ByRef exist As Boolean)
+        If TabControlRight.TabPages.Contains(page) Then TabControlRight.TabPages.Remove(page)
+        exist = False
+    End Sub
+#End Region
+End Class
