@@ -196,20 +196,30 @@ Public Class Hizuke
 
     ''' <summary>
     ''' 日付の目盛の向き（toMemori に渡す時[h]）。その日の日本時 12 時の東経 135°の地方恒星時
-    ''' （平均太陽の赤経）の赤緯 80°の点が、天球の北極の面（ptype -3）でその中心から向く方向。
-    ''' Kadai が日付環の中に描く北極の周りの星（drawAroundPolaris）と同じ向きになる。
+    ''' （平均太陽の赤経）の赤緯 80°の点が、天球の北極の面（ptype -3）でその中心から向く方向を、
+    ''' toMemori の目盛盤の角度に直したもの。Kadai が日付環の中に描く北極の周りの星
+    ''' （drawAroundPolaris）と同じ向きになる。
     ''' </summary>
     Private Function getHizukeJi(ByVal hi As Date) As Double
-        Dim ji As Double
+        Dim ji, a0, a6, muki, th As Double
         Dim zahyo As New stcSekkeiSekiiZahyo
         Dim p As Zahyo.stcTenkyugiZahyo
+        Dim q As PointF
 
         ji = t.chihoKoseJi(New Date(hi.Year, hi.Month, hi.Day, 12, 0, 0), 135)
         zahyo.setValue(ji, 80)
         p = myZahyo.toTenkyugi(zahyo)
         ' 北極の面の中心は、Koses.drawAroundPolaris と同じく (x0 + 2.5·planeL, y0 − 2·planeL)。
-        Return Math.Atan2(p.pY - (myZahyo.y0 - myZahyo.planeL * 2), _
-                          p.pX - (myZahyo.x0 + myZahyo.planeL * 2.5)) * 12 / Math.PI
+        th = Math.Atan2(p.pY - (myZahyo.y0 - myZahyo.planeL * 2), p.pX - (myZahyo.x0 + myZahyo.planeL * 2.5))
+        ' 目盛盤で 0 時の向き a0 と、時の増える回り（6 時が a0 から +90°なら 1、-90°なら -1）。
+        zahyo.setValue(0, 0)
+        q = myZahyo.toMemori(zahyo)
+        a0 = Math.Atan2(q.Y, q.X)
+        zahyo.setValue(6, 0)
+        q = myZahyo.toMemori(zahyo)
+        a6 = Math.Atan2(q.Y, q.X)
+        muki = Math.Sign(Math.Sin(a6 - a0))
+        Return (th - a0) * muki * 12 / Math.PI
     End Function
 
     ''' <summary>
