@@ -72,6 +72,7 @@ Partial Public Class Form1
         ComboBoxLineStyleOnBar.SelectedIndex = 0
         ComboBoxImageSize.SelectedItem = "100%"
         ComboBoxFontNameOnBar.Text = "ＭＳ ゴシック"
+        applyDefaults()
         showFileName()
         F_SetCntrl = False
         drawAll()

@@ -148,15 +148,15 @@ Public Class Hdml
         ' sekii is written with the same color, width and style as sekkei, because the two share
         ' these fields.
         strHdml &= "   <sekii show=" & tg.tenkyu.seiza.SekiiShow.ToString & " color=" & toHtmlColor(tg.tenkyu.seiza.SekkeiSekiiColor) & " width=" & tg.tenkyu.seiza.SekkeiSekiiWidth.ToString & " style=" & toLineStyle(tg.tenkyu.seiza.SekkeiSekiiStyle) & " />" & System.Environment.NewLine
-        strHdml &= "   <sun show=" & tg.tenkyu.sun.show.ToString & " color=" & toHtmlColor(tg.tenkyu.sun.color) & " fill=" & tg.tenkyu.sun.fill.ToString & " width=" & Int(tg.tenkyu.sun.width * pxTomm + 0.1).ToString & " />" & System.Environment.NewLine
+        strHdml &= "   <sun show=" & tg.tenkyu.sun.show.ToString & " color=" & toHtmlColor(tg.tenkyu.sun.color) & " fill=" & tg.tenkyu.sun.fill.ToString & " width=" & Math.Round(tg.tenkyu.sun.width * pxTomm, 1).ToString & " />" & System.Environment.NewLine
         strHdml &= "   <moon show=" & tg.tenkyu.moon.show.ToString & " color=" & toHtmlColor(tg.tenkyu.moon.color)
         strHdml &= " shadowColor=" & toHtmlColor(tg.tenkyu.moon.kageColor) & " borderColor=" & toHtmlColor(tg.tenkyu.moon.borderColor)
         strHdml &= " borderShow=" & tg.tenkyu.moon.borderShow.ToString & " fill=" & tg.tenkyu.moon.fill.ToString
-        strHdml &= " shadowFill=" & tg.tenkyu.moon.fillKage.ToString & " width=" & Int(tg.tenkyu.moon.width * pxTomm + 0.1).ToString & " />" & System.Environment.NewLine
-        strHdml &= "   <messier show=" & tg.tenkyu.messiers.show.ToString & " color=" & toHtmlColor(tg.tenkyu.messiers.color) & " minMagShow=" & tg.tenkyu.messiers.minMagShow.ToString & " width=" & Int(tg.tenkyu.messiers.width * pxTomm + 0.1).ToString & " />" & System.Environment.NewLine
+        strHdml &= " shadowFill=" & tg.tenkyu.moon.fillKage.ToString & " width=" & Math.Round(tg.tenkyu.moon.width * pxTomm, 1).ToString & " />" & System.Environment.NewLine
+        strHdml &= "   <messier show=" & tg.tenkyu.messiers.show.ToString & " color=" & toHtmlColor(tg.tenkyu.messiers.color) & " minMagShow=" & tg.tenkyu.messiers.minMagShow.ToString & " width=" & Math.Round(tg.tenkyu.messiers.width * pxTomm, 1).ToString & " />" & System.Environment.NewLine
         ' The planets tag takes markShow, shineShow, fill and width from venus only. On load,
         ' setParam gives those values to all five planets.
-        strHdml &= "   <planets markShow=" & tg.tenkyu.venus.markShow.ToString & " shineShow=" & tg.tenkyu.venus.shineShow.ToString & " fill=" & tg.tenkyu.venus.fill.ToString & " width=" & Int(tg.tenkyu.venus.width * pxTomm + 0.1).ToString & " />" & System.Environment.NewLine
+        strHdml &= "   <planets markShow=" & tg.tenkyu.venus.markShow.ToString & " shineShow=" & tg.tenkyu.venus.shineShow.ToString & " fill=" & tg.tenkyu.venus.fill.ToString & " width=" & Math.Round(tg.tenkyu.venus.width * pxTomm, 1).ToString & " />" & System.Environment.NewLine
         ' tukiShow is indexed 1 to 13. Index 13 is written as dec31.
         strHdml &= "   <mercury show=" & tg.tenkyu.mercury.show.ToString & " jan=" & tg.tenkyu.mercury.tukiShow(1).ToString & " feb=" & tg.tenkyu.mercury.tukiShow(2).ToString & " mar=" & tg.tenkyu.mercury.tukiShow(3).ToString & " apr=" & tg.tenkyu.mercury.tukiShow(4).ToString & " may=" & tg.tenkyu.mercury.tukiShow(5).ToString & " jun=" & tg.tenkyu.mercury.tukiShow(6).ToString & " jul=" & tg.tenkyu.mercury.tukiShow(7).ToString & " aug=" & tg.tenkyu.mercury.tukiShow(8).ToString & " sep=" & tg.tenkyu.mercury.tukiShow(9).ToString & " oct=" & tg.tenkyu.mercury.tukiShow(10).ToString & " nov=" & tg.tenkyu.mercury.tukiShow(11).ToString & " dec=" & tg.tenkyu.mercury.tukiShow(12).ToString & " dec31=" & tg.tenkyu.mercury.tukiShow(13).ToString & " color=" & toHtmlColor(tg.tenkyu.mercury.Color) & " />" & System.Environment.NewLine
         strHdml &= "   <venus show=" & tg.tenkyu.venus.show.ToString & " jan=" & tg.tenkyu.venus.tukiShow(1).ToString & " feb=" & tg.tenkyu.venus.tukiShow(2).ToString & " mar=" & tg.tenkyu.venus.tukiShow(3).ToString & " apr=" & tg.tenkyu.venus.tukiShow(4).ToString & " may=" & tg.tenkyu.venus.tukiShow(5).ToString & " jun=" & tg.tenkyu.venus.tukiShow(6).ToString & " jul=" & tg.tenkyu.venus.tukiShow(7).ToString & " aug=" & tg.tenkyu.venus.tukiShow(8).ToString & " sep=" & tg.tenkyu.venus.tukiShow(9).ToString & " oct=" & tg.tenkyu.venus.tukiShow(10).ToString & " nov=" & tg.tenkyu.venus.tukiShow(11).ToString & " dec=" & tg.tenkyu.venus.tukiShow(12).ToString & " dec31=" & tg.tenkyu.venus.tukiShow(13).ToString & " color=" & toHtmlColor(tg.tenkyu.venus.Color) & " />" & System.Environment.NewLine
@@ -184,7 +184,7 @@ Public Class Hdml
         strHdml &= "   <latLong show=" & tg.kadai.latLongShow.ToString & " color=" & toHtmlColor(tg.kadai.fontColorLatLong) & " size=" & tg.kadai.fontSizeLatLong.ToString & " font=" & ControlChars.Quote & tg.kadai.fontNameLatLong & ControlChars.Quote & " />" & System.Environment.NewLine
         strHdml &= "   <legend show=" & tg.kadai.legendShow.ToString & " backColorIsBallColor=" & tg.kadai.legendBackColorIsTenkyuColor.ToString & " color=" & toHtmlColor(tg.kadai.fontColorLegend) & " size=" & tg.kadai.fontSizeLegend.ToString & " font=" & ControlChars.Quote & tg.kadai.fontNameLegend & ControlChars.Quote & " />" & System.Environment.NewLine
         strHdml &= "   <maker show=" & tg.kadai.makerShow.ToString & " userShow=" & tg.kadai.userShow.ToString & " user=" & ControlChars.Quote & tg.kadai.userText & ControlChars.Quote & " color=" & toHtmlColor(tg.kadai.fontColorMaker) & " size=" & tg.kadai.fontSizeMaker.ToString & " font=" & ControlChars.Quote & tg.kadai.fontNameMaker & ControlChars.Quote & " />" & System.Environment.NewLine
-        strHdml &= "   <other color=" & toHtmlColor(tg.kadai.fontColorOther) & " size=" & tg.kadai.fontSizeOther.ToString & " font=" & ControlChars.Quote & tg.kadai.fontNameOther & ControlChars.Quote & System.Environment.NewLine
+        strHdml &= "   <other color=" & toHtmlColor(tg.kadai.fontColorOther) & " size=" & tg.kadai.fontSizeOther.ToString & " font=" & ControlChars.Quote & tg.kadai.fontNameOther & ControlChars.Quote & " />" & System.Environment.NewLine
         strHdml &= " </mount>" & System.Environment.NewLine
         strHdml &= " <names>" & System.Environment.NewLine
         strHdml &= "   <stars show=" & tg.tenkyu.names.koseShow.ToString & " color=" & toHtmlColor(tg.tenkyu.names.koseFontColor) & " size=" & tg.tenkyu.names.koseFontSize.ToString & " font=" & ControlChars.Quote & tg.tenkyu.names.koseFontName & ControlChars.Quote & " />" & System.Environment.NewLine
@@ -215,15 +215,17 @@ Public Class Hdml
             Else
                 strTag = " left="
             End If
-            ' Positions are truncated to whole millimetres, so 37.9 mm is saved as 37.
-            strHdml &= " <text page=" & tg.userTexts(i).page.ToString & " rotate90=" & tg.userTexts(i).rotate90.ToString & strTag & Int(tg.userTexts(i).x * pxTomm).ToString & strValue & Int(tg.userTexts(i).y * pxTomm).ToString
+            ' Positions are rounded to whole millimetres, so 37.9 mm is saved as 38. Truncated, a whole
+            ' millimetre read back into pixels (8.9999 mm for 9, or a whole pixel below it) lost a
+            ' millimetre on the next save.
+            strHdml &= " <text page=" & tg.userTexts(i).page.ToString & " rotate90=" & tg.userTexts(i).rotate90.ToString & strTag & Math.Round(tg.userTexts(i).x * pxTomm).ToString & strValue & Math.Round(tg.userTexts(i).y * pxTomm).ToString
             strHdml &= " color=" & toHtmlColor(tg.userTexts(i).color) & " size=" & tg.userTexts(i).fontSize.ToString & " font=" & ControlChars.Quote & tg.userTexts(i).fontName & ControlChars.Quote & " >" & System.Environment.NewLine
             ' The text body goes on its own line, indented, between the open and close tags.
             strHdml &= "   " & tg.userTexts(i).text & System.Environment.NewLine
             strHdml &= " </text>" & System.Environment.NewLine
         Next
         For i = 1 To lineN
-            strHdml &= " <line page=" & tg.userLines(i).page.ToString & " color=" & toHtmlColor(tg.userLines(i).color) & " x1=" & Int(tg.userLines(i).p1.X * pxTomm).ToString & " y1=" & Int(tg.userLines(i).p1.Y * pxTomm).ToString & " x2=" & Int(tg.userLines(i).p2.X * pxTomm).ToString & " y2=" & Int(tg.userLines(i).p2.Y * pxTomm).ToString
+            strHdml &= " <line page=" & tg.userLines(i).page.ToString & " color=" & toHtmlColor(tg.userLines(i).color) & " x1=" & Math.Round(tg.userLines(i).p1.X * pxTomm).ToString & " y1=" & Math.Round(tg.userLines(i).p1.Y * pxTomm).ToString & " x2=" & Math.Round(tg.userLines(i).p2.X * pxTomm).ToString & " y2=" & Math.Round(tg.userLines(i).p2.Y * pxTomm).ToString
             strHdml &= " width=" & tg.userLines(i).width.ToString & " style=" & toLineStyle(tg.userLines(i).style) & " />" & System.Environment.NewLine
         Next
         For i = 1 To imageN
@@ -240,7 +242,7 @@ Public Class Hdml
             ' The vertical edge comes before the horizontal one here, the reverse of texts.
             ' setParam dispatches each attribute by name, so the order does not matter when
             ' reading.
-            strHdml &= " <image num=" & tg.userImages(i).imageNum.ToString & " page=" & tg.userImages(i).page.ToString & strValue & Int(tg.userImages(i).y * pxTomm).ToString & strTag & Int(tg.userImages(i).x * pxTomm).ToString
+            strHdml &= " <image num=" & tg.userImages(i).imageNum.ToString & " page=" & tg.userImages(i).page.ToString & strValue & Math.Round(tg.userImages(i).y * pxTomm).ToString & strTag & Math.Round(tg.userImages(i).x * pxTomm).ToString
             strHdml &= " zoom=" & tg.userImages(i).zoom.ToString & " />" & System.Environment.NewLine
         Next
         strHdml &= "</hdml>" & System.Environment.NewLine
@@ -411,6 +413,8 @@ Public Class Hdml
                                 Case "widthasmag" : tg.koses.widthAsMagShow = getBoolean(hdmlTagAttributeTarget)
                                 Case "linestyle", "linewidth" : tg.koses.lineWidth = Val(hdmlTagAttributeTarget)
                                 Case "spectrum" : tg.koses.spectrumShow = getBoolean(hdmlTagAttributeTarget)
+                                Case "realcolorshow" : tg.koses.realColorShow = getBoolean(hdmlTagAttributeTarget)
+                                Case "shineshow" : tg.koses.shineShow = getBoolean(hdmlTagAttributeTarget)
                                 Case "o" : tg.koses("O") = getColor(hdmlTagAttributeTarget)
                                 Case "b" : tg.koses("B") = getColor(hdmlTagAttributeTarget)
                                 Case "a" : tg.koses("A") = getColor(hdmlTagAttributeTarget)
@@ -447,24 +451,28 @@ Public Class Hdml
                                 ' Whichever of the two tags comes later sets both lines.
                                 Case "color" : tg.tenkyu.seiza.SekkeiSekiiColor = getColor(hdmlTagAttributeTarget)
                                 Case "style" : tg.tenkyu.seiza.SekkeiSekiiStyle = getStyle(hdmlTagAttributeTarget)
+                                Case "width" : tg.tenkyu.seiza.SekkeiSekiiWidth = Val(hdmlTagAttributeTarget)
                             End Select
                         Case "sekii"
                             Select Case hdmlTagAttributeValue.ToLower
                                 Case "show" : tg.tenkyu.seiza.SekiiShow = getBoolean(hdmlTagAttributeTarget)
                                 Case "color" : tg.tenkyu.seiza.SekkeiSekiiColor = getColor(hdmlTagAttributeTarget)
                                 Case "style" : tg.tenkyu.seiza.SekkeiSekiiStyle = getStyle(hdmlTagAttributeTarget)
+                                Case "width" : tg.tenkyu.seiza.SekkeiSekiiWidth = Val(hdmlTagAttributeTarget)
                             End Select
                         Case "sekido"
                             Select Case hdmlTagAttributeValue.ToLower
                                 Case "show" : tg.tenkyu.sekidou.show = getBoolean(hdmlTagAttributeTarget)
                                 Case "color" : tg.tenkyu.sekidou.color = getColor(hdmlTagAttributeTarget)
                                 Case "style" : tg.tenkyu.sekidou.style = getStyle(hdmlTagAttributeTarget)
+                                Case "width" : tg.tenkyu.sekidou.width = Val(hdmlTagAttributeTarget)
                             End Select
                         Case "kodo"
                             Select Case hdmlTagAttributeValue.ToLower
                                 Case "show" : tg.tenkyu.koudou.show = getBoolean(hdmlTagAttributeTarget)
                                 Case "color" : tg.tenkyu.koudou.color = getColor(hdmlTagAttributeTarget)
                                 Case "style" : tg.tenkyu.koudou.style = getStyle(hdmlTagAttributeTarget)
+                                Case "width" : tg.tenkyu.koudou.width = Val(hdmlTagAttributeTarget)
                             End Select
                         Case "mercury"
                             Select Case hdmlTagAttributeValue.ToLower
@@ -825,14 +833,14 @@ Public Class Hdml
                         Case "constellations"
                             Select Case hdmlTagAttributeValue.ToLower
                                 Case "show" : tg.tenkyu.names.seizaShow = getBoolean(hdmlTagAttributeTarget)
-                                Case "size" : tg.tenkyu.names.seizaFontSize = Val(hdmlTagAttributeTarget) * ptToPx
+                                Case "size" : tg.tenkyu.names.seizaFontSize = Val(hdmlTagAttributeTarget)
                                 Case "color" : tg.tenkyu.names.seizaFontColor = getColor(hdmlTagAttributeTarget)
                                 Case "font" : tg.tenkyu.names.seizaFontName = hdmlTagAttributeTarget
                             End Select
                         Case "triangles"
                             Select Case hdmlTagAttributeValue.ToLower
                                 Case "show" : tg.tenkyu.names.kisetsuShow = getBoolean(hdmlTagAttributeTarget)
-                                Case "size" : tg.tenkyu.names.kisetsuFontSize = Val(hdmlTagAttributeTarget) * ptToPx
+                                Case "size" : tg.tenkyu.names.kisetsuFontSize = Val(hdmlTagAttributeTarget)
                                 Case "color" : tg.tenkyu.names.kisetsuFontColor = getColor(hdmlTagAttributeTarget)
                                 Case "font" : tg.tenkyu.names.kisetsuFontName = hdmlTagAttributeTarget
                             End Select

@@ -229,9 +229,9 @@ Public Class UserItemsTests
             Assert.Equal(Color.Red.ToArgb, .color.ToArgb)
             Assert.Equal(2, .width)
             Assert.Equal(CInt(tenshogi.LineStyle.dashArrow), .style)
-            Assert.InRange(.p1.X, 50 - mm, 50.0F)
-            Assert.InRange(.p2.X, 400 - mm, 400.0F)
-            Assert.InRange(.p1.Y, 123 - mm, 123.0F)
+            Assert.InRange(.p1.X, 50 - mm / 2, 50 + mm / 2)
+            Assert.InRange(.p2.X, 400 - mm / 2, 400 + mm / 2)
+            Assert.InRange(.p1.Y, 123 - mm / 2, 123 + mm / 2)
             '横に引いた線は横のまま
             Assert.Equal(.p1.Y, .p2.Y)
         End With
@@ -243,15 +243,15 @@ Public Class UserItemsTests
             Assert.Equal(Color.Green.ToArgb, .color.ToArgb)
             Assert.Equal(tg.userTexts(1).fontName, .fontName)
             Assert.Equal(tg.userTexts(1).fontSize, .fontSize)
-            Assert.InRange(.x, 70 - mm, 70.0F)
-            Assert.InRange(.y, 90 - mm, 90.0F)
+            Assert.InRange(.x, 70 - mm / 2, 70 + mm / 2)
+            Assert.InRange(.y, 90 - mm / 2, 90 + mm / 2)
         End With
         With tg2.userTexts(2)
             Assert.Equal("回転", .text)
             Assert.Equal(2, .page)
             Assert.True(.rotate90)
-            Assert.InRange(.x, 300 - mm, 300.0F)
-            Assert.InRange(.y, 200 - mm, 200.0F)
+            Assert.InRange(.x, 300 - mm / 2, 300 + mm / 2)
+            Assert.InRange(.y, 200 - mm / 2, 200 + mm / 2)
         End With
         Assert.Equal(1, tg2.userImages.imageNum)
         With tg2.userImages(1)
@@ -259,8 +259,8 @@ Public Class UserItemsTests
             Assert.Equal(2, .page)
             Assert.Equal(0.25, .zoom)
             Assert.Equal(tg.userImages(1).width, .width)
-            Assert.InRange(.x, 150 - mm, 150.0F)
-            Assert.InRange(.y, 160 - mm, 160.0F)
+            Assert.InRange(.x, 150 - mm / 2, 150 + mm / 2)
+            Assert.InRange(.y, 160 - mm / 2, 160 + mm / 2)
         End With
         f.Close()
     End Sub
