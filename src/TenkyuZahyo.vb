@@ -121,10 +121,10 @@ Public Class TenkyuZahyo
         End Set
     End Property
 
-    '架台の目盛の内円の半径[pixel]：天球が回るとき赤道帯の正方形の角が描く円の半径
+    '目盛の内円の半径[pixel]：北極の正方形の面に外接する円の半径で、天球の大きさに従う
     Public ReadOnly Property memoriR() As Single
         Get
-            Return CSng(planeL / 2 * Math.Sqrt(1 + (1 + Math.Sqrt(2)) ^ 2))
+            Return CSng(planeL * Math.Sqrt(2) / 2)
         End Get
     End Property
 
