@@ -130,6 +130,11 @@ Partial Public Class Form1
             g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
             drawPage(g, page)
         End Using
+        showSheetImage(pb, kage, bmp)
+    End Sub
+
+    '画像を picture box に入れ、影のパネルを右下にずらして置く。
+    Private Sub showSheetImage(ByVal pb As PictureBox, ByVal kage As Panel, ByVal bmp As Bitmap)
         If pb.Image IsNot Nothing Then pb.Image.Dispose()
         pb.Image = bmp
         pb.Size = bmp.Size

@@ -278,11 +278,7 @@ Partial Public Class Form1
                 myHowtoMake.draw(g, 1.0, page)
             Next
         End Using
-        If PictureBoxHowtoMake.Image IsNot Nothing Then PictureBoxHowtoMake.Image.Dispose()
-        PictureBoxHowtoMake.Image = bmp
-        PictureBoxHowtoMake.Size = bmp.Size
-        PanelHowtoMakeKage.Size = bmp.Size
-        PanelHowtoMakeKage.Location = New Point(PictureBoxHowtoMake.Left + 5, PictureBoxHowtoMake.Top + 5)
+        showSheetImage(PictureBoxHowtoMake, PanelHowtoMakeKage, bmp)
     End Sub
 
     Private Sub ToolStripButtonHowtoPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonHowtoPrint.Click, ToolStripMenuPrintHowto.Click
@@ -342,7 +338,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "ドキュメント"
-    Private Sub ToolStripMenuDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuDoc.Click
+    Private Sub ToolStripMenuDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuDoc.Click, ToolStripButtonHelp.Click
         TextBoxDoc.Text = My.Resources.Readme.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
         TextBoxDoc.SelectionStart = 0
         TextBoxDoc.SelectionLength = 0

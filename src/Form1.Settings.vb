@@ -131,6 +131,7 @@ Partial Public Class Form1
             xChk(CheckBoxWakuseMarkShow, w.markShow)
             xChk(CheckBoxWakuseFill, w.fill)
             xChk(CheckBoxWakuseShineShow, w.shineShow)
+            xChk(CheckBoxWakuseName, w.nameShow)
             xChk(CheckBoxWakuseNameColorAsWakuseColor, w.nameWakuseColorShow)
             xNum(NumericUpDownWidthWakuse, w.width, mmToPx)
             xNum(NumericUpDownSizeWakuse, w.nameFontSize)
