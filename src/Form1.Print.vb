@@ -482,5 +482,14 @@ Partial Public Class Form1
         If TabControlRight.TabPages.Contains(page) Then TabControlRight.TabPages.Remove(page)
         exist = False
     End Sub
+
+    ''' <summary>
+    ''' 閉じてあるタブページはフォームの子でないので、フォームといっしょに破棄する。
+    ''' </summary>
+    Private Sub Form1_Disposed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        For Each page As TabPage In New TabPage() {TabPageMake, TabPageDoc, TabPageHome, TabPageHdml, TabPageYobi2}
+            If page IsNot Nothing AndAlso page.Parent Is Nothing Then page.Dispose()
+        Next
+    End Sub
 #End Region
 End Class
