@@ -57,6 +57,12 @@ Partial Public Class Form1
         ComboBoxStyleChihei.Items.Add("波線")
         ComboBoxLineStyleOnBar.Items.AddRange(New String() {"実線", "点線", "破線", "実線矢印", "点線矢印", "破線矢印"})
         ComboBoxImageSize.Items.AddRange(New String() {"25%", "50%", "100%", "200%"})
+        'Mono は右寄せの NumericUpDown の数字を描かないので、Mono では左寄せにする。
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            For Each nud As NumericUpDown In allControls(Of NumericUpDown)(Me)
+                nud.TextAlign = HorizontalAlignment.Left
+            Next
+        End If
         ComboBoxName.Items.AddRange(New String() {"小菱形立方八面体", "Rhombicuboctahedron"})
         myTenshogi.kadai.solidName = "小菱形立方八面体"
 
