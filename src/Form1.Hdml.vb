@@ -179,8 +179,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripHdmlButtonClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripHdmlButtonClose.Click
-        TabControlRight.TabPages.Remove(TabPageHdml)
-        F_tabPageHtdml_exist = False
+        closeHelpTab(TabPageHdml, F_tabPageHtdml_exist)
         F_HdmlTextEdited = False
     End Sub
 

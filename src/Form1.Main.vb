@@ -187,14 +187,6 @@ Partial Public Class Form1
         If ComboBoxShi.Items.Count > 0 Then ComboBoxShi.SelectedIndex = 0
     End Sub
 
-    Private Sub ComboBoxShi_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxShi.SelectedIndexChanged, ComboBoxYear.SelectedIndexChanged, ComboBoxMonth.SelectedIndexChanged
-        drawAll()
-    End Sub
-
-    Private Sub ComboBoxZoom_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxZoom.SelectedIndexChanged
-        drawAll()
-    End Sub
-
     ''' <summary>
     ''' 用紙を選ぶと、展開図がその用紙（横）の幅に収まる天球の半径[mm]になる。"*2"は２枚に分ける。
     ''' </summary>
@@ -216,7 +208,8 @@ Partial Public Class Form1
         drawAll()
     End Sub
 
-    Private Sub NumericUpDownTenkyuR_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownTenkyuR.ValueChanged, NumericUpDownOffset.ValueChanged, RadioButtonModeHayami.CheckedChanged
+    Private Sub NumericUpDownTenkyuR_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownTenkyuR.ValueChanged, NumericUpDownOffset.ValueChanged, RadioButtonModeHayami.CheckedChanged, _
+        ComboBoxZoom.SelectedIndexChanged, CheckBoxWidthAsMag.CheckedChanged, ComboBoxShi.SelectedIndexChanged, ComboBoxYear.SelectedIndexChanged, ComboBoxMonth.SelectedIndexChanged
         drawAll()
     End Sub
 
@@ -271,10 +264,6 @@ Partial Public Class Form1
 
     Private Sub CheckBoxKoseRealColorShow_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxKoseRealColorShow.CheckedChanged
         CheckBoxKoseSpectrumShow.Enabled = Not CheckBoxKoseRealColorShow.Checked
-        drawAll()
-    End Sub
-
-    Private Sub CheckBoxWidthAsMag_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxWidthAsMag.CheckedChanged
         drawAll()
     End Sub
 
