@@ -208,7 +208,8 @@ Partial Public Class Form1
         drawAll()
     End Sub
 
-    Private Sub NumericUpDownTenkyuR_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownTenkyuR.ValueChanged, NumericUpDownOffset.ValueChanged, RadioButtonModeHayami.CheckedChanged, _
+    '設定が変わったら作図し直す。
+    Private Sub Setting_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownTenkyuR.ValueChanged, NumericUpDownOffset.ValueChanged, RadioButtonModeHayami.CheckedChanged, _
         ComboBoxZoom.SelectedIndexChanged, CheckBoxWidthAsMag.CheckedChanged, ComboBoxShi.SelectedIndexChanged, ComboBoxYear.SelectedIndexChanged, ComboBoxMonth.SelectedIndexChanged
         drawAll()
     End Sub
