@@ -341,7 +341,7 @@ Partial Public Class Form1
             ColorDialog1.Color = c.color2
             If ColorDialog1.ShowDialog() = DialogResult.OK Then
                 F_SetCntrl = True
-                c.color2 = ColorDialog1.Color
+                c.selectedColor = ColorDialog1.Color
                 F_SetCntrl = False
             End If
         End If

@@ -15,6 +15,21 @@ Public Class MainWindowTests
         End Using
     End Function
 
+    '画像の中で、色が test に合う画素のある行
+    Friend Shared Function rowsWith(ByVal pb As PictureBox, ByVal test As Func(Of Color, Boolean)) As List(Of Integer)
+        Dim bmp As Bitmap = CType(pb.Image, Bitmap)
+        Dim rows As New List(Of Integer)
+        For y As Integer = 0 To bmp.Height - 1
+            For x As Integer = 0 To bmp.Width - 1
+                If test(bmp.GetPixel(x, y)) Then
+                    rows.Add(y)
+                    Exit For
+                End If
+            Next
+        Next
+        Return rows
+    End Function
+
     Friend Shared Function openForm() As tenshogi.Form1
         Dim f As New tenshogi.Form1
         f.Show()
@@ -79,6 +94,53 @@ Public Class MainWindowTests
         Assert.Equal(Color.White.ToArgb, model(f).tenkyu.Color.ToArgb)
         Assert.Equal(Color.Black.ToArgb, model(f).koses.color.ToArgb)
         Assert.Equal(Color.Black.ToArgb, model(f).tenkyu.seiza.color.ToArgb)
+        f.Close()
+    End Sub
+
+    ''' <summary>
+    ''' 架台：天球立体の名称と観測地を描く。全角の字は一字が文字の大きさの幅を取る
+    ''' （Asc が二バイトの値を返す日本語のコード ページでだけ成り立つ）。
+    ''' </summary>
+    <Fact>
+    Public Sub TheStandDrawsItsTextsWithFullWidthCharactersSpacedWhole()
+        Dim f = openForm()
+        f.ComboBoxZoom.SelectedItem = "100%"
+        f.CheckBoxName.Checked = True
+        f.CheckBoxLocation.Checked = True
+        f.UsrConColorL.selectedIndex = 2
+        f.ToolStripButtonDraw.PerformClick()
+        Assert.Equal("小菱形立方八面体", model(f).kadai.solidName)
+        Dim rows = rowsWith(f.PictureBoxKadai, Function(p) p.R > 200 And p.B > 200 And p.G < 80)
+        '東京都新宿区用：七字、20 pt は 96 dpi で一字約 26.7 px
+        Dim need As Single = 7 * model(f).kadai.fontSizeLocation * 96.0F / 72.0F
+        Assert.InRange(rows.Max - rows.Min, need * 0.85F, need * 1.05F)
+        f.Close()
+    End Sub
+
+    ''' <summary>
+    ''' スペクトル型の二色目「色の作成」：ダイアログで作った色で、その型の恒星がすぐ描かれる。
+    ''' </summary>
+    <Fact>
+    Public Sub AColourMadeForASpectralTypeIsDrawnAtOnce()
+        Dim f = openForm()
+        f.CheckBoxKoseSpectrumShow.Checked = True
+        f.CheckBoxKoseShineShow.Checked = False
+        Dim made As Color = Color.FromArgb(250, 5, 250)
+        '色のダイアログが開いたら、色を作って OK で閉じる。
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each fm As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If fm.Modal Then
+                                       f.ColorDialog1.Color = made
+                                       fm.DialogResult = DialogResult.OK
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        f.UserConColor2SpectrumG.RadioButton2.PerformClick()
+        t.Stop()
+        Assert.Equal(made.ToArgb, model(f).koses("G").ToArgb)
+        Assert.NotEmpty(rowsWith(f.PictureBoxTenkyu, Function(p) p.ToArgb = made.ToArgb))
         f.Close()
     End Sub
 End Class
