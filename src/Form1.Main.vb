@@ -128,6 +128,13 @@ Partial Public Class Form1
     ''' 影のパネルは画像の右下にずらして置く。
     ''' </summary>
     Private Sub drawSheet(ByVal pb As PictureBox, ByVal kage As Panel, ByVal page As Integer)
+        showSheetImage(pb, kage, sheetImage(page))
+    End Sub
+
+    ''' <summary>
+    ''' page の図を、図の大きさ×倍率の画像に描く（画面にも印刷にも使う）。
+    ''' </summary>
+    Private Function sheetImage(ByVal page As Integer) As Bitmap
         Dim w As Integer = CInt(myTenshogi.zahyo.width * myTenshogi.zoom)
         Dim h As Integer = CInt(myTenshogi.zahyo.height * myTenshogi.zoom)
         Dim bmp As New Bitmap(Math.Max(w, 1), Math.Max(h, 1))
@@ -136,8 +143,8 @@ Partial Public Class Form1
             g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
             drawPage(g, page)
         End Using
-        showSheetImage(pb, kage, bmp)
-    End Sub
+        Return bmp
+    End Function
 
     '画像を picture box に入れ、影のパネルを右下にずらして置く。
     Private Sub showSheetImage(ByVal pb As PictureBox, ByVal kage As Panel, ByVal bmp As Bitmap)

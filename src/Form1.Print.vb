@@ -10,8 +10,8 @@ Partial Public Class Form1
     ''' <summary>サポートページの履歴（表示エンジンのないとき、Mono など）</summary>
     Dim listHomeHistory As New List(Of String)
     Dim intHomeHistory As Integer = -1
-    ''' <summary>プリンタなしでプレビューの画像を描いている（用紙の余白の補正をしない）</summary>
-    Dim F_PreviewImages As Boolean
+    ''' <summary>印刷の解像度[dpi]。図はこの解像度の画像に描いてから用紙に置く。</summary>
+    Const printDpi As Integer = 200
 
 #Region "印刷"
     ''' <summary>
@@ -19,11 +19,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ToolStripButtonPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonPrint.Click, ToolStripMenuPrint.Click
         preparePageSetting1()
-        Try
-            If PrintDialog1.ShowDialog() = DialogResult.OK Then PrintDocument1.Print()
-        Catch ex As Exception
-            MsgBox("印刷できません。" & ex.Message, MsgBoxStyle.Exclamation, "印刷")
-        End Try
+        printWithDialog(PrintDialog1, "印刷")
     End Sub
 
     ''' <summary>
@@ -31,7 +27,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ToolStripButtonView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonView.Click, ToolStripMenuView.Click
         preparePageSetting1()
-        showPreview(PrintPreviewDialog1)
+        showPreview(PrintPreviewDialog1, PrintDocument1)
     End Sub
 
     ''' <summary>
@@ -58,39 +54,43 @@ Partial Public Class Form1
             choosePaper(PageSetting1, kind, Not myTenshogi.zahyo.twoPages)
             strPaperOfPageSetting1 = myTenshogi.paper
         End If
-        PrintDocument1.DefaultPageSettings = PageSetting1
+        PrintDocument1.DefaultPageSettings = printPageSettings(PageSetting1)
     End Sub
 
     ''' <summary>
-    ''' プリンタにその用紙があれば ps をその用紙と向きにする。
+    ''' 印刷に使うページ設定。Mono の CUPS（用紙の種類が Custom）では、横向きを横長の用紙の縦向きにする：
+    ''' Mono は横向きの PostScript にさらに landscape を付けて送るので、CUPS で２ページ目から図が回る。
+    ''' </summary>
+    Private Function printPageSettings(ByVal ps As PageSettings) As PageSettings
+        If Not ps.PrinterSettings.IsValid OrElse Not ps.Landscape OrElse ps.PaperSize.Kind <> PaperKind.Custom Then Return ps
+        Dim turned As PageSettings = CType(ps.Clone(), PageSettings)
+        turned.PaperSize = New PaperSize(ps.PaperSize.PaperName, ps.PaperSize.Height, ps.PaperSize.Width)
+        turned.Landscape = False
+        Return turned
+    End Function
+
+    ''' <summary>
+    ''' プリンタにその用紙があれば ps をその用紙と向きにする。用紙は種類か、大きさ（B4・B5 は JIS）で探す：
+    ''' Mono の CUPS では用紙の種類がみな Custom になる。
     ''' </summary>
     Private Sub choosePaper(ByVal ps As PageSettings, ByVal kind As PaperKind, ByVal landscape As Boolean)
         If Not ps.PrinterSettings.IsValid Then Exit Sub
+        Dim w, h As Double
+        Select Case kind
+            Case PaperKind.A3 : w = 297 : h = 420
+            Case PaperKind.B4 : w = 257 : h = 364
+            Case PaperKind.B5 : w = 182 : h = 257
+            Case Else : w = 210 : h = 297
+        End Select
         For Each size As PaperSize In ps.PrinterSettings.PaperSizes
-            If size.Kind = kind Then
+            '大きさは 1/100インチ、2 mm まで違ってよい
+            If size.Kind = kind Or (Math.Abs(size.Width - w / 0.254) < 8 And Math.Abs(size.Height - h / 0.254) < 8) Then
                 ps.PaperSize = size
                 ps.Landscape = landscape
                 Exit For
             End If
         Next
     End Sub
-
-    ''' <summary>
-    ''' プリンタがないとき（Mono では PrintDocument が動かない）の用紙の大きさ[1/100インチ]。
-    ''' </summary>
-    Private Function paperBounds(ByVal doc As PrintDocument) As Rectangle
-        Dim w, h As Double
-        Select Case If(doc Is PrintDocument1, myTenshogi.paper.Replace("*2", ""), "A4")
-            Case "A3" : w = 297 : h = 420
-            Case "B4" : w = 257 : h = 364
-            Case "B5" : w = 182 : h = 257
-            Case Else : w = 210 : h = 297
-        End Select
-        If doc Is PrintDocument1 And Not myTenshogi.zahyo.twoPages Then
-            Dim t As Double = w : w = h : h = t
-        End If
-        Return New Rectangle(0, 0, CInt(w / 25.4 * 100), CInt(h / 25.4 * 100))
-    End Function
 
     Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         Next_Page = 0
@@ -99,30 +99,25 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' 一ページ印刷する。天球、架台、（差分）の順。２ページに分ける用紙（"*2"）では、それぞれ左半分、右半分の順。
-    ''' 図は実寸（図の1ピクセル＝1/96インチ）で用紙の中央に置く。
+    ''' 図は画面と同じように printDpi の画像に描き、実寸（図の1ピクセル＝1/96インチ）で用紙の中央に置く。
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim parts As Integer = If(myTenshogi.zahyo.twoPages, 2, 1)
+        Dim parts As Integer = 1
+        If myTenshogi.zahyo.twoPages Then parts = 2
         Dim sheets As New List(Of Integer)(New Integer() {1, 2})
         If CheckBoxSabun.Checked Then sheets.Add(3)
         Dim sheet As Integer = sheets(Math.Min(Next_Page \ parts, sheets.Count - 1))
         Dim half As Integer = Next_Page Mod parts
-        zoomForPrint = pxTomm * 100.0F / 25.4F   '図のピクセル → mm → 1/100インチ
-        Dim w As Single = myTenshogi.zahyo.width * zoomForPrint / parts
-        Dim h As Single = myTenshogi.zahyo.height * zoomForPrint
-        Dim g As Graphics = e.Graphics
-        Dim state As Drawing2D.GraphicsState = g.Save()
         Dim keep As Single = myTenshogi.zoom
+        zoomForPrint = pxTomm * printDpi / 25.4F   '図のピクセル → mm → 印刷の画像のピクセル
+        myTenshogi.zoom = zoomForPrint
         Try
-            g.PageUnit = GraphicsUnit.Display
-            toPaperCorner(sender, e)
-            g.TranslateTransform((e.PageBounds.Width - w) / 2 - w * half, (e.PageBounds.Height - h) / 2)
-            g.SetClip(New RectangleF(w * half, 0, w, h))
-            myTenshogi.zoom = zoomForPrint
-            drawPage(g, sheet)
+            Using bmp As Bitmap = sheetImage(sheet)
+                Dim w As Single = CSng(bmp.Width / parts)
+                putOnPage(sender, e, bmp, New RectangleF(w * half, 0, w, bmp.Height))
+            End Using
         Finally
             myTenshogi.zoom = keep
-            g.Restore(state)
         End Try
         Next_Page += 1
         F_MorePage = Next_Page < sheets.Count * parts
@@ -130,107 +125,69 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' プリンタへの印刷では原点が印刷できる範囲の左上なので、用紙の左上に戻す（プレビューは用紙の左上）。
+    ''' 画像の part を実寸（printDpi）で用紙の中央に置く。プリンタへの印刷では原点が印刷できる範囲の左上なので、
+    ''' 用紙の左上に戻す（プレビューは用紙の左上）。
     ''' </summary>
-    Private Sub toPaperCorner(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        If F_PreviewImages OrElse CType(sender, PrintDocument).PrintController.IsPreview Then Exit Sub
-        e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY)
+    Private Sub putOnPage(ByVal sender As System.Object, ByVal e As PrintPageEventArgs, ByVal img As Image, ByVal part As RectangleF)
+        Dim w As Single = part.Width * 100.0F / printDpi   '1/100インチ
+        Dim h As Single = part.Height * 100.0F / printDpi
+        Dim x As Single = (e.PageBounds.Width - w) / 2
+        Dim y As Single = (e.PageBounds.Height - h) / 2
+        Dim k As Single = 1.0F   '1/100インチ → 置く単位
+        If Not CType(sender, PrintDocument).PrintController.IsPreview Then
+            x -= e.PageSettings.HardMarginX
+            y -= e.PageSettings.HardMarginY
+            'Mono の印刷では DrawImage が PageUnit によらず、ポイント（1/72インチ）で置く。
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then k = 0.72F
+        End If
+        Dim state As Drawing2D.GraphicsState = e.Graphics.Save()
+        e.Graphics.PageUnit = GraphicsUnit.Display
+        e.Graphics.DrawImage(img, New RectangleF(x * k, y * k, w * k, h * k), part, GraphicsUnit.Pixel)
+        e.Graphics.Restore(state)
     End Sub
+
+    ''' <summary>
+    ''' 印刷のダイアログでプリンタを選んで、その文書を印刷する。
+    ''' </summary>
+    Private Sub printWithDialog(ByVal dialog As PrintDialog, ByVal title As String)
+        If noPrinter(dialog.Document.PrinterSettings, title) Then Exit Sub
+        Try
+            If dialog.ShowDialog() = DialogResult.OK Then
+                'Mono のプレビューは文書の PrintController をプレビューのものにしたままにする。
+                dialog.Document.PrintController = New StandardPrintController
+                dialog.Document.Print()
+            End If
+        Catch ex As Exception
+            MsgBox("印刷できません。" & ex.Message, MsgBoxStyle.Exclamation, title)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' プリンタがなければ知らせて True を返す。
+    ''' </summary>
+    Private Function noPrinter(ByVal ps As PrinterSettings, ByVal title As String) As Boolean
+        If ps.IsValid Then Return False
+        MsgBox("プリンタがインストールされていないため、" & title & "はできません。", MsgBoxStyle.Exclamation, title)
+        Return True
+    End Function
 #End Region
 
-#Region "印刷プレビュー（共通）"
+#Region "印刷プレビュー・ページ設定（共通）"
     ''' <summary>
-    ''' プレビューを出す。プリンタがないとき（Mono の PrintDocument はプリンタがないと動かない）は、
-    ''' ページを画像に描いて並べたウィンドウを出す。
+    ''' doc のプレビューを出す。Document を渡し直すと、前のページを捨て、doc の PrintController を
+    ''' プレビューのものにする（Mono）。
     ''' </summary>
-    Private Sub showPreview(ByVal dialog As PrintPreviewDialog)
-        If dialog.Document.PrinterSettings.IsValid Then
-            dialog.ShowDialog()
-            Exit Sub
-        End If
-        Dim pages() As Image = previewPages(dialog.Document)
-        Using frm As New Form
-            frm.Text = dialog.Text & " - " & dialog.Document.DocumentName
-            frm.Icon = Me.Icon
-            frm.Size = New Size(900, 700)
-            frm.StartPosition = FormStartPosition.CenterParent
-            Dim flow As New FlowLayoutPanel
-            flow.Dock = DockStyle.Fill
-            flow.AutoScroll = True
-            flow.BackColor = Color.DarkGray
-            For Each img As Image In pages
-                Dim pb As New PictureBox
-                pb.SizeMode = PictureBoxSizeMode.Zoom
-                pb.Size = New Size(img.Width * 2 \ 5, img.Height * 2 \ 5)
-                pb.Margin = New Padding(8)
-                pb.Image = img
-                flow.Controls.Add(pb)
-            Next
-            Dim bar As New ToolStrip
-            Dim btnClose As New ToolStripButton("閉じる")
-            AddHandler btnClose.Click, Sub() frm.Close()
-            bar.Items.Add(btnClose)
-            frm.Controls.Add(flow)
-            frm.Controls.Add(bar)
-            frm.ShowDialog(Me)
-        End Using
-        For Each img As Image In pages
-            img.Dispose()
-        Next
+    Private Sub showPreview(ByVal dialog As PrintPreviewDialog, ByVal doc As PrintDocument)
+        If noPrinter(doc.PrinterSettings, "印刷プレビュー") Then Exit Sub
+        dialog.Document = doc
+        dialog.ShowDialog()
     End Sub
-
-    ''' <summary>
-    ''' doc の全ページの画像。プリンタがあれば PreviewPrintController で、なければ同じ
-    ''' BeginPrint・PrintPage の処理で 1/100インチ＝1ピクセルの画像に描く。
-    ''' </summary>
-    Friend Function previewPages(ByVal doc As PrintDocument) As Image()
-        Dim list As New List(Of Image)
-        If doc.PrinterSettings.IsValid Then
-            Dim pc As New PreviewPrintController
-            Dim keep As PrintController = doc.PrintController
-            doc.PrintController = pc
-            Try
-                doc.Print()
-            Finally
-                doc.PrintController = keep
-            End Try
-            For Each info As PreviewPageInfo In pc.GetPreviewPageInfo()
-                list.Add(info.Image)
-            Next
-            Return list.ToArray()
-        End If
-        Dim bounds As Rectangle = paperBounds(doc)
-        If doc Is PrintDocument1 Then PrintDocument1_BeginPrint(doc, New PrintEventArgs) Else PrintDocument2_BeginPrint(doc, New PrintEventArgs)
-        Dim more As Boolean = True
-        F_PreviewImages = True
-        Try
-            While more And list.Count < 100
-                Dim bmp As New Bitmap(bounds.Width, bounds.Height)
-                bmp.SetResolution(100, 100)
-                Using g As Graphics = Graphics.FromImage(bmp)
-                    g.Clear(Color.White)
-                    g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
-                    Dim margin As Rectangle = Rectangle.Inflate(bounds, -100, -100)
-                    Dim e As New PrintPageEventArgs(g, margin, bounds, doc.DefaultPageSettings)
-                    If doc Is PrintDocument1 Then PrintDocument1_PrintPage(doc, e) Else PrintDocument2_PrintPage(doc, e)
-                    more = e.HasMorePages
-                End Using
-                list.Add(bmp)
-            End While
-        Finally
-            F_PreviewImages = False
-        End Try
-        Return list.ToArray()
-    End Function
 
     ''' <summary>
     ''' ページ設定のダイアログ。プリンタがないときは知らせる。
     ''' </summary>
     Private Sub showPageSetup(ByVal dialog As PageSetupDialog, ByVal ps As PageSettings)
-        If Not ps.PrinterSettings.IsValid Then
-            MsgBox("プリンタがないため、ページ設定はできません。", MsgBoxStyle.Exclamation, "ページ設定")
-            Exit Sub
-        End If
+        If noPrinter(ps.PrinterSettings, "ページ設定") Then Exit Sub
         Try
             dialog.PageSettings = ps
             dialog.ShowDialog()
@@ -283,17 +240,12 @@ Partial Public Class Form1
 
     Private Sub ToolStripButtonHowtoPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonHowtoPrint.Click, ToolStripMenuPrintHowto.Click
         preparePageSetting2()
-        Try
-            If PrintDialog2.ShowDialog() = DialogResult.OK Then PrintDocument2.Print()
-        Catch ex As Exception
-            MsgBox("印刷できません。" & ex.Message, MsgBoxStyle.Exclamation, "組み立て方の印刷")
-        End Try
+        printWithDialog(PrintDialog2, "組み立て方の印刷")
     End Sub
 
     Private Sub ToolStripButtonHowtoPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonHowtoPreview.Click, ToolStripMenuViewHowto.Click
         preparePageSetting2()
-        PrintPreviewDialog2.Document = PrintDocument2
-        showPreview(PrintPreviewDialog2)
+        showPreview(PrintPreviewDialog2, PrintDocument2)
     End Sub
 
     Private Sub ToolStripButtonHowtoSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonHowtoSetting.Click, ToolStripMenuPageSetHowto.Click
@@ -309,7 +261,7 @@ Partial Public Class Form1
             choosePaper(PageSetting2, PaperKind.A4, False)
             F_PageSetting2Set = True
         End If
-        PrintDocument2.DefaultPageSettings = PageSetting2
+        PrintDocument2.DefaultPageSettings = printPageSettings(PageSetting2)
     End Sub
 
     Private Sub PrintDocument2_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument2.BeginPrint
@@ -317,21 +269,18 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' 組み立て方を一ページずつ、実寸で用紙の中央に印刷する。
+    ''' 組み立て方を一ページずつ、printDpi の画像に描き、実寸で用紙の中央に印刷する。
     ''' </summary>
     Private Sub PrintDocument2_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument2.PrintPage
-        zoomForPrint = pxTomm * 100.0F / 25.4F   '図のピクセル → mm → 1/100インチ
-        Dim z As Single = zoomForPrint
-        Dim g As Graphics = e.Graphics
-        Dim state As Drawing2D.GraphicsState = g.Save()
-        Try
-            g.PageUnit = GraphicsUnit.Display
-            toPaperCorner(sender, e)
-            g.TranslateTransform((e.PageBounds.Width - myHowtoMake.width * z) / 2, (e.PageBounds.Height - myHowtoMake.height * z) / 2)
-            myHowtoMake.draw(g, z, Next_Page_Howto)
-        Finally
-            g.Restore(state)
-        End Try
+        zoomForPrint = pxTomm * printDpi / 25.4F   '図のピクセル → mm → 印刷の画像のピクセル
+        Using bmp As New Bitmap(CInt(myHowtoMake.width * zoomForPrint), CInt(myHowtoMake.height * zoomForPrint))
+            Using g As Graphics = Graphics.FromImage(bmp)
+                g.Clear(Color.White)
+                g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+                myHowtoMake.draw(g, zoomForPrint, Next_Page_Howto)
+            End Using
+            putOnPage(sender, e, bmp, New RectangleF(0, 0, bmp.Width, bmp.Height))
+        End Using
         Next_Page_Howto += 1
         e.HasMorePages = Next_Page_Howto <= myHowtoMake.pageCount
     End Sub

@@ -30,6 +30,27 @@ Public Class MainWindowTests
         Return rows
     End Function
 
+    ''' <summary>
+    ''' action の間、開いたモーダルのダイアログ（色、印刷など）を OK で閉じる。閉じる前に answer を呼ぶ。
+    ''' </summary>
+    Friend Shared Sub okDialogsWhile(ByVal action As Action, Optional ByVal answer As Action = Nothing)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each fm As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If Not fm.Modal Then Continue For
+                                   If answer IsNot Nothing Then answer()
+                                   fm.DialogResult = DialogResult.OK
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+    End Sub
+
     Friend Shared Function openForm() As tenshogi.Form1
         Dim f As New tenshogi.Form1
         f.Show()
@@ -126,19 +147,7 @@ Public Class MainWindowTests
         f.CheckBoxKoseSpectrumShow.Checked = True
         f.CheckBoxKoseShineShow.Checked = False
         Dim made As Color = Color.FromArgb(250, 5, 250)
-        '色のダイアログが開いたら、色を作って OK で閉じる。
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each fm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If fm.Modal Then
-                                       f.ColorDialog1.Color = made
-                                       fm.DialogResult = DialogResult.OK
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        f.UserConColor2SpectrumG.RadioButton2.PerformClick()
-        t.Stop()
+        okDialogsWhile(Sub() f.UserConColor2SpectrumG.RadioButton2.PerformClick(), Sub() f.ColorDialog1.Color = made)
         Assert.Equal(made.ToArgb, model(f).koses("G").ToArgb)
         Assert.NotEmpty(rowsWith(f.PictureBoxTenkyu, Function(p) p.ToArgb = made.ToArgb))
         f.Close()

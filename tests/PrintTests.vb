@@ -1,34 +1,55 @@
 Imports System.Drawing.Printing
+Imports System.Reflection
 
 ''' <summary>
 ''' 印刷プレビュー、組み立て方、サポートページ。
 ''' </summary>
 Public Class PrintTests
     ''' <summary>
-    ''' "A4*2" では天球・架台がそれぞれ左右２ページ、差分をつけると６ページ。ページはプログラムの
-    ''' PrintPage の処理で描かれる（プリンタがあれば PreviewPrintController、なければ同じ処理で画像に）。
+    ''' "A4*2" の印刷プレビュー（メニューから、PrintPreviewDialog1 で）：天球・架台がそれぞれ左右２ページ、
+    ''' 差分をつけると６ページ。右半分のページは、画面の図の右半分と同じ（ラベルも左半分のものでない）。
     ''' </summary>
     <Fact>
-    Public Sub PreviewOfA4x2HasTwoPagesPerSheet()
+    Public Sub PreviewOfA4x2ShowsEachSheetHalfForHalf()
         Dim f = MainWindowTests.openForm()
         f.ComboBoxSeiya.Text = "A4*2"
         f.CheckBoxSabun.Checked = False
-        f.ToolStripButtonDraw.PerformClick()
-        Assert.True(MainWindowTests.model(f).zahyo.twoPages)
-        Dim pages As Image() = f.previewPages(f.PrintDocument1)
+        f.ComboBoxZoom.SelectedItem = "100%"
+        Dim pages = previewThrough(f.ToolStripButtonView, f.PrintPreviewDialog1)
         Assert.Equal(4, pages.Length)
-        '左半分と右半分は違う絵
-        Assert.NotEqual(hash(pages(0)), hash(pages(1)))
-        Assert.False(blank(pages(0)))
-        '作図の倍率は元に戻る
-        Assert.Equal(0.5F, MainWindowTests.model(f).zoom)
+        '架台の右半分（４ページ目）
+        Dim z As Single = MainWindowTests.model(f).zoom
+        Assert.InRange(mismatch(pages(3), f.PictureBoxKadai.Image, 1, z), 0.0, 0.6)
 
         f.CheckBoxSabun.Checked = True
-        Assert.Equal(6, f.previewPages(f.PrintDocument1).Length)
+        Assert.Equal(6, previewThrough(f.ToolStripButtonView, f.PrintPreviewDialog1).Length)
+        f.Close()
+    End Sub
 
-        f.ComboBoxSeiya.Text = "A3"
-        f.ToolStripButtonDraw.PerformClick()
-        Assert.Equal(3, f.previewPages(f.PrintDocument1).Length)
+    ''' <summary>
+    ''' プレビューのあとの印刷は、プリンタ（CUPS の PDF プリンタ、~/PDF に書く）に A4 の４ページを送る。
+    ''' 印刷のあとのプレビューも、ページを出す。
+    ''' </summary>
+    <Fact>
+    Public Sub PrintAfterPreviewPrintsAndPreviewAfterPrintShows()
+        Dim f = MainWindowTests.openForm()
+        f.ComboBoxSeiya.Text = "A4*2"
+        f.CheckBoxSabun.Checked = False
+        previewThrough(f.ToolStripButtonView, f.PrintPreviewDialog1)
+        Dim folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim since As Date = Now
+        MainWindowTests.okDialogsWhile(Sub() f.ToolStripButtonPrint.PerformClick())
+        Dim pdf As String = Nothing
+        For i As Integer = 1 To 120
+            If IO.Directory.Exists(folder) Then pdf = IO.Directory.GetFiles(folder, "*.pdf").FirstOrDefault(Function(n) IO.File.GetLastWriteTime(n) >= since.AddSeconds(-1))
+            If pdf IsNot Nothing Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Assert.NotNull(pdf)
+        Threading.Thread.Sleep(1000)
+        Dim content As String = System.Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(pdf))
+        Assert.Equal(4, System.Text.RegularExpressions.Regex.Matches(content, "/MediaBox \[0 0 59[45] 84[12]\]").Count)
+        Assert.Equal(4, previewThrough(f.ToolStripButtonView, f.PrintPreviewDialog1).Length)
         f.Close()
     End Sub
 
@@ -40,7 +61,7 @@ Public Class PrintTests
         Assert.Same(f.TabPageMake, f.TabControlRight.SelectedTab)
         Assert.NotNull(f.PictureBoxHowtoMake.Image)
         Assert.True(inked(f.PictureBoxHowtoMake.Image))
-        Assert.Equal(2, f.previewPages(f.PrintDocument2).Length)
+        Assert.Equal(2, previewThrough(f.ToolStripButtonHowtoPreview, f.PrintPreviewDialog2).Length)
         f.ToolStripButtonHowtoClose.PerformClick()
         Assert.False(f.TabControlRight.TabPages.Contains(f.TabPageMake))
         f.Close()
@@ -84,11 +105,60 @@ Public Class PrintTests
         f.Close()
     End Sub
 
-    Private Shared Function hash(ByVal img As Image) As String
-        Using ms As New IO.MemoryStream
-            img.Save(ms, Imaging.ImageFormat.Png)
-            Return Convert.ToBase64String(Security.Cryptography.MD5.Create().ComputeHash(ms.ToArray()))
+    ''' <summary>
+    ''' item で印刷プレビューを開き、dialog が描いたページ（Mono の PrintPreviewControl の page_infos）を写して閉じる。
+    ''' </summary>
+    Private Shared Function previewThrough(ByVal item As ToolStripItem, ByVal dialog As PrintPreviewDialog) As Image()
+        Dim field As FieldInfo = GetType(PrintPreviewControl).GetField("page_infos", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim pages As Image() = Nothing
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim infos As PreviewPageInfo() = Nothing
+                               If dialog.Visible Then infos = CType(field.GetValue(dialog.PrintPreviewControl), PreviewPageInfo())
+                               If infos Is Nothing Or pages IsNot Nothing Then Exit Sub
+                               pages = infos.Select(Function(p) CType(New Bitmap(p.Image), Image)).ToArray()
+                               dialog.Close()
+                           End Sub
+        t.Start()
+        item.PerformClick()
+        t.Stop()
+        Return pages
+    End Function
+
+    ''' <summary>
+    ''' プレビューのページ（1/100インチ＝1ピクセル）と、画面の図（倍率 zoom、1ピクセル＝1/96インチ）の半分 half を
+    ''' 実寸で用紙の中央に置いたものとで、青い画素（架台のラベルと線）を 2 mm の升目ごとに数える。
+    ''' 升目ごとの違いの和を、図の青い画素の数で割って返す。
+    ''' </summary>
+    Private Shared Function mismatch(ByVal page As Image, ByVal screen As Image, ByVal half As Integer, ByVal zoom As Single) As Double
+        Dim k As Single = 100.0F / 96.0F / zoom
+        Dim w As Single = screen.Width / 2.0F
+        Dim expected As New Bitmap(page.Width, page.Height)
+        Using g As Graphics = Graphics.FromImage(expected)
+            g.Clear(Color.White)
+            g.DrawImage(screen, New RectangleF((page.Width - w * k) / 2, (page.Height - screen.Height * k) / 2, w * k, screen.Height * k), New RectangleF(w * half, 0, w, screen.Height), GraphicsUnit.Pixel)
         End Using
+        Dim actual As New Bitmap(page)
+        Const cell As Integer = 8
+        Dim total, differ As Integer
+        For x As Integer = 0 To page.Width - cell Step cell
+            For y As Integer = 0 To page.Height - cell Step cell
+                Dim a As Integer = 0, e As Integer = 0
+                For i As Integer = 0 To cell - 1
+                    For j As Integer = 0 To cell - 1
+                        If blue(actual.GetPixel(x + i, y + j)) Then a += 1
+                        If blue(expected.GetPixel(x + i, y + j)) Then e += 1
+                    Next
+                Next
+                total += e
+                differ += Math.Abs(a - e)
+            Next
+        Next
+        Return differ / total
+    End Function
+
+    Private Shared Function blue(ByVal c As Color) As Boolean
+        Return CInt(c.B) - Math.Max(CInt(c.R), CInt(c.G)) > 100
     End Function
 
     ''' <summary>黒っぽい点（文字や線）があるか</summary>
@@ -100,16 +170,5 @@ Public Class PrintTests
             Next
         Next
         Return False
-    End Function
-
-    Private Shared Function blank(ByVal img As Image) As Boolean
-        Dim bmp As New Bitmap(img)
-        Dim first As Color = bmp.GetPixel(0, 0)
-        For x As Integer = 0 To bmp.Width - 1 Step 3
-            For y As Integer = 0 To bmp.Height - 1 Step 3
-                If bmp.GetPixel(x, y).ToArgb <> first.ToArgb Then Return False
-            Next
-        Next
-        Return True
     End Function
 End Class
