@@ -63,22 +63,7 @@ Public Class HdmlTests
     ''' </summary>
     Friend Shared Function messagesWhile(ByVal action As Action) As List(Of String)
         Dim seen As New List(Of String)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each fm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If fm.Modal AndAlso fm.GetType.Name = "MessageBoxForm" Then
-                                       seen.Add(messageText(fm))
-                                       fm.Close()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
+        MainWindowTests.okDialogsWhile(action, Sub(fm) seen.Add(messageText(fm)))
         Return seen
     End Function
 

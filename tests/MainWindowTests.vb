@@ -31,14 +31,15 @@ Public Class MainWindowTests
     End Function
 
     ''' <summary>
-    ''' action の間、開いたモーダルのダイアログ（色、印刷など）を OK で閉じる。閉じる前に answer を呼ぶ。
+    ''' action の間、開いたモーダルのダイアログ（色、印刷、メッセージ ボックスなど）を OK で閉じる。
+    ''' 閉じる前に answer を呼ぶ。
     ''' </summary>
-    Friend Shared Sub okDialogsWhile(ByVal action As Action, Optional ByVal answer As Action = Nothing)
+    Friend Shared Sub okDialogsWhile(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing)
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                For Each fm As Form In Application.OpenForms.Cast(Of Form).ToList()
                                    If Not fm.Modal Then Continue For
-                                   If answer IsNot Nothing Then answer()
+                                   If answer IsNot Nothing Then answer(fm)
                                    fm.DialogResult = DialogResult.OK
                                Next
                            End Sub
@@ -147,7 +148,7 @@ Public Class MainWindowTests
         f.CheckBoxKoseSpectrumShow.Checked = True
         f.CheckBoxKoseShineShow.Checked = False
         Dim made As Color = Color.FromArgb(250, 5, 250)
-        okDialogsWhile(Sub() f.UserConColor2SpectrumG.RadioButton2.PerformClick(), Sub() f.ColorDialog1.Color = made)
+        okDialogsWhile(Sub() f.UserConColor2SpectrumG.RadioButton2.PerformClick(), Sub(fm) f.ColorDialog1.Color = made)
         Assert.Equal(made.ToArgb, model(f).koses("G").ToArgb)
         Assert.NotEmpty(rowsWith(f.PictureBoxTenkyu, Function(p) p.ToArgb = made.ToArgb))
         f.Close()
