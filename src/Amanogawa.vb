@@ -12,19 +12,55 @@ Public Class Amanogawa
     Private akarusa(,) As Byte      '明るさ 0～5 [行, 列]
     Private bolLoaded As Boolean
 
-    Public Property show As Boolean = True
-    Public Property realShow As Boolean
-    Public Property Color As Color = Color.LightGray
-    Public Property mitsudo As Integer = 5
+    Private bolShow As Boolean = True
+    Private bolRealShow As Boolean
+    Private clrColor As Color = Color.LightGray
+    Private intMitsudo As Integer = 5
+
+    Public Property show() As Boolean
+        Get
+            Return bolShow
+        End Get
+        Set(ByVal value As Boolean)
+            bolShow = value
+        End Set
+    End Property
+
+    Public Property realShow() As Boolean
+        Get
+            Return bolRealShow
+        End Get
+        Set(ByVal value As Boolean)
+            bolRealShow = value
+        End Set
+    End Property
+
+    Public Property Color() As Color
+        Get
+            Return clrColor
+        End Get
+        Set(ByVal value As Color)
+            clrColor = value
+        End Set
+    End Property
+
+    Public Property mitsudo() As Integer
+        Get
+            Return intMitsudo
+        End Get
+        Set(ByVal value As Integer)
+            intMitsudo = value
+        End Set
+    End Property
 
     Public Sub New(ByVal zahyo As TenkyuZahyo)
         myZahyo = zahyo
     End Sub
 
     ''' <summary>
-    ''' MILKYWAY と MILKYWAY2 をまだ読んでいなければ読む。bar を渡すと読んだ行を見せる。
+    ''' MILKYWAY と MILKYWAY2 をまだ読んでいなければ読む。
     ''' </summary>
-    Public Sub load(Optional ByVal bar As ProgressBar = Nothing)
+    Public Sub load()
         If bolLoaded Then Exit Sub
         Dim r() As String = splitLines(My.Resources.MILKYWAY)
         Dim a() As String = splitLines(My.Resources.MILKYWAY2)
@@ -33,12 +69,6 @@ Public Class Amanogawa
         Dim i, j, c, n As Integer
         Dim naka As Boolean
         Dim s As String
-
-        If bar IsNot Nothing Then
-            bar.Minimum = 0
-            bar.Maximum = nr + na
-            bar.Value = 0
-        End If
 
         ReDim rinkaku(nr - 1, nr * 2 - 1)
         For i = 1 To nr
@@ -54,7 +84,6 @@ Public Class Amanogawa
                 c += n
                 naka = Not naka
             Next
-            If bar IsNot Nothing Then bar.Value = i
         Next
 
         ReDim akarusa(na - 1, na * 2 - 1)
@@ -68,7 +97,6 @@ Public Class Amanogawa
                 Next
                 c += n
             Next
-            If bar IsNot Nothing Then bar.Value = nr + i
         Next
         bolLoaded = True
     End Sub

@@ -1,12 +1,11 @@
 ''' <summary>
-''' 赤経オフセット（分）を見せて変えるダイアログ。OK か適用で Form1 の天球を回して作図し直す。
+''' 赤経オフセット（分）を見せて変えるダイアログ。OK で Form1 の天球を回して作図し直す。
 ''' </summary>
 Public Class DialogOffset
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents NumericUpDownOffset As New NumericUpDown
     Friend WithEvents OK_Button As New Button
-    Friend WithEvents Apply_Button As New Button
     Friend WithEvents Cancel_Button As New Button
     Private LabelOffset As New Label
 
@@ -28,13 +27,11 @@ Public Class DialogOffset
         NumericUpDownOffset.Size = New Size(100, 20)
         OK_Button.Text = "OK"
         OK_Button.Location = New Point(12, 52)
-        Apply_Button.Text = "適用"
-        Apply_Button.Location = New Point(100, 52)
         Cancel_Button.Text = "キャンセル"
         Cancel_Button.Location = New Point(188, 52)
         Me.AcceptButton = OK_Button
         Me.CancelButton = Cancel_Button
-        Me.Controls.AddRange(New Control() {LabelOffset, NumericUpDownOffset, OK_Button, Apply_Button, Cancel_Button})
+        Me.Controls.AddRange(New Control() {LabelOffset, NumericUpDownOffset, OK_Button, Cancel_Button})
     End Sub
 
     '開くたびに今のオフセットを見せる。
@@ -42,9 +39,9 @@ Public Class DialogOffset
         If Me.Visible Then NumericUpDownOffset.Value = My.Forms.Form1.offset
     End Sub
 
-    Private Sub Apply_Button_Click(sender As Object, e As EventArgs) Handles Apply_Button.Click, OK_Button.Click
+    Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
         My.Forms.Form1.offset = NumericUpDownOffset.Value
-        If sender Is OK_Button Then Me.Hide()
+        Me.Hide()
     End Sub
 
     Private Sub Cancel_Button_Click(sender As Object, e As EventArgs) Handles Cancel_Button.Click

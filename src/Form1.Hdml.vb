@@ -2,9 +2,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region "HDML ファイル：新規・開く・保存"
-    ''' <summary>HDML タブの文字を利用者が書き換えたか（書き換えてあれば今の設定で上書きしない）</summary>
-    Dim F_HdmlTextEdited As Boolean
-
     ''' <summary>
     ''' 起動時：右のタブに HDML のページがあるかをフラグに写す（デザイナーで最初から並べてある）。
     ''' </summary>
@@ -115,7 +112,8 @@ Partial Public Class Form1
     ''' ファイルのダイアログを開く場所：編集中のファイルの場所、なければ Options の hbmlPath。
     ''' </summary>
     Private Function hdmlFolder() As String
-        Return If(HdmlPath <> "", HdmlPath, myOp.hbmlPath)
+        If HdmlPath <> "" Then Return HdmlPath
+        Return myOp.hbmlPath
     End Function
 
     ''' <summary>
@@ -149,11 +147,11 @@ Partial Public Class Form1
         getControls()
         myHdml.getParam(myTenshogi)
         TextBoxEditHdml.Text = myHdml.hdmlText
-        F_HdmlTextEdited = False
+        F_EditOptionsAsHdml = False
     End Sub
 
     Private Sub TextBoxEditHdml_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxEditHdml.TextChanged
-        F_HdmlTextEdited = True
+        F_EditOptionsAsHdml = True
     End Sub
 
     ''' <summary>
@@ -161,12 +159,12 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub TabControlRight_SelectedIndexChangedHdml(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControlRight.SelectedIndexChanged
         If F_SetCntrl Or myTenshogi Is Nothing Then Exit Sub
-        If TabControlRight.SelectedTab Is TabPageHdml And Not F_HdmlTextEdited Then showHdmlOfSettings()
+        If TabControlRight.SelectedTab Is TabPageHdml And Not F_EditOptionsAsHdml Then showHdmlOfSettings()
     End Sub
 
     Private Sub ToolStripMenuEditHdml_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuEditHdml.Click
         showTabPageHdml()
-        If Not F_HdmlTextEdited Then showHdmlOfSettings()
+        If Not F_EditOptionsAsHdml Then showHdmlOfSettings()
     End Sub
 
     ''' <summary>
@@ -180,7 +178,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripHdmlButtonClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripHdmlButtonClose.Click
         closeHelpTab(TabPageHdml, F_tabPageHtdml_exist)
-        F_HdmlTextEdited = False
+        F_EditOptionsAsHdml = False
     End Sub
 
     Private Sub ToolStripHdmlButtonOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripHdmlButtonOpen.Click, ToolStripMenuOpenText.Click
@@ -210,7 +208,7 @@ Partial Public Class Form1
     ''' </summary>
     Friend Sub saveHdmlText(ByVal fileName As String)
         Dim fileN As Integer
-        If Not F_HdmlTextEdited Then showHdmlOfSettings()
+        If Not F_EditOptionsAsHdml Then showHdmlOfSettings()
         fileN = FreeFile()
         FileOpen(fileN, fileName, OpenMode.Output)
         Print(fileN, TextBoxEditHdml.Text)
@@ -222,7 +220,7 @@ Partial Public Class Form1
     ''' この設定で作図：HDML タブの文字を設定し、設定画面に表示して作図する。
     ''' </summary>
     Private Sub ToolStripHdmlButtonSetAndDraw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripHdmlButtonSetAndDraw.Click, ToolStripMenuItemSetHdmlAndDraw.Click
-        If Not F_HdmlTextEdited Then showHdmlOfSettings()
+        If Not F_EditOptionsAsHdml Then showHdmlOfSettings()
         setHdmlFromText(TextBoxEditHdml.Text)
         If Not applyLoadedHdml() Then Exit Sub
         drawAll()

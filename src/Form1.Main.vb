@@ -246,7 +246,8 @@ Partial Public Class Form1
     ''' 選ばれた星表を ProgressBarReadCatalog に進み具合を見せながら読み直す。
     ''' </summary>
     Private Sub loadCatalog()
-        Dim name As String = If(RadioButtonCatalogHip.Checked, "hip_main", "yale")
+        Dim name As String = "yale"
+        If RadioButtonCatalogHip.Checked Then name = "hip_main"
         Cursor.Current = Cursors.WaitCursor
         ProgressBarReadCatalog.Value = 0
         ProgressBarReadCatalog.Step = 1

@@ -137,7 +137,7 @@ Partial Public Class Form1
             xNum(NumericUpDownSizeWakuse, w.nameFontSize)
             xFont(ComboBoxFontWakuse, w.nameFontName)
             xClr(UsrConColorNameWakuse, w.nameFontColor)
-            For Each m As Integer In Enumerable.Range(1, 13)
+            For m As Integer = 1 To 13
                 Dim cb As CheckBox = CType(TableLayoutPanel1.Controls("CheckBox" & planetMonths(i) & m.ToString), CheckBox)
                 If cb IsNot Nothing Then xChk(cb, w.tukiShow(m))
             Next

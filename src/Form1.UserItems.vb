@@ -237,11 +237,7 @@ Partial Public Class Form1
         End If
         Dim size As Single = CSng(NumericUpDownFontSizeOnBar.Value * myTenshogi.zoom)
         If lb.Font.Name <> ComboBoxFontNameOnBar.Text Or lb.Font.Size <> size Then
-            Try
-                lb.Font = New Font(ComboBoxFontNameOnBar.Text, size)
-            Catch ex As Exception
-                '書体が作れないときは今の書体のまま
-            End Try
+            lb.Font = New Font(ComboBoxFontNameOnBar.Text, size)
         End If
         lb.Text = moji
         lb.ForeColor = clrUserItem
@@ -267,19 +263,6 @@ Partial Public Class Form1
 
 #Region "書き込み：線・文字・画像を加える"
     ''' <summary>
-    ''' 書き込みは線・文字・画像あわせて100個まで（UserDraws が順番を覚えられる数）。
-    ''' </summary>
-    Private Function userItemsFull() As Boolean
-        With myTenshogi
-            If .userLines.linesNum + .userTexts.textsNum + .userImages.imageNum >= 100 Then
-                ToolStripStatusLabel1.Text = "書き込みは線・文字・画像あわせて100個までです"
-                Return True
-            End If
-        End With
-        Return False
-    End Function
-
-    ''' <summary>
     ''' 図の上の X1,Y1 から X2,Y2 の線を、拡大前の座標にして、ツールバーの色・太さ・線の種類で作る。
     ''' </summary>
     Private Function makeUserLine(ByVal page As Integer) As AUserLine
@@ -295,10 +278,6 @@ Partial Public Class Form1
     End Function
 
     Private Sub addUserLine(ByVal page As Integer)
-        If userItemsFull() Then
-            sheetPictureBoxes()(page - 1).Invalidate()
-            Exit Sub
-        End If
         myTenshogi.userLines.addLine(makeUserLine(page))
         myUserDraws.add(UserDraws.enmItems.line)
         redrawSheet(page)
@@ -313,7 +292,6 @@ Partial Public Class Form1
             ToolStripStatusLabel1.Text = "書き込む文字を図の上の欄に入力してください"
             Exit Sub
         End If
-        If userItemsFull() Then Exit Sub
         Dim ut As New AUserText
         ut.page = page
         ut.text = moji
@@ -333,7 +311,6 @@ Partial Public Class Form1
     ''' 図の上の x,y に画像 UserImageNum（0～2）を ComboBoxImageSize の大きさで貼る。
     ''' </summary>
     Private Sub addUserImage(ByVal page As Integer, ByVal x As Integer, ByVal y As Integer)
-        If userItemsFull() Then Exit Sub
         Dim ui As New AUserImage
         Dim size As Double = Val(ComboBoxImageSize.Text) / 100
         If size <= 0 Then size = 1
@@ -393,10 +370,7 @@ Partial Public Class Form1
     ''' </summary>
     Friend Sub clearUserItems()
         Dim page As Integer
-        myTenshogi.userLines.clearAll()
-        myTenshogi.userTexts.clearAll()
-        myTenshogi.userImages.clearAll()
-        myUserDraws.clearAll()
+        clearUserItemsOfHdml()
         For page = 1 To 3
             redrawSheet(page)
         Next

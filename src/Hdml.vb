@@ -124,7 +124,7 @@ Public Class Hdml
         strHdml &= " lineWidth=" & tg.tenkyu.lineWidth.ToString & " lineStyle=" & toLineStyle(tg.tenkyu.lineStyle)
         strHdml &= " lineColor=" & toHtmlColor(tg.tenkyu.lineColor) & " >" & System.Environment.NewLine
         strHdml &= "   <stars catalog=" & tg.koses.catalogName & " color=" & toHtmlColor(tg.koses.Color)
-        strHdml &= " minMag=" & tg.koses.minTokyu.ToString & " width=" & Int(tg.koses.Width * pxTomm + 0.1).ToString
+        strHdml &= " minMag=" & tg.koses.minTokyu.ToString & " width=" & Math.Round(tg.koses.Width * pxTomm, 1).ToString
         strHdml &= " lineWidth=" & tg.koses.lineWidth.ToString & " widthAsMag=" & tg.koses.widthAsMagShow.ToString
         strHdml &= " fill=" & tg.koses.fill.ToString
         strHdml &= " realColorShow=" & tg.koses.realColorShow.ToString & " shineShow=" & tg.koses.shineShow.ToString

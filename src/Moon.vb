@@ -13,13 +13,76 @@ Public Class Moon
     Private pSsi() As ATaiyokeTentai.stcSsiSsk ''赤緯[度] "MOONSSI.txt"
     Private myZahyo As TenkyuZahyo
 
-    Public Property kageColor As Color = Color.Gray
-    Public Property borderColor As Color = Color.Black
-    Public Property borderShow As Boolean = True
-    Public Property fillKage As Boolean = True
-    Public Property fontSize As Integer = 4
-    Public Property fontName As String = "ＭＳ ゴシック"
-    Public Property fontColor As Color = Color.White
+    Private clrKageColor As Color = Color.Gray
+    Private clrBorderColor As Color = Color.Black
+    Private bolBorderShow As Boolean = True
+    Private bolFillKage As Boolean = True
+    Private intFontSize As Integer = 4
+    Private strFontName As String = "ＭＳ ゴシック"
+    Private clrFontColor As Color = Color.White
+
+    Public Property kageColor() As Color
+        Get
+            Return clrKageColor
+        End Get
+        Set(ByVal value As Color)
+            clrKageColor = value
+        End Set
+    End Property
+
+    Public Property borderColor() As Color
+        Get
+            Return clrBorderColor
+        End Get
+        Set(ByVal value As Color)
+            clrBorderColor = value
+        End Set
+    End Property
+
+    Public Property borderShow() As Boolean
+        Get
+            Return bolBorderShow
+        End Get
+        Set(ByVal value As Boolean)
+            bolBorderShow = value
+        End Set
+    End Property
+
+    Public Property fillKage() As Boolean
+        Get
+            Return bolFillKage
+        End Get
+        Set(ByVal value As Boolean)
+            bolFillKage = value
+        End Set
+    End Property
+
+    Public Property fontSize() As Integer
+        Get
+            Return intFontSize
+        End Get
+        Set(ByVal value As Integer)
+            intFontSize = value
+        End Set
+    End Property
+
+    Public Property fontName() As String
+        Get
+            Return strFontName
+        End Get
+        Set(ByVal value As String)
+            strFontName = value
+        End Set
+    End Property
+
+    Public Property fontColor() As Color
+        Get
+            Return clrFontColor
+        End Get
+        Set(ByVal value As Color)
+            clrFontColor = value
+        End Set
+    End Property
 
     Public Sub New(ByVal zahyo As TenkyuZahyo)
         myZahyo = zahyo

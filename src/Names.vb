@@ -15,18 +15,126 @@ Public Class Names
         Dim name As String
     End Structure
 
-    Public Property koseShow As Boolean
-    Public Property koseFontSize As Integer = 5
-    Public Property koseFontName As String = "ＭＳ ゴシック"
-    Public Property koseFontColor As Color = Color.White
-    Public Property seizaShow As Boolean = True
-    Public Property seizaFontSize As Integer = 8
-    Public Property seizaFontName As String = "ＭＳ ゴシック"
-    Public Property seizaFontColor As Color = Color.White
-    Public Property kisetsuShow As Boolean
-    Public Property kisetsuFontSize As Integer = 6
-    Public Property kisetsuFontName As String = "ＭＳ ゴシック"
-    Public Property kisetsuFontColor As Color = Color.Red
+    Private bolKoseShow As Boolean
+    Private intKoseFontSize As Integer = 5
+    Private strKoseFontName As String = "ＭＳ ゴシック"
+    Private clrKoseFontColor As Color = Color.White
+    Private bolSeizaShow As Boolean = True
+    Private intSeizaFontSize As Integer = 8
+    Private strSeizaFontName As String = "ＭＳ ゴシック"
+    Private clrSeizaFontColor As Color = Color.White
+    Private bolKisetsuShow As Boolean
+    Private intKisetsuFontSize As Integer = 6
+    Private strKisetsuFontName As String = "ＭＳ ゴシック"
+    Private clrKisetsuFontColor As Color = Color.Red
+
+    Public Property koseShow() As Boolean
+        Get
+            Return bolKoseShow
+        End Get
+        Set(ByVal value As Boolean)
+            bolKoseShow = value
+        End Set
+    End Property
+
+    Public Property koseFontSize() As Integer
+        Get
+            Return intKoseFontSize
+        End Get
+        Set(ByVal value As Integer)
+            intKoseFontSize = value
+        End Set
+    End Property
+
+    Public Property koseFontName() As String
+        Get
+            Return strKoseFontName
+        End Get
+        Set(ByVal value As String)
+            strKoseFontName = value
+        End Set
+    End Property
+
+    Public Property koseFontColor() As Color
+        Get
+            Return clrKoseFontColor
+        End Get
+        Set(ByVal value As Color)
+            clrKoseFontColor = value
+        End Set
+    End Property
+
+    Public Property seizaShow() As Boolean
+        Get
+            Return bolSeizaShow
+        End Get
+        Set(ByVal value As Boolean)
+            bolSeizaShow = value
+        End Set
+    End Property
+
+    Public Property seizaFontSize() As Integer
+        Get
+            Return intSeizaFontSize
+        End Get
+        Set(ByVal value As Integer)
+            intSeizaFontSize = value
+        End Set
+    End Property
+
+    Public Property seizaFontName() As String
+        Get
+            Return strSeizaFontName
+        End Get
+        Set(ByVal value As String)
+            strSeizaFontName = value
+        End Set
+    End Property
+
+    Public Property seizaFontColor() As Color
+        Get
+            Return clrSeizaFontColor
+        End Get
+        Set(ByVal value As Color)
+            clrSeizaFontColor = value
+        End Set
+    End Property
+
+    Public Property kisetsuShow() As Boolean
+        Get
+            Return bolKisetsuShow
+        End Get
+        Set(ByVal value As Boolean)
+            bolKisetsuShow = value
+        End Set
+    End Property
+
+    Public Property kisetsuFontSize() As Integer
+        Get
+            Return intKisetsuFontSize
+        End Get
+        Set(ByVal value As Integer)
+            intKisetsuFontSize = value
+        End Set
+    End Property
+
+    Public Property kisetsuFontName() As String
+        Get
+            Return strKisetsuFontName
+        End Get
+        Set(ByVal value As String)
+            strKisetsuFontName = value
+        End Set
+    End Property
+
+    Public Property kisetsuFontColor() As Color
+        Get
+            Return clrKisetsuFontColor
+        End Get
+        Set(ByVal value As Color)
+            clrKisetsuFontColor = value
+        End Set
+    End Property
 
     Public Sub New(ByVal zahyo As TenkyuZahyo)
         myZahyo = zahyo

@@ -17,12 +17,66 @@ Public Class Tenkyu
     Private mySekidou As Sekidou
     Private myKoudou As Koudou
 
-    Public Property Color As Color = Color.Navy
-    Public Property lineColor As Color = Color.Black
-    Public Property lineWidth As Integer = 1
-    Public Property lineStyle As Integer = 0
-    Public Property year As Integer
-    Public Property month As Integer
+    Private clrColor As Color = Color.Navy
+    Private clrLineColor As Color = Color.Black
+    Private intLineWidth As Integer = 1
+    Private intLineStyle As Integer = 0
+    Private intYear As Integer
+    Private intMonth As Integer
+
+    Public Property Color() As Color
+        Get
+            Return clrColor
+        End Get
+        Set(ByVal value As Color)
+            clrColor = value
+        End Set
+    End Property
+
+    Public Property lineColor() As Color
+        Get
+            Return clrLineColor
+        End Get
+        Set(ByVal value As Color)
+            clrLineColor = value
+        End Set
+    End Property
+
+    Public Property lineWidth() As Integer
+        Get
+            Return intLineWidth
+        End Get
+        Set(ByVal value As Integer)
+            intLineWidth = value
+        End Set
+    End Property
+
+    Public Property lineStyle() As Integer
+        Get
+            Return intLineStyle
+        End Get
+        Set(ByVal value As Integer)
+            intLineStyle = value
+        End Set
+    End Property
+
+    Public Property year() As Integer
+        Get
+            Return intYear
+        End Get
+        Set(ByVal value As Integer)
+            intYear = value
+        End Set
+    End Property
+
+    Public Property month() As Integer
+        Get
+            Return intMonth
+        End Get
+        Set(ByVal value As Integer)
+            intMonth = value
+        End Set
+    End Property
 
     Public Sub New(ByVal zahyo As TenkyuZahyo)
         myZahyo = zahyo
@@ -174,14 +228,8 @@ Public Class Tenkyu
     ''' </summary>
     Private Sub drawNet(ByVal g As Graphics, ByVal zoom As Double)
         Dim brush As New SolidBrush(Color)
-        Dim pen As New Pen(lineColor, lineWidth)
+        Dim pen As Pen = netPen()
         Dim p() As PointF
-        Select Case lineStyle
-            Case 1
-                pen.DashStyle = DashStyle.Dot
-            Case 2
-                pen.DashStyle = DashStyle.Dash
-        End Select
         For Each p In menPolygons(zoom)
             g.FillPolygon(brush, p)
         Next
@@ -347,6 +395,17 @@ Public Class Tenkyu
     ''' lineStyle で描く。差分の図に使う。
     ''' </summary>
     Private Sub drawNetOutline(ByVal g As Graphics, ByVal zoom As Double)
+        Dim pen As Pen = netPen()
+        For Each p As PointF() In menPolygons(zoom)
+            g.DrawPolygon(pen, p)
+        Next
+        pen.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' 展開図の線のペン：lineColor、lineWidth、lineStyle（0 実線、1 点線、2 破線）。
+    ''' </summary>
+    Private Function netPen() As Pen
         Dim pen As New Pen(lineColor, lineWidth)
         Select Case lineStyle
             Case 1
@@ -354,11 +413,8 @@ Public Class Tenkyu
             Case 2
                 pen.DashStyle = DashStyle.Dash
         End Select
-        For Each p As PointF() In menPolygons(zoom)
-            g.DrawPolygon(pen, p)
-        Next
-        pen.Dispose()
-    End Sub
+        Return pen
+    End Function
 
     ''' <summary>
     ''' 用紙の縁（２ページのときは境目も）を描く。

@@ -216,7 +216,8 @@ Public Class TenkyuZahyo
         If Math.Abs(yy) <= 0.5 Then
             ptype = 0
         ElseIf Math.Abs(yy) <= 1.5 Then
-            ptype = If(k Mod 2 = 0, 1, 2)
+            ptype = 2
+            If k Mod 2 = 0 Then ptype = 1
         ElseIf Math.Abs(yy) <= 2.5 And k = 2 Then
             ptype = 3
         Else
@@ -230,7 +231,8 @@ Public Class TenkyuZahyo
         If Math.Abs(ptype) = 2 Then
             '三角形：底辺は赤道帯の側（北は b = 1/√3、南は b = -1/√3）、頂点は外側の 2/√3
             Dim r3 As Double = Math.Sqrt(3)
-            Dim bb As Double = If(ptype < 0, -b, b)
+            Dim bb As Double = b
+            If ptype < 0 Then bb = -b
             If bb < -1 / r3 Or bb > 2 / r3 - r3 * Math.Abs(a) Then Return False
         End If
         Dim d0 As Double = m.n(0) * m.kyori + a * m.u(0) + b * m.v(0)

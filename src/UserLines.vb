@@ -78,9 +78,4 @@ Public Class UserLines
 			End If
 		Next
 	End Sub
-	
-	Public Function Clone() As UserLines
-		' 浅い複製：線の配列は元と共有する。
-		Clone = Me.MemberwiseClone()
-	End Function
 End Class

@@ -47,12 +47,6 @@ Public Class UsrConColor
             End If
         End Set
     End Property
-    ''' <summary>直前の色の番号[1～5]</summary>
-    Public ReadOnly Property prevIndex() As Integer
-        Get
-            Return intPrevIndex
-        End Get
-    End Property
     Public Property color1 As Color
         Get
             Return clrColor(1)
@@ -99,7 +93,6 @@ Public Class UsrConColor
     Private clrColor(5) As Color
     Private clrSelectedColor As Color '選択されている色
     Private intSelectedIndex As Integer = 1 '選択されている色の番号
-    Private intPrevIndex As Integer '直前選択されていた色の番号
 
     Private Function radioButton(ByVal i As Integer) As RadioButton
         Return CType(Choose(i, RadioButton1, RadioButton2, RadioButton3, RadioButton4, RadioButton5), RadioButton)
@@ -133,7 +126,6 @@ Public Class UsrConColor
 
     Private Sub selectIndex(ByVal i As Integer, sender As Object, e As EventArgs)
         clrSelectedColor = clrColor(i)
-        intPrevIndex = intSelectedIndex
         intSelectedIndex = i
         RaiseEvent ColorSelected(sender, e)
     End Sub

@@ -13,14 +13,86 @@ Public Class Wakuse
     Private pW() As ATaiyokeTentai.stcSsiSsk    '動径[AU]
     Private d As New DrawWakuse
 
-    Public Property markColor As Color = Color.Black
-    Public Property markShow As Boolean = True
-    Public Property shineShow As Boolean
-    Public Property nameShow As Boolean = True
-    Public Property nameFontSize As Integer = 4
-    Public Property nameFontName As String = "ＭＳ ゴシック"
-    Public Property nameFontColor As Color = Color.White
-    Public Property nameWakuseColorShow As Boolean
+    Private clrMarkColor As Color = Color.Black
+    Private bolMarkShow As Boolean = True
+    Private bolShineShow As Boolean
+    Private bolNameShow As Boolean = True
+    Private intNameFontSize As Integer = 4
+    Private strNameFontName As String = "ＭＳ ゴシック"
+    Private clrNameFontColor As Color = Color.White
+    Private bolNameWakuseColorShow As Boolean
+
+    Public Property markColor() As Color
+        Get
+            Return clrMarkColor
+        End Get
+        Set(ByVal value As Color)
+            clrMarkColor = value
+        End Set
+    End Property
+
+    Public Property markShow() As Boolean
+        Get
+            Return bolMarkShow
+        End Get
+        Set(ByVal value As Boolean)
+            bolMarkShow = value
+        End Set
+    End Property
+
+    Public Property shineShow() As Boolean
+        Get
+            Return bolShineShow
+        End Get
+        Set(ByVal value As Boolean)
+            bolShineShow = value
+        End Set
+    End Property
+
+    Public Property nameShow() As Boolean
+        Get
+            Return bolNameShow
+        End Get
+        Set(ByVal value As Boolean)
+            bolNameShow = value
+        End Set
+    End Property
+
+    Public Property nameFontSize() As Integer
+        Get
+            Return intNameFontSize
+        End Get
+        Set(ByVal value As Integer)
+            intNameFontSize = value
+        End Set
+    End Property
+
+    Public Property nameFontName() As String
+        Get
+            Return strNameFontName
+        End Get
+        Set(ByVal value As String)
+            strNameFontName = value
+        End Set
+    End Property
+
+    Public Property nameFontColor() As Color
+        Get
+            Return clrNameFontColor
+        End Get
+        Set(ByVal value As Color)
+            clrNameFontColor = value
+        End Set
+    End Property
+
+    Public Property nameWakuseColorShow() As Boolean
+        Get
+            Return bolNameWakuseColorShow
+        End Get
+        Set(ByVal value As Boolean)
+            bolNameWakuseColorShow = value
+        End Set
+    End Property
 
     ''' <summary>
     ''' name は MERCURY VENUS MARS JUPITER SATURN のいずれか。

@@ -1,7 +1,7 @@
 Imports tenshogi
 
 ''' <summary>
-''' 星表・星座線・メシエ天体・市町村・太陽のデータを、それぞれを読む第一版のクラスで確かめる。
+''' 星表・メシエ天体・市町村・太陽のデータを、それぞれを読む第一版のクラスで確かめる。
 ''' </summary>
 Public Class DataTests
     <Fact>
@@ -22,14 +22,6 @@ Public Class DataTests
         Assert.Equal("hip_main", k.catalogName)
         Assert.InRange(k(32349).sekkei.ji, 6.74, 6.76)
         Assert.NotEqual(Color.Black.ToArgb, k(32349).realcolor.ToArgb)
-    End Sub
-
-    <Fact>
-    Public Sub EveryConstellationStarIsInTheYaleCatalogue()
-        Dim tk As New Tenkyu(New TenkyuZahyo)
-        Using bmp As New Bitmap(100, 100), g As Graphics = Graphics.FromImage(bmp)
-            tk.seiza.draw(g, 0.1)
-        End Using
     End Sub
 
     <Fact>

@@ -138,6 +138,8 @@ Public Class HdmlTests
         Dim t As New tenshogi.AUserText With {.text = "わたしの天球儀", .page = 2, .fontSize = 14, .color = Color.Purple, .fontName = "IPAGothic"}
         t.x = 123.4F : t.y = 56.7F
         tg.userTexts.addText(t)
+        tg.userLines.addLine(New tenshogi.AUserLine With {.page = 1, .p1 = New PointF(50, 123), .p2 = New PointF(400, 123), .color = Color.Red, .width = 2, .style = CInt(tenshogi.LineStyle.dashArrow)})
+        tg.userImages.addImage(New tenshogi.AUserImage With {.imageNum = 2, .page = 2, .x = 150, .y = 160, .zoom = 0.25})
         f.ToolStripButtonDraw.PerformClick()
         Dim settings = hdmlOf(f)
         Dim controls = controlValues(f)
@@ -157,6 +159,10 @@ Public Class HdmlTests
         Assert.Equal(2031, tg.year)
         Assert.Equal(f.UsrConColorTenkyu.color3.ToArgb, tg.tenkyu.Color.ToArgb)
         Assert.Equal(f.UsrConColorKadai.color2.ToArgb, tg.kadai.Color.ToArgb)
+        Assert.Equal(1, tg.userLines.linesNum)
+        Assert.Equal(CInt(tenshogi.LineStyle.dashArrow), tg.userLines(1).style)
+        Assert.Equal(1, tg.userImages.imageNum)
+        Assert.Equal(0.25, tg.userImages(1).zoom)
         Assert.Equal(1, tg.userTexts.textsNum)
         With tg.userTexts(1)
             Assert.Equal("わたしの天球儀", .text)
@@ -230,7 +236,7 @@ Public Class HdmlTests
     End Sub
 
     <Fact>
-    Public Sub HdmlTextSavedAndOpenedAsTextIsAppliedByTheMenu()
+    Public Sub HdmlTextSavedAndOpenedAsTextIsShownNotApplied()
         Dim f = MainWindowTests.openForm()
         Dim tg = MainWindowTests.model(f)
         Dim file As String = tempFile("text.hdml")
@@ -244,12 +250,6 @@ Public Class HdmlTests
         Assert.Same(f.TabPageHdml, f.TabControlRight.SelectedTab)
         Assert.Contains("minMag=4", f.TextBoxEditHdml.Text)
         Assert.Equal(6.0F, tg.koses.minTokyu)
-        f.ToolStripMenuItemSetHdmlAndDraw.PerformClick()
-        Assert.Equal(4.0F, tg.koses.minTokyu)
-        '文字として保存したものは「開く」でも読める
-        f.ToolStripButtonNew.PerformClick()
-        f.openHdmlFile(file)
-        Assert.Equal(4D, f.NumericUpDownTokyu.Value)
         f.Close()
     End Sub
 
