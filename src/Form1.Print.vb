@@ -12,6 +12,8 @@ Partial Public Class Form1
     Dim intHomeHistory As Integer = -1
     ''' <summary>印刷の解像度[dpi]。図はこの解像度の画像に描いてから用紙に置く。</summary>
     Const printDpi As Integer = 200
+    ''' <summary>印刷中の図の画像（"*2" の用紙では左半分と右半分に同じ画像を使う）</summary>
+    Dim imgPrintSheet As Bitmap
 
 #Region "印刷"
     ''' <summary>
@@ -99,7 +101,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' 一ページ印刷する。天球、架台、（差分）の順。２ページに分ける用紙（"*2"）では、それぞれ左半分、右半分の順。
-    ''' 図は画面と同じように printDpi の画像に描き、実寸（図の1ピクセル＝1/96インチ）で用紙の中央に置く。
+    ''' 図は画面と同じように printDpi の画像に一度だけ描き、実寸（図の1ピクセル＝1/96インチ）で用紙の中央に置く。
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim parts As Integer = 1
@@ -108,17 +110,19 @@ Partial Public Class Form1
         If CheckBoxSabun.Checked Then sheets.Add(3)
         Dim sheet As Integer = sheets(Math.Min(Next_Page \ parts, sheets.Count - 1))
         Dim half As Integer = Next_Page Mod parts
-        Dim keep As Single = myTenshogi.zoom
-        zoomForPrint = pxTomm * printDpi / 25.4F   '図のピクセル → mm → 印刷の画像のピクセル
-        myTenshogi.zoom = zoomForPrint
-        Try
-            Using bmp As Bitmap = sheetImage(sheet)
-                Dim w As Single = CSng(bmp.Width / parts)
-                putOnPage(sender, e, bmp, New RectangleF(w * half, 0, w, bmp.Height))
-            End Using
-        Finally
-            myTenshogi.zoom = keep
-        End Try
+        If half = 0 Then
+            Dim keep As Single = myTenshogi.zoom
+            zoomForPrint = pxTomm * printDpi / 25.4F   '図のピクセル → mm → 印刷の画像のピクセル
+            myTenshogi.zoom = zoomForPrint
+            Try
+                imgPrintSheet = sheetImage(sheet)
+            Finally
+                myTenshogi.zoom = keep
+            End Try
+        End If
+        Dim w As Single = CSng(imgPrintSheet.Width / parts)
+        putOnPage(sender, e, imgPrintSheet, New RectangleF(w * half, 0, w, imgPrintSheet.Height))
+        If half = parts - 1 Then imgPrintSheet.Dispose()
         Next_Page += 1
         F_MorePage = Next_Page < sheets.Count * parts
         e.HasMorePages = F_MorePage

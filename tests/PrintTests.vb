@@ -60,7 +60,7 @@ Public Class PrintTests
         f.ToolStripMenuHowToMake.PerformClick()
         Assert.Same(f.TabPageMake, f.TabControlRight.SelectedTab)
         Assert.NotNull(f.PictureBoxHowtoMake.Image)
-        Assert.True(inked(f.PictureBoxHowtoMake.Image))
+        Assert.NotEmpty(MainWindowTests.rowsWith(f.PictureBoxHowtoMake, Function(p) p.GetBrightness < 0.3))
         Assert.Equal(2, previewThrough(f.ToolStripButtonHowtoPreview, f.PrintPreviewDialog2).Length)
         f.ToolStripButtonHowtoClose.PerformClick()
         Assert.False(f.TabControlRight.TabPages.Contains(f.TabPageMake))
@@ -159,16 +159,5 @@ Public Class PrintTests
 
     Private Shared Function blue(ByVal c As Color) As Boolean
         Return CInt(c.B) - Math.Max(CInt(c.R), CInt(c.G)) > 100
-    End Function
-
-    ''' <summary>黒っぽい点（文字や線）があるか</summary>
-    Private Shared Function inked(ByVal img As Image) As Boolean
-        Dim bmp As New Bitmap(img)
-        For x As Integer = 0 To bmp.Width - 1 Step 2
-            For y As Integer = 0 To bmp.Height - 1 Step 2
-                If bmp.GetPixel(x, y).GetBrightness < 0.3 Then Return True
-            Next
-        Next
-        Return False
     End Function
 End Class
