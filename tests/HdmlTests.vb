@@ -249,6 +249,8 @@ Public Class HdmlTests
         f.openHdmlText(file)
         Assert.Same(f.TabPageHdml, f.TabControlRight.SelectedTab)
         Assert.Contains("minMag=4", f.TextBoxEditHdml.Text)
+        '保存したときの観測地が、日本語のまま読み込まれる
+        Assert.Contains("pref=東京都 city=新宿区", f.TextBoxEditHdml.Text)
         Assert.Equal(6.0F, tg.koses.minTokyu)
         f.Close()
     End Sub
