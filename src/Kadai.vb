@@ -1403,6 +1403,9 @@ Public Class Kadai
                                 j = j + 1
                             Else
                                 w = w + fontSize * myTani.ptToPx
+                                ' No symbol code follows: the "★" is measured as text, and the
+                                ' character after it on the next turn, as the drawing pass does.
+                                j = j - 1
                             End If
                         End If
                     End If
@@ -1508,8 +1511,8 @@ Public Class Kadai
                         y1 = y1 - r1 * 3
                     Else
                         If (t1 = "■") Then
-                            r1 = CSng(fh * myTani.ptToPx * 1.5F * zoom)
-                            sw = CSng(fh * myTani.ptToPx / 2 * zoom)
+                            r1 = CSng(fh * 1.5F * zoom)
+                            sw = CSng(fh / 2 * zoom)
                             drawImage(x1 + sw / 2, y1 - r1 / 2, r1, g)
                             y1 = y1 - r1
                         Else
@@ -1564,10 +1567,10 @@ Public Class Kadai
         End If
 
         ' The column advance is the larger of 1.4 times the font size and half the font size plus
-        ' r1. r1 holds the radius of the last symbol, or 0 when the text had none. Example:
-        ' fontSize 10 gives 14 unless r1 exceeds 9.
-        If ((fontSize * 1.4) < (fontSize / 2 + r1)) Then
-            dix = fontSize / 2 + r1
+        ' r1 / zoom. r1 holds the zoomed radius of the last symbol, or 0 when the text had none.
+        ' Example: fontSize 10 gives 14 unless r1 / zoom exceeds 9.
+        If ((fontSize * 1.4) < (fontSize / 2 + r1 / zoom)) Then
+            dix = fontSize / 2 + r1 / zoom
         Else
             dix = CSng(fontSize * 1.4)
         End If

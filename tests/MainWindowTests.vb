@@ -140,6 +140,24 @@ Public Class MainWindowTests
     End Sub
 
     ''' <summary>
+    ''' 架台の製作者名：頭の■（ロゴ）を測ったとおりの大きさで描き、列は y0 を中心にする。
+    ''' </summary>
+    <Fact>
+    Public Sub TheMakerCreditWithItsLogoIsCentredOnTheStand()
+        Dim f = openForm()
+        f.ComboBoxZoom.SelectedItem = "100%"
+        f.CheckBoxMaker.Checked = True
+        f.UsrConColorS.selectedIndex = 2
+        f.ToolStripButtonDraw.PerformClick()
+        Dim rows = rowsWith(f.PictureBoxKadai, Function(p) p.R > 200 And p.B > 200 And p.G < 80)
+        '「北斗光学製作所謹製」九字の下端は、列の下端から■一つ分（文字の大きさの 1.5 倍）上
+        Dim px As Single = model(f).kadai.fontSizeMaker * 96.0F / 72.0F
+        Dim bottom As Single = model(f).zahyo.y0 + (1.5F * px + 9 * px) / 2 + model(f).kadai.fontSizeMaker / 4 - 1.5F * px
+        Assert.InRange(rows.Max, bottom - 5, bottom + 5)
+        f.Close()
+    End Sub
+
+    ''' <summary>
     ''' スペクトル型の二色目「色の作成」：ダイアログで作った色で、その型の恒星がすぐ描かれる。
     ''' </summary>
     <Fact>
