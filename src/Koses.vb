@@ -99,6 +99,8 @@ Public Class Koses
     Dim ky(100) As String
 
     ReDim x(121000)
+    ' The stars of a catalogue read before are dropped, so none is drawn as part of this one.
+    ReDim myKose(121000)
     Me.catalogName = catalogName.ToLower
     h = ""
     d = ""

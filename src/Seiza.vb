@@ -548,8 +548,19 @@ Public Class Seiza
             If ptype1 = 2 And y00 < centerY Or _
                     ptype1 = -2 And y00 > centerY Then
                 ' A crossing on the band side of the corner is not on the shared edge, so the
-                ' segment is drawn straight.
+                ' segment is drawn straight, split only at the seam or the two-page gap as in the
+                ' 0-0 cases.
                 ret = 0
+                If pnum2 = 8 Or pnum2 = 4 Then
+                    ret = 1
+                    px2 = x2
+                    If pnum2 = 4 Then px2 -= half_planel
+                    plane_2_x = GetPlaneRightX(CInt(pnum1))
+                    plane_2_y = GetTochuY(CInt(plane_2_x), CInt(x1), CInt(y1), CInt(px2), CInt(y2))
+                    x00 = plane_2_x
+                    If pnum2 = 4 Then x00 += half_planel
+                    y00 = plane_2_y
+                End If
             End If
         '3-x,-3-x
         ElseIf (ptype1 = -3 Or _

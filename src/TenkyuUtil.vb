@@ -460,9 +460,10 @@ Public Class UserImages
         '新しい画像を追加する
         image.width = imgImage(image.imageNum).Width * image.zoom
         image.height = imgImage(image.imageNum).Height * image.zoom
-        ' The count is raised before storing, so the 101st add throws IndexOutOfRangeException.
+        ' The picture is stored before the count is raised, so the 101st add throws
+        ' IndexOutOfRangeException and leaves the count at 100.
+        myUserImage(intUserImageNum + 1) = image
         intUserImageNum += 1
-        myUserImage(intUserImageNum) = image
     End Sub
     Public Sub undo()
         ' With no pictures, undo does nothing.
@@ -528,9 +529,11 @@ Public Class UserImages
         End If
     End Sub
     Public Function Clone() As UserImages
-        ' MemberwiseClone is shallow: the clone shares both image arrays with the original, so
-        ' adding or undoing on one writes into the other's slots while each keeps its own count.
-        Return DirectCast(MemberwiseClone(), UserImages)
+        ' The clone shares the three pictures, but gets its own copy of the placed pictures, so
+        ' adding or undoing on one leaves the other's slots alone.
+        Dim c As UserImages = DirectCast(MemberwiseClone(), UserImages)
+        c.myUserImage = CType(myUserImage.Clone(), AUserImage())
+        Return c
     End Function
 End Class
 Public Class DrawWakuse

@@ -46,8 +46,8 @@ Public Class UserLines
 	End Sub
 	
 	Public Sub addLine(ByVal userLine As AUserLine)
+		myUserLine(intLinesNum + 1) = userLine
 		intLinesNum = intLinesNum + 1
-		myUserLine(intLinesNum) = userLine
 	End Sub
 	
 	''' <summary>

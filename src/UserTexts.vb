@@ -4,7 +4,7 @@ Imports System.Drawing.Drawing2D
 
 ''' <summary>
 ''' Labels sit in slots 1 to 100, and slot 0 is never used. textsNum is both the count and the last
-''' used index, so a 101st addText raises IndexOutOfRangeException.
+''' used index, so a 101st addText raises IndexOutOfRangeException and leaves the count at 100.
 ''' </summary>
 Public Class UserTexts
 	Private myUserText(100) As AUserText
@@ -109,8 +109,8 @@ Public Class UserTexts
 	End Sub
 	
 	Public Sub addText(ByVal userText As AUserText)
+		myUserText(intTextsNum + 1) = userText
 		intTextsNum = intTextsNum + 1
-		myUserText(intTextsNum) = userText
 	End Sub
 	
 	Public Sub draw(ByVal page As Integer, ByVal g As System.Drawing.Graphics, ByVal zoom As Double)

@@ -120,6 +120,36 @@ Public Class GlobeNetTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' 列 7 の北の三角形から継ぎ目の向こうの列 0 の赤道帯へ、赤道帯の中で辺を越える星座線：
+    ''' 両端の列の近くにだけ描かれ、展開図の中ほど（列 1～6）を横切らない。
+    ''' </summary>
+    <Fact>
+    Public Sub ALineFromTheSeamTriangleIntoTheBandStaysByTheSeam()
+        Dim tm As New TenshogiMain()
+        Dim z As TenkyuZahyo = tm.zahyo
+        Dim a, b As TenmonLib.stcSekkeiSekiiZahyo
+        a.setValue(21.5, 30)
+        b.setValue(0.3, -20)
+        Assert.Equal(7, z.toTenkyugi(a).pNum)
+        Assert.Equal(-2, z.toTenkyugi(a).ptype)
+        Assert.Equal(0, z.toTenkyugi(b).pNum)
+        Assert.Equal(0, z.toTenkyugi(b).ptype)
+        Dim bmp As New Bitmap(z.width, z.height)
+        Using g As Graphics = Graphics.FromImage(bmp)
+            g.Clear(Color.White)
+            GetType(Seiza).GetMethod("DrawLineOnTenkyu", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                .Invoke(tm.tenkyu.seiza, New Object() {a, b, Pens.Black, g, 1.0})
+        End Using
+        Dim across As Integer = 0
+        For x As Integer = CInt(z.x0 + 1.5 * z.planeL) To CInt(z.x0 + 6.5 * z.planeL)
+            For y As Integer = CInt(z.y0 - 1.5 * z.planeL) To CInt(z.y0 + 0.5 * z.planeL)
+                If bmp.GetPixel(x, y).ToArgb = Color.Black.ToArgb Then across += 1
+            Next
+        Next
+        Assert.Equal(0, across)
+    End Sub
+
     '点 t の周り（±1 画素）に色 c の画素がある
     Private Shared Function hasColor(ByVal bmp As Bitmap, ByVal t As Zahyo.stcTenkyugiZahyo, ByVal c As Integer) As Boolean
         For x As Integer = CInt(Math.Floor(t.pX)) - 1 To CInt(Math.Floor(t.pX)) + 1

@@ -105,6 +105,9 @@ Public Class MainWindowTests
         f.RadioButtonCatalogHip.Checked = True
         Assert.Equal("hip_main", model(f).koses.catalogName)
         Assert.NotEqual(before, pixels(f.PictureBoxTenkyu))
+        'イェール輝星目録に戻すと、ヒッパルコス星表の星は残らない
+        f.RadioButtonCatalogYale.Checked = True
+        Assert.Equal(before, pixels(f.PictureBoxTenkyu))
         f.Close()
     End Sub
 

@@ -149,6 +149,23 @@ Public Class UserItemsTests
         f.Close()
     End Sub
 
+    ''' <summary>
+    ''' 百一枚目の画像は入らず、数は百のまま、図は描き直せる。
+    ''' </summary>
+    <Fact>
+    Public Sub APictureBeyondTheHundredthIsRefusedAndTheSheetsStillDraw()
+        Dim f = MainWindowTests.openForm()
+        Dim tg = model(f)
+        For i As Integer = 1 To 100
+            tg.userImages.addImage(New tenshogi.AUserImage With {.imageNum = 2, .page = 2, .x = i, .y = 10, .zoom = 0.1})
+        Next
+        f.ToolStripButtonImage2.PerformClick()
+        Assert.ThrowsAny(Of Exception)(Sub() click(f.PictureBoxKadai, 40, 50))
+        Assert.Equal(100, tg.userImages.imageNum)
+        f.ToolStripButtonDraw.PerformClick()
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub ClearRemovesEveryItem()
         Dim f = MainWindowTests.openForm()
