@@ -129,15 +129,14 @@ Partial Public Class Form1
 #Region "HDML タブ"
     ''' <summary>
     ''' HDML の文字（画面や資源のもの）を myHdml に入れる。openHdml と同じく '#' で始まる行を除いて
-    ''' 行をつなぐ（つなぎ目は空白）。setHdml は各行の一文字目を落とすので、改行のない一行にして
-    ''' 頭に空白を一つ置く。
+    ''' 行をつなぐ（つなぎ目は空白）。
     ''' </summary>
     Private Sub setHdmlFromText(ByVal text As String)
         Dim lines As New List(Of String)
         For Each line As String In text.Split(New String() {vbCrLf, vbLf, vbCr}, StringSplitOptions.None)
             If Not line.StartsWith("#") Then lines.Add(line)
         Next
-        myHdml.setHdml(" " & String.Join(" ", lines.ToArray))
+        myHdml.setHdml(String.Join(" ", lines.ToArray))
     End Sub
 
     ''' <summary>

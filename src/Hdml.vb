@@ -69,16 +69,14 @@ Public Class Hdml
     ''' holds the joined String.
     ''' </summary>
     Public Function setHdml(ByVal str As String)
-        Dim strAr() As String = str.Split(System.Environment.NewLine)
+        Dim strAr() As String = str.Split(New String() {System.Environment.NewLine}, StringSplitOptions.None)
         Dim i, ii As Integer
         Dim kaigyou As String
         ii = strAr.GetUpperBound(0)
         strHdml = ""
         For i = 0 To ii
-            ' Mid(…, 2) drops the first character of every piece, the first piece included. The
-            ' pieces are joined with no separator, so CRLF-separated input comes out with no line
-            ' breaks.
-            kaigyou = Strings.Mid(strAr(i), 2)
+            ' The lines are joined with no separator, so the input comes out with no line breaks.
+            kaigyou = strAr(i)
             strHdml &= kaigyou
         Next
         Return strHdml

@@ -193,6 +193,10 @@ Public Class Locations
       FileClose(s)
     Catch ex As Exception
       Dim y() As String
+      ' A file opened before the failure is closed, and the rows start again from the first.
+      FileClose(s)
+      k0 = 0
+      t = 0
       ' Any failure opening or reading the file falls back to the embedded copy. Splitting on Cr
       ' leaves each line's Lf at the front of tmp(0), which Val ignores. Index 0 is skipped as the
       ' header.

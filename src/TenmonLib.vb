@@ -779,9 +779,10 @@ Public Class TenmonLib
 		Bd = hi
 		Bf = g * 24
 		ji = Math.Floor(Bf)
-		' Minutes are rounded to the nearest whole minute and seconds are dropped.
+		' Minutes are rounded to the nearest whole minute and seconds are dropped. They are added
+		' to the hour, so a minute rounded up to 60 carries into the next hour.
 		hun = Math.Floor((Bf - ji) * 60 + 0.5)
-		gregorianDayJST = Date.Parse(Bm.ToString & "/" & By.ToString & "/" & Bd.ToString & " " & ji.ToString & ":" & hun.ToString)
+		gregorianDayJST = Date.Parse(Bm.ToString & "/" & By.ToString & "/" & Bd.ToString & " " & ji.ToString & ":00").AddMinutes(hun)
 		
 	End Function
 End Class

@@ -26,10 +26,13 @@ Public Class UserConColor2
                 Case clrColor1
                     Me.RadioButton1.Checked = True
                 Case clrColor2
+                    ' Checking a radio button from code does not raise Click, so the indexes are
+                    ' set here.
+                    intPrevIndex = intSelectedIndex
+                    intSelectedIndex = 2
                     Me.RadioButton2.Checked = True
                 Case Else
-                    ' Checking a radio button from code does not raise Click, so the index is set
-                    ' here.
+                    intPrevIndex = intSelectedIndex
                     intSelectedIndex = 2
                     Me.RadioButton2.BackColor = value
                     clrColor2 = clrSelectedColor
@@ -43,14 +46,15 @@ Public Class UserConColor2
             Return intSelectedIndex
         End Get
         Set(ByVal value As Integer)
-            ' Values outside 1 to 5 are ignored; 3 to 5 are stored but check neither button.
-            If value > 0 And value < 6 Then intSelectedIndex = value
-            Select Case intSelectedIndex
+            ' Values outside 1 to 5 are ignored; 3 to 5 are stored but check neither button. The
+            ' button is checked before the index is stored, so prevIndex keeps the one before.
+            Select Case value
                 Case Is = 1
                     Me.RadioButton1.Checked = True
                 Case Is = 2
-                    Me.RadioButton2.Checked = True
+                    selectedColor = clrColor2
             End Select
+            If value > 0 And value < 6 Then intSelectedIndex = value
         End Set
     End Property
     ''' <summary>直前の色の番号[1～5]</summary>

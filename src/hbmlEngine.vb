@@ -14,8 +14,10 @@ Public Class HbmlEngine
         Dim htbmlRegexp, attributeRegexp As System.Text.RegularExpressions.Regex
         Const tagRegexp As String = "<\s*(?<1>[^\s<>/]*)(?:\s+(?<2>[^\s<>][^<>]*[^\s<>])|\s*)"
         ' The closing tag must repeat the opening name through \1. Group 4 is the body text; group
-        ' 3 holds the nested tags and is filled only when the body contains tags.
-        Const holeRegexp As String = "\s*>\s*(?:(?<4>[^<>]*\S)|(?<4>[^<>]*)(?<3><.*>)[^<>]*)\s*</\s*\1\s*>"
+        ' 3 holds the nested tags and is filled only when the body contains tags. Group 3 is lazy,
+        ' so it ends at the first closing tag of that name and a sibling of the same name stays
+        ' apart.
+        Const holeRegexp As String = "\s*>\s*(?:(?<4>[^<>]*\S)|(?<4>[^<>]*)(?<3><.*?>)[^<>]*)\s*</\s*\1\s*>"
         ' A self-closed tag leaves groups 3 and 4 empty but still yields a "tag;value;" entry.
         Const slashEndRegexp As String = "\s*/>"
         Const strRegexp As String = tagRegexp & _

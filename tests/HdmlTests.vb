@@ -121,7 +121,7 @@ Public Class HdmlTests
         Dim f = MainWindowTests.openForm()
         Dim tg = MainWindowTests.model(f)
         f.ToolStripButtonNew.PerformClick()
-        '観測地・年月・色と、読み書きで失われていた設定（架台、名前の大きさ、輝き、線の太さ、0.1mm の直径）
+        '観測地・年月・色と、読み書きで失われていた設定（架台、名前の大きさ、輝きと実際の色、線の太さ、0.1mm の直径）
         f.ComboBoxKen.SelectedIndex = 0
         f.ComboBoxShi.SelectedIndex = 2
         f.ComboBoxYear.Text = "2031"
@@ -135,6 +135,10 @@ Public Class HdmlTests
         f.NumericUpDownWidthSekido.Value = 3
         f.NumericUpDownWidthMoon.Value = 4.5D
         f.NumericUpDownWidthWakuse.Value = 3.2D
+        f.NumericUpDownWidthKodo.Value = 2
+        f.NumericUpDownWidthSekkeiSekii.Value = 3
+        f.CheckBoxKoseRealColorShow.Checked = True
+        f.NumericUpDownSizeKisetsu.Value = 11
         Dim t As New tenshogi.AUserText With {.text = "わたしの天球儀", .page = 2, .fontSize = 14, .color = Color.Purple, .fontName = "IPAGothic"}
         t.x = 123.4F : t.y = 56.7F
         tg.userTexts.addText(t)
@@ -199,6 +203,18 @@ Public Class HdmlTests
         Assert.Equal(1, tg.userTexts.textsNum)
         Assert.Equal("", f.TextBoxHdmlFilename.Text)
         f.Close()
+    End Sub
+
+    ''' <summary>
+    ''' HDML の文字の読み方：setHdml は行をつなぐだけで字を落とさない。同じ名前の兄弟のタグは、
+    ''' 前のタグが中にタグを持っていても一つにまとまらない。
+    ''' </summary>
+    <Fact>
+    Public Sub HdmlTextIsReadWholeAndSiblingTagsStayApart()
+        Assert.Equal("<hdml ver=2.1> <a />", New tenshogi.Hdml().setHdml("<hdml ver=2.1>" & Environment.NewLine & " <a />"))
+        Dim entries = New tenshogi.HbmlEngine().getHtbml("<a><b x=1 /></a><a><c y=2 /></a>")
+        Assert.Equal(New String() {"a;value;", "a;b;x;1", "a;b;value;", "a;value;", "a;c;y;2", "a;c;value;"}, _
+                     entries.Skip(1).TakeWhile(Function(e) e IsNot Nothing).ToArray())
     End Sub
 
     <Fact>

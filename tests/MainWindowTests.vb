@@ -162,10 +162,18 @@ Public Class MainWindowTests
 
     ''' <summary>
     ''' スペクトル型の二色目「色の作成」：ダイアログで作った色で、その型の恒星がすぐ描かれる。
+    ''' コードから二色目を選んでも、選んだ番号・前の番号・色がそろう。
     ''' </summary>
     <Fact>
     Public Sub AColourMadeForASpectralTypeIsDrawnAtOnce()
         Dim f = openForm()
+        Dim k = f.UserConColor2SpectrumK
+        k.selectedColor = k.color2
+        Assert.Equal(2, k.selectedIndex)
+        Assert.Equal(1, k.prevIndex)
+        k.selectedIndex = 1
+        k.selectedIndex = 2
+        Assert.Equal(k.color2.ToArgb, k.selectedColor.ToArgb)
         f.CheckBoxKoseSpectrumShow.Checked = True
         f.CheckBoxKoseShineShow.Checked = False
         Dim made As Color = Color.FromArgb(250, 5, 250)
