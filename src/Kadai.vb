@@ -579,6 +579,7 @@ Public Class Kadai
 
         g.FillRectangle(br, x1 * zoom, y1 * zoom, w * zoom, h * zoom)
         g.DrawRectangle(pn, x1 * zoom, y1 * zoom, w * zoom, h * zoom)
+        br.Dispose()
     End Sub
 
     Private Sub drawRectangle1(pn As Pen, x As Single, width As Single, height As Single,
@@ -592,6 +593,7 @@ Public Class Kadai
         h = height
 
         g.DrawRectangle(pn, x1 * zoom, y1 * zoom, w * zoom, h * zoom)
+        br.Dispose()
     End Sub
     Private Sub drawEllipse1(pn As Pen, x As Single, y As Single, r As Single,
            g As System.Drawing.Graphics, zoom As Single)
@@ -635,6 +637,7 @@ Public Class Kadai
         pts(3) = pts(0)
         g.FillPolygon(br, pts)
         g.DrawPolygon(pn, pts)
+        br.Dispose()
     End Sub
 
     Private Sub drawTriangle1(pn As Pen,
@@ -660,6 +663,7 @@ Public Class Kadai
         End If
         pts(3) = pts(0)
         g.DrawPolygon(pn, pts)
+        br.Dispose()
 
     End Sub
     ''' <summary>
@@ -694,6 +698,7 @@ Public Class Kadai
 
 
         g.DrawPolygon(pn, pts)
+        br.Dispose()
     End Sub
 
     ''' <summary>
@@ -948,6 +953,9 @@ Public Class Kadai
 
         '向き
         drawHizukeNorishiro(x2, y2, r, g, zoom)
+        pnLine.Dispose()
+        pnChihei.Dispose()
+        br.Dispose()
     End Sub
 
     Private Sub drawChihei(pn As Pen, x As Single, y As Single, g As System.Drawing.Graphics, zoom As Single)
@@ -1035,6 +1043,9 @@ Public Class Kadai
         g.DrawRectangle(pn3, x1, y1, h, w * 2)
         g.DrawLine(pn5, x1 + h, y1, x2 + h, y2)
         g.DrawLine(pn4, x1 + h, y1, x2 + h, y2)
+        pn3.Dispose()
+        pn4.Dispose()
+        pn5.Dispose()
 
 
 
@@ -1047,12 +1058,13 @@ Public Class Kadai
         Dim angle As Integer
         Dim ft As Font
         Dim br As SolidBrush
-        Dim tm As Drawing2D.Matrix = New Drawing2D.Matrix()
+        Dim tm As Drawing2D.Matrix
         Dim rm As Drawing2D.Matrix = New Drawing2D.Matrix()
         Dim ps As PointF = New PointF()
         Dim stf As New StringFormat
 
-        ft = New Font(New FontFamily(strFontNameHoui), intFontSizeHoui * zoom, FontStyle.Regular)
+        Dim ff As New FontFamily(strFontNameHoui)
+        ft = New Font(ff, intFontSizeHoui * zoom, FontStyle.Regular)
         br = New SolidBrush(clrFontColorHoui)
 
         stf.Alignment = StringAlignment.Center
@@ -1080,6 +1092,9 @@ Public Class Kadai
         rm.Dispose()
         tm.Dispose()
         stf.Dispose()
+        ft.Dispose()
+        ff.Dispose()
+        br.Dispose()
 
     End Sub
 
@@ -1089,12 +1104,13 @@ Public Class Kadai
         Dim angle As Integer
         Dim ft As Font
         Dim br As SolidBrush
-        Dim tm As Drawing2D.Matrix = New Drawing2D.Matrix()
+        Dim tm As Drawing2D.Matrix
         Dim rm As Drawing2D.Matrix = New Drawing2D.Matrix()
         Dim ps As PointF = New PointF()
         Dim stf As New StringFormat
 
-        ft = New Font(New FontFamily(strFontNameHoui), intFontSizeHoui * zoom, FontStyle.Regular)
+        Dim ff As New FontFamily(strFontNameHoui)
+        ft = New Font(ff, intFontSizeHoui * zoom, FontStyle.Regular)
         br = New SolidBrush(clrFontColorHoui)
 
         stf.Alignment = StringAlignment.Center
@@ -1126,6 +1142,9 @@ Public Class Kadai
         rm.Dispose()
         tm.Dispose()
         stf.Dispose()
+        ft.Dispose()
+        ff.Dispose()
+        br.Dispose()
 
     End Sub
 
@@ -1316,6 +1335,8 @@ Public Class Kadai
                 x = drawText1(t1, x, intFontSizeMaker, strFontNameMaker, clrFontColorMaker, g, zoom)
             End If
         End If
+        pn1.Dispose()
+        bs1.Dispose()
 
     End Sub
 
@@ -1350,8 +1371,10 @@ Public Class Kadai
         y0 = myZahyo.y0
 
         y1 = CSng(fontSize * zoom)
-        ft = New Font(New FontFamily(fontName), y1, FontStyle.Regular)
-        ft2 = New Font(New FontFamily(strFontNameKoseSu), y1, FontStyle.Regular)
+        Dim ff As New FontFamily(fontName)
+        Dim ff2 As New FontFamily(strFontNameKoseSu)
+        ft = New Font(ff, y1, FontStyle.Regular)
+        ft2 = New Font(ff2, y1, FontStyle.Regular)
         br = New SolidBrush(fontColor)
         stf1.Alignment = StringAlignment.Near
         stf1.LineAlignment = StringAlignment.Near
@@ -1536,6 +1559,7 @@ Public Class Kadai
                                 ps = New PointF(x1, y1)
                                 rm.Reset()
                                 rm.RotateAt(-90, ps, Drawing2D.MatrixOrder.Append)
+                                tm.Dispose()
                                 tm = g.Transform
                                 g.Transform = rm
                                 g.DrawString(t1, ft, br, x1, y1, stf1)
@@ -1551,6 +1575,7 @@ Public Class Kadai
                 ps = New PointF(x1, y1)
                 rm.Reset()
                 rm.RotateAt(-90, ps, Drawing2D.MatrixOrder.Append)
+                tm.Dispose()
                 tm = g.Transform
                 g.Transform = rm
                 g.DrawString(t1, ft, br, x1, y1, stf1)
@@ -1560,11 +1585,17 @@ Public Class Kadai
             j = j + 1
         Loop
 
-        If flagText Then
-            rm.Dispose()
-            tm.Dispose()
-            stf1.Dispose()
-        End If
+        rm.Dispose()
+        tm.Dispose()
+        stf1.Dispose()
+        ft.Dispose()
+        ft2.Dispose()
+        ff.Dispose()
+        ff2.Dispose()
+        br.Dispose()
+        pnSpectrum.Dispose()
+        bsSpectrum.Dispose()
+        br0.Dispose()
 
         ' The column advance is the larger of 1.4 times the font size and half the font size plus
         ' r1 / zoom. r1 holds the zoomed radius of the last symbol, or 0 when the text had none.
@@ -1584,14 +1615,15 @@ Public Class Kadai
 
         Dim ft As Font
         Dim br As SolidBrush
-        Dim tm As Drawing2D.Matrix = New Drawing2D.Matrix()
+        Dim tm As Drawing2D.Matrix
         Dim rm As Drawing2D.Matrix = New Drawing2D.Matrix()
         Dim ps As PointF = New PointF()
         Dim stf1 As New StringFormat
         Dim x1, y1 As Single
 
 
-        ft = New Font(New FontFamily(fontName), size * zoom, FontStyle.Regular)
+        Dim ff As New FontFamily(fontName)
+        ft = New Font(ff, size * zoom, FontStyle.Regular)
         br = New SolidBrush(fontColor)
 
         stf1.LineAlignment = StringAlignment.Near
@@ -1616,6 +1648,9 @@ Public Class Kadai
         rm.Dispose()
         tm.Dispose()
         stf1.Dispose()
+        ft.Dispose()
+        ff.Dispose()
+        br.Dispose()
     End Sub
 
     Private Sub drawWave(pn As Pen, x1 As Single, y1 As Single, x2 As Single, y2 As Single, g As System.Drawing.Graphics, zoom As Single)

@@ -102,6 +102,7 @@ Public Class Koudou
         type0 = type
       Next
     End If
+    pen.Dispose()
   End Sub
 
 End Class

@@ -184,6 +184,8 @@ Public Class Sun
         ' d is 0, so the date is drawn unrotated. The size is passed as an Integer, so
         ' fontSize·zoom must round to at least 1.
         drawText(strText, d, x1, y1, size, fontColor, fontName, g)
+        myPen.Dispose()
+        mySBrush.Dispose()
 
     End Sub
 
@@ -192,7 +194,7 @@ Public Class Sun
     ''' afterwards.
     ''' </summary>
     Private Sub drawText(ByVal text As String, ByVal ang As Integer, ByVal x As Integer, ByVal y As Integer, ByVal size As Integer, ByVal fontColor As Color, ByVal fontName As String, ByVal g As Graphics)
-        Dim tfMtrx As New Matrix
+        Dim tfMtrx As Matrix
         Dim bfMtrx As New Matrix
         Dim wf As Font
         Dim w As New PointF
@@ -202,7 +204,8 @@ Public Class Sun
         strFormat.Alignment = StringAlignment.Center
         strFormat.LineAlignment = StringAlignment.Near
 
-        wf = New Font(New FontFamily(fontName), size, FontStyle.Regular)
+        Dim ff As New FontFamily(fontName)
+        wf = New Font(ff, size, FontStyle.Regular)
         w = New PointF(x, y)
         bfMtrx.Reset()
         bfMtrx.RotateAt(ang, w, MatrixOrder.Append)
@@ -215,6 +218,9 @@ Public Class Sun
         bfMtrx.Dispose()
         tfMtrx.Dispose()
         strFormat.Dispose()
+        wf.Dispose()
+        ff.Dispose()
+        brushFont.Dispose()
 
     End Sub
 

@@ -175,8 +175,11 @@ Public Class UserTexts
 					End If
 					g.DrawString(hansuu, hFont, MyBrush, x, y, moji)
 				End If
+				hFont.Dispose()
+				MyBrush.Dispose()
 			End If
 		Next 
+		moji.Dispose()
 		
 	End Sub
 	

@@ -262,6 +262,9 @@ Public Class Jikoku
                 drawText(moji, widthT1, drawX2, drawY2, drawFontSize, clrFontColor, strFontName, g)
             Next
         Next
+        myPen.Dispose()
+        brush.Dispose()
+        brushW.Dispose()
 
 
     End Sub
@@ -274,7 +277,7 @@ Public Class Jikoku
                          ByVal y As Integer, ByVal size As Integer, ByVal fontColor As Color, _
                          ByVal fontName As String, ByVal g As Graphics)
 
-        Dim p1 As Drawing2D.Matrix = New Drawing2D.Matrix
+        Dim p1 As Drawing2D.Matrix
         Dim myMatrix As Drawing2D.Matrix = New Drawing2D.Matrix
         Dim myFont As Font
         Dim myPoint As PointF = New PointF
@@ -287,7 +290,8 @@ Public Class Jikoku
         ' the mark and rotates about it.
         myStringFormat.LineAlignment = StringAlignment.Far
 
-        myFont = New Font(New FontFamily(fontName), CSng(size), FontStyle.Regular)
+        Dim myFamily As New FontFamily(fontName)
+        myFont = New Font(myFamily, CSng(size), FontStyle.Regular)
         myPoint = New PointF(x, y)
 
         myMatrix.Reset()                                         '変換行列の初期化
@@ -303,6 +307,9 @@ Public Class Jikoku
         myMatrix.Dispose()
         p1.Dispose()
         myStringFormat.Dispose()
+        myFont.Dispose()
+        myFamily.Dispose()
+        myBrush.Dispose()
 
     End Sub
 End Class
