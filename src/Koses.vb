@@ -273,6 +273,14 @@ Public Class Koses
         End If
       End If
     Next
+    pen.Dispose()
+    brush.Dispose()
+    brushNum.Dispose()
+    brush75.Dispose()
+    brush50.Dispose()
+    brush25.Dispose()
+    brush125.Dispose()
+    f.Dispose()
   End Sub
 
   ''' <summary>
@@ -412,6 +420,8 @@ Public Class Koses
         End If
       End If
     Next
+    pen.Dispose()
+    brush.Dispose()
   End Sub
 
   Public Function Clone() As Koses

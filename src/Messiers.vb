@@ -140,6 +140,7 @@ Public Class Messiers
                     ' The rotation angle is 0, and bfMtrx alone stands in place of g's transform
                     ' while the symbol is drawn. The saved transform is put back afterwards.
                     bfMtrx.RotateAt(tmpMgn, p, MatrixOrder.Append)
+                    tfMtrx.Dispose()
                     tfMtrx = g.Transform
                     g.Transform = bfMtrx
                     drawFace(i, myMessiers(i).type, x, y, tmpW, g)
@@ -170,6 +171,12 @@ Public Class Messiers
         '座標変換を解除
         bfMtrx.Dispose()
         tfMtrx.Dispose()
+        linePen.Dispose()
+        Brush.Dispose()
+        brName.Dispose()
+        brNum.Dispose()
+        fntNum.Dispose()
+        fmt.Dispose()
     End Sub
 
     ''' <summary>
@@ -266,6 +273,8 @@ Public Class Messiers
                 g.DrawEllipse(linePen, d - r4, y - r4, CSng(r4 * 2), CSng(r4 * 2))
 
         End Select
+        linePen.Dispose()
+        Brush.Dispose()
 
 
     End Sub

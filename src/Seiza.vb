@@ -264,6 +264,8 @@ Public Class Seiza
                 Next
             End If
         Next
+        p1.Dispose()
+        p2.Dispose()
     End Sub
 
     ''' <summary>
@@ -307,6 +309,7 @@ Public Class Seiza
                 Next
             Next
         End If
+        p1.Dispose()
     End Sub
 
     ''' <summary>
@@ -352,6 +355,7 @@ Public Class Seiza
                     DrawLineOnTenkyu(lp1, lp2, p1, g, zoom)
                 Next
             Next
+            p1.Dispose()
         End If
     End Sub
 
@@ -854,6 +858,7 @@ Public Class Seiza
                 Next
             End If
         Next
+        p1.Dispose()
     End Sub
 
     Private Sub DrawLineAroundPolaris(ByVal px As Single, ByVal py As Single, _

@@ -162,6 +162,8 @@ Public Class Chihei
             g.FillPolygon(fillBrush, myPointF)
             g.DrawPolygon(penHokui, myPointF)
         End With
+        penHokui.Dispose()
+        fillBrush.Dispose()
     End Sub
     Public Sub drawNan(ByVal g As Graphics, ByVal zoom As Double)
         Dim i As Integer
@@ -246,12 +248,14 @@ Public Class Chihei
             g.FillPolygon(fillBrush, myPointf)
             g.DrawPolygon(penHokui, myPointf)
         End With
+        penHokui.Dispose()
+        fillBrush.Dispose()
     End Sub
     Private Sub drawText(ByVal text As String, ByVal ang As Integer, ByVal x As Integer, _
       ByVal y As Integer, ByVal size As Integer, ByVal fontColor As Color, _
       ByVal fontName As String, ByVal g As Graphics)
         Dim mtx As New Drawing2D.Matrix()
-        Dim mtxCp As New Drawing2D.Matrix()
+        Dim mtxCp As Drawing2D.Matrix
         Dim pt As New PointF()
         Dim sf As New StringFormat()
         Dim br As New SolidBrush(fontColor)
@@ -260,7 +264,8 @@ Public Class Chihei
         sf.Alignment = StringAlignment.Center
         sf.LineAlignment = StringAlignment.Near
         ' New FontFamily throws ArgumentException when fontName is not an installed family.
-        myFont = New Font(New FontFamily(fontName), size, FontStyle.Regular)
+        Dim ff As New FontFamily(fontName)
+        myFont = New Font(ff, size, FontStyle.Regular)
         ' 回転の中心位置を決定するための設定
         pt = New PointF(x, y)
         ' 回転をセット
@@ -284,6 +289,9 @@ Public Class Chihei
         ' unaffected.
         mtxCp.Dispose()
         sf.Dispose()
+        br.Dispose()
+        myFont.Dispose()
+        ff.Dispose()
 
     End Sub
 End Class
@@ -559,6 +567,10 @@ Public Class DrawWakuse
         Else
             g.DrawEllipse(pen, x - r, y - r, r * 2, r * 2)
         End If
+        br.Dispose()
+        br2.Dispose()
+        fillBrush.Dispose()
+        pen.Dispose()
 
     End Sub
     Public Sub drawJupiter(ByVal g As Graphics, ByVal ang As Integer, ByVal x As Integer, ByVal y As Integer, ByVal r As Integer, _
@@ -609,6 +621,10 @@ Public Class DrawWakuse
         g.Transform = mat
         mat2.Dispose()
         mat.Dispose()
+        br.Dispose()
+        br2.Dispose()
+        pen.Dispose()
+        pen2.Dispose()
     End Sub
     Public Sub drawVenus(ByVal g As Graphics, ByVal ang As Integer, ByVal x As Integer, ByVal y As Integer, ByVal r As Integer, _
        ByVal cl As Color, ByVal cl2 As Color, ByVal fill As Boolean)
@@ -683,6 +699,10 @@ Public Class DrawWakuse
         g.Transform = mat
         mat2.Dispose()
         mat.Dispose()
+        br.Dispose()
+        br2.Dispose()
+        pen.Dispose()
+        pen2.Dispose()
     End Sub
     Public Sub drawMars(ByVal g As Graphics, ByVal ang As Integer, ByVal x As Integer, ByVal y As Integer, ByVal r As Integer, _
        ByVal cl As Color, ByVal cl2 As Color, ByVal fill As Boolean)
@@ -739,6 +759,11 @@ Public Class DrawWakuse
         g.Transform = mat
         mat2.Dispose()
         mat.Dispose()
+        br.Dispose()
+        br2.Dispose()
+        br3.Dispose()
+        pen.Dispose()
+        pen2.Dispose()
     End Sub
     Public Sub drawSaturn(ByVal g As Graphics, ByVal ang As Integer, ByVal x As Integer, ByVal y As Integer, ByVal r As Integer, _
        ByVal cl As Color, ByVal cl2 As Color, ByVal fill As Boolean)
@@ -786,5 +811,9 @@ Public Class DrawWakuse
         g.Transform = mat
         mat2.Dispose()
         mat.Dispose()
+        br.Dispose()
+        br2.Dispose()
+        pen.Dispose()
+        pen2.Dispose()
     End Sub
 End Class
