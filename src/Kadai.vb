@@ -1585,9 +1585,16 @@ Public Class Kadai
             j = j + 1
         Loop
 
-        rm.Dispose()
-        tm.Dispose()
-        stf1.Dispose()
+        If flagText Then
+            rm.Dispose()
+            tm.Dispose()
+            stf1.Dispose()
+        Else
+            ' A text of symbols alone draws no character, and its matrices and format go here.
+            rm.Dispose()
+            tm.Dispose()
+            stf1.Dispose()
+        End If
         ft.Dispose()
         ft2.Dispose()
         ff.Dispose()

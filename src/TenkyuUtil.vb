@@ -580,7 +580,7 @@ Public Class DrawWakuse
         Dim pen As Pen = New Pen(cl)
         Dim pen2 As Pen = New Pen(br2, 2)
         '座標計算用のパラメータ宣言
-        Dim myZ As PointF = New PointF, mat As Drawing2D.Matrix = New Drawing2D.Matrix
+        Dim myZ As PointF = New PointF, mat As Drawing2D.Matrix
         Dim mat2 As Drawing2D.Matrix = New Drawing2D.Matrix
         myZ = New PointF(x, y) 'X,Yを座標として設定
         '座標を回転させる処理
@@ -634,7 +634,7 @@ Public Class DrawWakuse
         Dim pen As Pen = New Pen(cl)
         Dim pen2 As Pen = New Pen(cl2)
         '座標計算用のパラメータ宣言
-        Dim myZ As PointF = New PointF, mat As Drawing2D.Matrix = New Drawing2D.Matrix
+        Dim myZ As PointF = New PointF, mat As Drawing2D.Matrix
         Dim mat2 As Drawing2D.Matrix = New Drawing2D.Matrix
         myZ = New PointF(x, y) 'X,Yを座標として設定
         '座標を回転させる処理
@@ -712,7 +712,7 @@ Public Class DrawWakuse
         Dim pen As Pen = New Pen(cl)
         Dim pen2 As Pen = New Pen(br2, 2)
         '座標計算用のパラメータ宣言
-        Dim myZ As PointF = New PointF, mat As Drawing2D.Matrix = New Drawing2D.Matrix
+        Dim myZ As PointF = New PointF, mat As Drawing2D.Matrix
         Dim mat2 As Drawing2D.Matrix = New Drawing2D.Matrix
         myZ = New PointF(x, y) 'X,Yを座標として設定
         '座標を回転させる処理
@@ -772,7 +772,7 @@ Public Class DrawWakuse
         Dim pen As Pen = New Pen(cl)
         Dim pen2 As Pen = New Pen(br2, 2)
         '座標計算用のパラメータ宣言
-        Dim myZ As PointF = New PointF, mat As Drawing2D.Matrix = New Drawing2D.Matrix
+        Dim myZ As PointF = New PointF, mat As Drawing2D.Matrix
         Dim mat2 As Drawing2D.Matrix = New Drawing2D.Matrix
         myZ = New PointF(x, y) 'X,Yを座標として設定
         '座標を回転させる処理
