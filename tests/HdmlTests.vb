@@ -91,6 +91,9 @@ Public Class HdmlTests
         f.UsrConColorTenkyu.selectedIndex = 3
         f.CheckBoxKoseShineShow.Checked = False
         f.NumericUpDownWidthSekido.Value = 3
+        f.NumericUpDownWidthKodo.Value = 2
+        f.NumericUpDownWidthSekkeiSekii.Value = 3
+        f.CheckBoxKoseRealColorShow.Checked = True
         tg.userTexts.addText(New tenshogi.AUserText With {.text = "x", .page = 1, .fontSize = 10, .color = Color.Red})
         f.ToolStripButtonNew.PerformClick()
         '既定の設定は設計時の値と同じ。ただし ComboBoxFontLocation は所在地とその他の文字の両方の
@@ -121,7 +124,7 @@ Public Class HdmlTests
         Dim f = MainWindowTests.openForm()
         Dim tg = MainWindowTests.model(f)
         f.ToolStripButtonNew.PerformClick()
-        '観測地・年月・色と、読み書きで失われていた設定（架台、名前の大きさ、輝きと実際の色、線の太さ、0.1mm の直径）
+        '観測地・年月・色と、読み書きで失われていた設定（架台、名前の大きさ、輝き、線の太さ、0.1mm の直径）
         f.ComboBoxKen.SelectedIndex = 0
         f.ComboBoxShi.SelectedIndex = 2
         f.ComboBoxYear.Text = "2031"
@@ -135,9 +138,6 @@ Public Class HdmlTests
         f.NumericUpDownWidthSekido.Value = 3
         f.NumericUpDownWidthMoon.Value = 4.5D
         f.NumericUpDownWidthWakuse.Value = 3.2D
-        f.NumericUpDownWidthKodo.Value = 2
-        f.NumericUpDownWidthSekkeiSekii.Value = 3
-        f.CheckBoxKoseRealColorShow.Checked = True
         f.NumericUpDownSizeKisetsu.Value = 11
         Dim t As New tenshogi.AUserText With {.text = "わたしの天球儀", .page = 2, .fontSize = 14, .color = Color.Purple, .fontName = "IPAGothic"}
         t.x = 123.4F : t.y = 56.7F
