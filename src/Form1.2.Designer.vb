@@ -974,11 +974,11 @@ Partial Class Form1
         Me.NumericUpDownWidthMoon.Increment = New Decimal(New Integer() {1, 0, 0, 65536})
         Me.NumericUpDownWidthMoon.Location = New System.Drawing.Point(213, 14)
         Me.NumericUpDownWidthMoon.Maximum = New Decimal(New Integer() {10, 0, 0, 0})
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
-        InitializeComponentPart6()
+        InitializeShowStandTabs()
+        InitializePlanetColorTabs()
+        InitializeTextColorFontTabs()
+        InitializeLineTabMenusAndSheets()
+        InitializeHelpTabsAndForm()
     End Sub
 
 End Class

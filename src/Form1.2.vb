@@ -6,7 +6,7 @@ Partial Public Class Form1
        Inherits System.Windows.Forms.Form
 
 #Region "Windows フォーム デザイナで生成されたコード "
-       <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart3()
+       <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializePlanetColorTabs()
            Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 19.0!))
            Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle)
            Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle)

@@ -5,7 +5,7 @@ Partial Class Form1
     'Windows フォーム デザイナを使用して変更できます。  
     'コード エディタを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart2()
+    Private Sub InitializeShowStandTabs()
         Me.NumericUpDownWidthMoon.Minimum = New Decimal(New Integer() {2, 0, 0, 0})
         Me.NumericUpDownWidthMoon.Name = "NumericUpDownWidthMoon"
         Me.NumericUpDownWidthMoon.Size = New System.Drawing.Size(40, 20)

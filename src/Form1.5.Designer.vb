@@ -2,7 +2,7 @@ Partial Class Form1
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart6()
+    Private Sub InitializeHelpTabsAndForm()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.ToolStripHdml.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripHdmlButtonOpen, Me.ToolStripHdmlButtonSave, Me.ToolStripHdmlButtonClose, Me.toolStripSeparator25, Me.ToolStripHdmlButtonSetAndDraw, Me.ToolStripSeparator29})
         Me.ToolStripHdml.Location = New System.Drawing.Point(3, 3)
