@@ -4,7 +4,7 @@ Option Explicit On
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region "Form1分割部分"
+#Region "フォームの変数・定数"
 
     Dim myTenshogi As TenshogiMain
     Dim myHowtoMake As HowtoMake
@@ -73,6 +73,7 @@ Partial Public Class Form1
     Const B4Hight As Integer = 361
 #End Region
 
+    'Windows フォーム デザイナーで必要です。
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents PictureBoxTenkyu As System.Windows.Forms.PictureBox

@@ -51,6 +51,4 @@ Partial Public Class Form1
         End If
         MyBase.Dispose(disposing)
     End Sub
-
-    'Windows フォーム デザイナーで必要です。
 End Class
