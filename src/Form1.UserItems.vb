@@ -235,7 +235,7 @@ Partial Public Class Form1
             lb.Visible = False
             Exit Sub
         End If
-        Dim size As Single = CSng(NumericUpDownFontSizeOnBar.Value * myTenshogi.zoom)
+        Dim size As Single = NumericUpDownFontSizeOnBar.Value * myTenshogi.zoom
         If lb.Font.Name <> ComboBoxFontNameOnBar.Text Or lb.Font.Size <> size Then
             lb.Font = New Font(ComboBoxFontNameOnBar.Text, size)
         End If
@@ -295,8 +295,8 @@ Partial Public Class Form1
         Dim ut As New AUserText
         ut.page = page
         ut.text = moji
-        ut.x = CSng(x / myTenshogi.zoom - myTenshogi.zahyo.x0)
-        ut.y = CSng(y / myTenshogi.zoom)
+        ut.x = x / myTenshogi.zoom - myTenshogi.zahyo.x0
+        ut.y = y / myTenshogi.zoom
         ut.color = clrUserItem
         ut.fontName = ComboBoxFontNameOnBar.Text
         ut.fontSize = CInt(NumericUpDownFontSizeOnBar.Value)

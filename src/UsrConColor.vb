@@ -110,7 +110,7 @@ Public Class UsrConColor
     ''' </summary>
     Private Sub RadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged, RadioButton2.CheckedChanged, RadioButton3.CheckedChanged, RadioButton4.CheckedChanged
         Dim rb As RadioButton = CType(sender, RadioButton)
-        If rb.Checked Then selectIndex(CInt(rb.TabIndex), sender, e)
+        If rb.Checked Then selectIndex(rb.TabIndex, sender, e)
     End Sub
 
     ''' <summary>
