@@ -18,7 +18,7 @@ Public Class TenshogiMain
 
     ''' <summary>
     ''' Every part gets the same TenkyuZahyo instance, so a coordinate change made through zahyo
-    ''' reaches the chart, the exercise sheet and all user items alike.
+    ''' reaches the chart, the stand and all user items alike.
     ''' </summary>
     Public Sub New()
         myTenkyu = New Tenkyu(myZahyo)
@@ -159,7 +159,7 @@ Public Class TenshogiMain
         myTenkyu.month = Me.month
         myTenkyu.draw(g, sngZoom)
         ' The first argument selects the sheet: 1 for the sky chart, 3 for the difference chart, 2
-        ' for the exercise sheet.
+        ' for the stand.
         myUserLines.draw(1, g, sngZoom)
         myUserTexts.draw(1, g, sngZoom)
         myUserImages.draw(1, g, sngZoom)
