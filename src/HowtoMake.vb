@@ -69,8 +69,8 @@ Public Class HowtoMake
                 drawText(g, s(1), fText, x, y + mm(7), w - pic - mm(5), z)
                 y += mm(StepMm)
             Next
-            Dim num As String = page.ToString & " / " & pageCount.ToString
-            g.DrawString(num, fText, Brushes.Gray, (x + w / 2 - g.MeasureString(num, fText).Width / z / 2) * z, mm(PageHeightMm - 10) * z)
+            Dim pageLabel As String = page.ToString & " / " & pageCount.ToString
+            g.DrawString(pageLabel, fText, Brushes.Gray, (x + w / 2 - g.MeasureString(pageLabel, fText).Width / z / 2) * z, mm(PageHeightMm - 10) * z)
         End Using
     End Sub
 
