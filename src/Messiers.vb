@@ -95,7 +95,7 @@ Public Class Messiers
         Dim linePen As New Pen(color)
         Dim Brush As New SolidBrush(color)
         Dim i As Integer
-        Dim tmpX, tmpY, tmpMgn, tmpW, tmpName As Single
+        Dim tenkyuX, tenkyuY, ang, faceR, labelOffset As Single
         Dim brName As New SolidBrush(nameFontColor)
         Dim brNum As New SolidBrush(numFontColor)
         Dim fntNum As New Font(numFontName, CSng(numFontSize * zoom))
@@ -128,26 +128,26 @@ Public Class Messiers
                 ' When the filter is on, only objects whose magnitude is no larger than minTokyu,
                 ' that is no fainter, are drawn.
                 If (minTokyu >= tkyu And minMagShow = True) Or minMagShow = False Then
-                    tmpX = CSng(zahyo.toTenkyugi(myMessiers(i).sekkeiSekii).pX)
-                    tmpY = CSng(zahyo.toTenkyugi(myMessiers(i).sekkeiSekii).pY)
-                    tmpMgn = 0
-                    tmpW = CSng(r * zoom)
-                    x = CSng(tmpX * zoom)
-                    y = CSng(tmpY * zoom)
+                    tenkyuX = CSng(zahyo.toTenkyugi(myMessiers(i).sekkeiSekii).pX)
+                    tenkyuY = CSng(zahyo.toTenkyugi(myMessiers(i).sekkeiSekii).pY)
+                    ang = 0
+                    faceR = CSng(r * zoom)
+                    x = CSng(tenkyuX * zoom)
+                    y = CSng(tenkyuY * zoom)
                     p.X = x
                     p.Y = y
                     bfMtrx.Reset()
                     ' The rotation angle is 0, and bfMtrx alone stands in place of g's transform
                     ' while the symbol is drawn. The saved transform is put back afterwards.
-                    bfMtrx.RotateAt(tmpMgn, p, MatrixOrder.Append)
+                    bfMtrx.RotateAt(ang, p, MatrixOrder.Append)
                     tfMtrx.Dispose()
                     tfMtrx = g.Transform
                     g.Transform = bfMtrx
-                    drawFace(i, myMessiers(i).type, x, y, tmpW, g)
+                    drawFace(i, myMessiers(i).type, x, y, faceR, g)
                     g.Transform = tfMtrx
-                    tmpName = offset
+                    labelOffset = offset
                     If numShow Then
-                        drawNum(i, x, y, fntNum, brNum, fmt, tmpName, g, zoom)
+                        drawNum(i, x, y, fntNum, brNum, fmt, labelOffset, g, zoom)
                     End If
                     If nameShow Then
                         name = myMessiers(i).name
@@ -156,14 +156,14 @@ Public Class Messiers
                         ' twice.
                         If i = 60 Then
                             name = myMessiers(87).name & "(M87)"
-                            tmpName = offset2
+                            labelOffset = offset2
                         ElseIf i = 87 Then
                             name = ""
                         Else
-                            tmpName = offset1
+                            labelOffset = offset1
                         End If
                         ' Point takes whole numbers, so the label position is rounded to a pixel.
-                        g.DrawString(name, fntNum, brName, New Point(x, y + tmpName * zoom), fmt)
+                        g.DrawString(name, fntNum, brName, New Point(x, y + labelOffset * zoom), fmt)
                     End If
                 End If
             End If
