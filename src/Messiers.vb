@@ -128,8 +128,8 @@ Public Class Messiers
                 ' When the filter is on, only objects whose magnitude is no larger than minTokyu,
                 ' that is no fainter, are drawn.
                 If (minTokyu >= tkyu And minMagShow = True) Or minMagShow = False Then
-                    tenkyuX = CSng(zahyo.toTenkyugi(myMessiers(i).sekkeiSekii).pX)
-                    tenkyuY = CSng(zahyo.toTenkyugi(myMessiers(i).sekkeiSekii).pY)
+                    tenkyuX = zahyo.toTenkyugi(myMessiers(i).sekkeiSekii).pX
+                    tenkyuY = zahyo.toTenkyugi(myMessiers(i).sekkeiSekii).pY
                     ang = 0
                     faceR = CSng(r * zoom)
                     x = CSng(tenkyuX * zoom)
@@ -194,83 +194,83 @@ Public Class Messiers
             Case "SR" '超新星残骸
                 r4 = CSng(r * 0.8)
                 linePen.DashStyle = Drawing2D.DashStyle.Dash
-                g.DrawEllipse(linePen, x - r4, y - r4, CSng(r4 * 2), CSng(r4 * 2))
+                g.DrawEllipse(linePen, x - r4, y - r4, r4 * 2, r4 * 2)
                 ' The pen's dash style is reset here so the other symbols are drawn solid.
                 linePen.DashStyle = Drawing2D.DashStyle.Solid
 
             Case "PN" '惑星状星雲
                 r4 = CSng(r * 0.8)
-                r2 = CSng(r4 / 2)
-                g.DrawEllipse(linePen, x - r4, y - r4, CSng(r4 * 2), CSng(r4 * 2))
-                g.DrawEllipse(linePen, x - r2, y - r2, CSng(r2 * 2), CSng(r2 * 2))
+                r2 = r4 / 2
+                g.DrawEllipse(linePen, x - r4, y - r4, r4 * 2, r4 * 2)
+                g.DrawEllipse(linePen, x - r2, y - r2, r2 * 2, r2 * 2)
 
             ' Draws diagonal chords of a circle of radius r, each on the line X + Y = a, spaced
             ' r/3 apart. With a starting at √2·r, eight chords fit before a drops below −√2·r.
             Case "DN" 'ディフューズネビュラ
-                r6 = CSng(r / 3)
+                r6 = r / 3
                 For i = 1 To 20
                     a = CSng(Math.Sqrt(2) * r - (r6 * i))
                     If a < -Math.Sqrt(2) * r Then Exit For
                     b = CSng(-a / 2 + Math.Sqrt(r * r / 2 - (a * a) / 4))
                     t = CSng(-a / 2 - Math.Sqrt(r * r / 2 - (a * a) / 4))
-                    m = CSng(b + a)
-                    k = CSng(t + a)
+                    m = b + a
+                    k = t + a
                     g.DrawLine(linePen, x - b, y + m, x - t, y + k)
                 Next 'i
 
             ' Draws a centre circle of radius r/4 and four more of the same size at 2r/3, placed
             ' every 90°.
             Case "OC" 'オープンクラスター
-                r2 = CSng(r * 2 / 3)
-                r4 = CSng(r / 4)
-                r6 = CSng(r / 4)
-                g.DrawEllipse(linePen, x - r4, y - r4, CSng(r4 * 2), CSng(r4 * 2))
+                r2 = r * 2 / 3
+                r4 = r / 4
+                r6 = r / 4
+                g.DrawEllipse(linePen, x - r4, y - r4, r4 * 2, r4 * 2)
                 d = CSng(2 * Math.PI / 4)
                 For i = 0 To 3
                     t = CSng(x + Math.Cos(d * i) * r2)
                     k = CSng(y + Math.Sin(d * i) * r2)
-                    g.DrawEllipse(linePen, t - r6, k - r6, CSng(r6 * 2), CSng(r6 * 2))
+                    g.DrawEllipse(linePen, t - r6, k - r6, r6 * 2, r6 * 2)
                 Next 'i
 
             ' Draws a centre circle of radius r/3 and six circles of radius r/6 at 2r/3, placed
             ' every 60°.
             Case "GC" 'グロブラ－クラスター
-                r2 = CSng(r * 2 / 3)
-                r4 = CSng(r / 3)
-                r6 = CSng(r / 6)
-                g.DrawEllipse(linePen, x - r4, y - r4, CSng(r4 * 2), CSng(r4 * 2))
+                r2 = r * 2 / 3
+                r4 = r / 3
+                r6 = r / 6
+                g.DrawEllipse(linePen, x - r4, y - r4, r4 * 2, r4 * 2)
                 d = CSng(2 * Math.PI / 6)
                 For i = 0 To 5
                     t = CSng(x + Math.Cos(d * i) * r2)
                     k = CSng(y + Math.Sin(d * i) * r2)
-                    g.DrawEllipse(linePen, t - r6, k - r6, CSng(r6 * 2), CSng(r6 * 2))
+                    g.DrawEllipse(linePen, t - r6, k - r6, r6 * 2, r6 * 2)
                 Next 'i
 
             Case "SG" 'スパイラル銀河
-                r4 = CSng(r / 4 * 5)
+                r4 = r / 4 * 5
                 ' M31 gets a symbol 2r across in place of 5r/4.
                 If n = 31 Then
-                    r4 = CSng(r * 2)
+                    r4 = r * 2
                 End If
                 ' The two half arcs are offset in opposite directions, forming an S around a small
                 ' centre circle.
                 g.DrawArc(linePen, x - (r4 / 4 * 3), y - (r4 / 2), r4, r4, 0, 180)
                 g.DrawArc(linePen, x - (r4 / 4), y - (r4 / 2), r4, r4, 180, 180)
-                g.DrawEllipse(linePen, x - (r4 / 4), y - (r4 / 4), CSng(r4 / 2), CSng(r4 / 2))
+                g.DrawEllipse(linePen, x - (r4 / 4), y - (r4 / 4), r4 / 2, r4 / 2)
 
             Case "EG", "IG", "LG" '楕円銀河、不定形銀河、レンズ状銀河
-                r4 = CSng(r / 2)
-                r2 = CSng(r)
-                g.DrawEllipse(linePen, x - r2, y - r4, CSng(r2 * 2), CSng(r4 * 2))
+                r4 = r / 2
+                r2 = r
+                g.DrawEllipse(linePen, x - r2, y - r4, r2 * 2, r4 * 2)
 
             Case "BM" 'バイナリ銀河
-                r4 = CSng(r / 2)
+                r4 = r / 2
                 ' From here on r holds the left circle's centre x, not the radius. The two circles
                 ' of radius r/2 touch at x.
-                r = CSng(x - r4)
-                d = CSng(x + r4)
-                g.DrawEllipse(linePen, r - r4, y - r4, CSng(r4 * 2), CSng(r4 * 2))
-                g.DrawEllipse(linePen, d - r4, y - r4, CSng(r4 * 2), CSng(r4 * 2))
+                r = x - r4
+                d = x + r4
+                g.DrawEllipse(linePen, r - r4, y - r4, r4 * 2, r4 * 2)
+                g.DrawEllipse(linePen, d - r4, y - r4, r4 * 2, r4 * 2)
 
         End Select
         linePen.Dispose()
@@ -332,7 +332,7 @@ Public Class Messiers
         If messiers2 <> "" Then
             ' The second line sits one font size lower. With offset 5 and numFontSize 6 it lands
             ' 11 below the centre, times zoom.
-            offset2 = CSng(offset + numFontSize)
+            offset2 = offset + numFontSize
             g.DrawString(messiers2, fnt, br_fnt, New Point(x1, y1 + offset2 * zoom), fmt)
             messiers2 = ""
         End If

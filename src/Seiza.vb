@@ -974,7 +974,7 @@ Public Class Seiza
         ' Returns the x where the line through (x, y) and (henkan_x, henkan_y) reaches tochu_y.
         ' For example, (0, 0) and (10, 20) at y 10 give 5. A horizontal line returns henkan_x.
         If henkan_y - y <> 0 Then
-            GetTochuX = CSng((henkan_x - x) * (tochu_y - y) / (henkan_y - y) + x)
+            GetTochuX = (henkan_x - x) * (tochu_y - y) / (henkan_y - y) + x
         Else
             GetTochuX = henkan_x
         End If

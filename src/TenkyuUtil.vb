@@ -785,7 +785,7 @@ Public Class DrawWakuse
         Dim rax, ray, rbx, rby As Single
         Dim saox, saoy, sbox, sboy As Single
         rax = CSng((r / 2) * 3.0)
-        ray = CSng(rax / 4)
+        ray = rax / 4
         rbx = CSng(rax * 0.8)
         rby = CSng(ray * 0.8)
         ' The ring sizes are taken from the full r before the body shrinks to 3/4: r = 20 gives
