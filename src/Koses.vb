@@ -194,8 +194,8 @@ Public Class Koses
     Dim myX As Single
     Dim myY As Single
     Dim myPX As Single
-    Dim myPXAroundPolaris As Single
-    Dim myPYAroundPolaris As Single
+    Dim myTenkyuX As Single
+    Dim myTenkyuY As Single
     Dim pen As Pen
     Dim brush As SolidBrush, brushNum As SolidBrush, brush75 As SolidBrush, brush50 As SolidBrush
     Dim brush25 As SolidBrush, brush125 As SolidBrush
@@ -216,11 +216,11 @@ Public Class Koses
       If myKose(k) IsNot Nothing Then
         myTokyu = myKose(k).tokyu
         myPX = getKoseR(myTokyu, widthAsMagShow)
-        myPXAroundPolaris = zahyo.toTenkyugi(myKose(k).sekkeiSekii).pX
-        myPYAroundPolaris = zahyo.toTenkyugi(myKose(k).sekkeiSekii).pY
+        myTenkyuX = zahyo.toTenkyugi(myKose(k).sekkeiSekii).pX
+        myTenkyuY = zahyo.toTenkyugi(myKose(k).sekkeiSekii).pY
         myR = myPX * zoom
-        myX = myPXAroundPolaris * zoom
-        myY = myPYAroundPolaris * zoom
+        myX = myTenkyuX * zoom
+        myY = myTenkyuY * zoom
 
         ' A larger magnitude is fainter; stars fainter than minTokyu are not drawn.
         If myTokyu <= minTokyu Then
@@ -373,8 +373,8 @@ Public Class Koses
     Dim myX As Single
     Dim myY As Single
     Dim myPX As Single
-    Dim myPXAroundPolaris As Single
-    Dim myPYAroundPolaris As Single
+    Dim myTenkyuX As Single
+    Dim myTenkyuY As Single
     Dim pen As Pen
     Dim brush As SolidBrush
     Dim x0 As Single, y0 As Single, pp As Single
@@ -399,13 +399,13 @@ Public Class Koses
           End If
           myPX = width / 2 / 13.0 * (13.0 - r * 2)
         End If
-        myPXAroundPolaris = zahyo.toTenkyugi(myKose(k).sekkeiSekii).pX
-        myPYAroundPolaris = zahyo.toTenkyugi(myKose(k).sekkeiSekii).pY
+        myTenkyuX = zahyo.toTenkyugi(myKose(k).sekkeiSekii).pX
+        myTenkyuY = zahyo.toTenkyugi(myKose(k).sekkeiSekii).pY
 
         If zahyo.toTenkyugi(myKose(k).sekkeiSekii).ptype = -3 Then
           myR = myPX * zoom
-          myX = (myPXAroundPolaris - x0 - pp * 2.5 + px)
-          myY = py - (y0 - myPYAroundPolaris - pp * 2)
+          myX = (myTenkyuX - x0 - pp * 2.5 + px)
+          myY = py - (y0 - myTenkyuY - pp * 2)
           myX = myX * zoom
           myY = myY * zoom
           If myKose(k).tokyu <= minTokyu Then
