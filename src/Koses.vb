@@ -12,8 +12,6 @@ Public Class Koses
   Private bolShineShow As Boolean
 
   Public Sub New(ByVal myZahyo As TenkyuZahyo, ByVal myCatalogName As String)
-    Dim kp As System.Windows.Forms.ProgressBar = Nothing
-
     zahyo = myZahyo
     t = New TenmonLib
     ' Observation time defaults to 20:00 today.
@@ -49,7 +47,7 @@ Public Class Koses
     ' Z covers unknown spectral types and takes the base colour as set at construction.
     Me.Item("Z") = color
 
-    setCatalog(myCatalogName, kp)
+    setCatalog(myCatalogName, Nothing)
   End Sub
 
   Public Property shineShow() As Boolean
