@@ -205,7 +205,7 @@ Public Class Seiza
         Dim lp2 As TenmonLib.stcSekkeiSekiiZahyo
         Dim p1 As New Pen(clrKisetsuColor)
         Dim p2 As Pen
-        Dim pkisetu As Pen
+        Dim pen As Pen
 
         p1.Width = intKisetsuWidth
         p2 = New Pen(clrColor)
@@ -235,15 +235,15 @@ Public Class Seiza
             Dim strPattern() As String = strSeiza(i).Split(",")
             ' The kind test below groups as (show and kind 1) or (KisetsuShow and kind 3), because
             ' And binds tighter than Or.
-            pkisetu = p2
+            pen = p2
             '読込前のクリア
             If bolShow And strPattern(0) = 1 Or _
                 bolKisetsuShow And strPattern(0) = 3 Then
 
                 If strPattern(0) = 1 Then
-                    pkisetu = p2
+                    pen = p2
                 ElseIf strPattern(0) = 3 Then
-                    pkisetu = p1
+                    pen = p1
                 End If
 
                 For j = 1 To strPattern.GetUpperBound(0)
@@ -258,7 +258,7 @@ Public Class Seiza
                         ' DrawLineOnTenkyu reorders the pair by panel itself before drawing.
                         lp1 = myKoses(lngStarNum).sekkeiSekii()
                         lp2 = myKoses(lngPreviousStarNum).sekkeiSekii()
-                        DrawLineOnTenkyu(lp1, lp2, pkisetu, g, zoom)
+                        DrawLineOnTenkyu(lp1, lp2, pen, g, zoom)
                     End If
                     lngPreviousStarNum = lngStarNum
                 Next
