@@ -91,7 +91,6 @@ Public Class Koudou
         p.setRadValue(r, r0)
         x = myZahyo.toTenkyugi(p).pX * zoom
         y = myZahyo.toTenkyugi(p).pY * zoom
-        Dim num As Integer = myZahyo.toTenkyugi(p).pNum
         type = myZahyo.toTenkyugi(p).ptype
         ' A segment is skipped after a jump wider than a quarter of the plane or a change of
         ' projection type, so points that wrap round the chart are never joined.

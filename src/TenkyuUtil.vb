@@ -78,7 +78,6 @@ Public Class Chihei
         Dim ang As Integer
         Dim strMoji As String
         Dim fontSize2 As Integer
-        Dim x0, y0, memoriR As Integer
         Dim myZ As New TenmonLib.stcSekkeiSekiiZahyo() '計算用構造体
         Dim penHokui As Pen = New Pen(clrColor)
         Dim fillBrush As Brush = New SolidBrush(Color.White)
@@ -86,9 +85,6 @@ Public Class Chihei
         With myZahyo
             ' hokuiDo is in degrees; everything below works in radians.
             phi = sngHokuiDo * P / 180.0#
-            x0 = .x0
-            y0 = .y0
-            memoriR = .memoriR
             ' With ak fixed at 90°, t2 reduces to -cos(phi)·cos(th) and ph2 to sin(phi)·cos(th),
             ' with th stepping one degree per point.
             ak = P / 2
