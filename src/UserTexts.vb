@@ -117,7 +117,7 @@ Public Class UserTexts
 		
 		Dim i, x, y, xx As Integer
 		Dim MyBrush As Brush
-		Dim hansuu As String
+		Dim strText As String
 		Dim hFont As System.Drawing.Font
 		Dim moji As New System.Drawing.StringFormat
 		
@@ -137,8 +137,8 @@ Public Class UserTexts
 					hFont = New System.Drawing.Font(New System.Drawing.FontFamily(myUserText(i).fontName), myUserText(i).fontSize * zoom)
 				End Try
 				
-				hansuu = myUserText(i).text
-				hansuu = getTagtoMyString(hansuu)
+				strText = myUserText(i).text
+				strText = getTagtoMyString(strText)
 				x = CInt(myUserText(i).p1.X)
 				y = CInt(myUserText(i).p1.Y)
 				
@@ -151,7 +151,7 @@ Public Class UserTexts
 					' after.
 					g.TranslateTransform(xxx, yyy)
 					g.RotateTransform(-90)
-					g.DrawString(hansuu, hFont, MyBrush, 0, 0)
+					g.DrawString(strText, hFont, MyBrush, 0, 0)
 					g.RotateTransform(90)
 					g.TranslateTransform(-xxx, -yyy)
 				Else
@@ -173,7 +173,7 @@ Public Class UserTexts
 						' Chart height minus y, so y is the distance from the bottom edge.
 						y = CInt((myZahyo.height - y) * zoom)
 					End If
-					g.DrawString(hansuu, hFont, MyBrush, x, y, moji)
+					g.DrawString(strText, hFont, MyBrush, x, y, moji)
 				End If
 				hFont.Dispose()
 				MyBrush.Dispose()
