@@ -160,7 +160,7 @@ Partial Public Class Form1
         xFont(ComboBoxName, kd.solidName)
         xChk(CheckBoxUserTitle, kd.userShow)
         xText(TextBoxUserText, kd.userText)
-        xChk(CheckBoxYear, kd.yaerShow)
+        xChk(CheckBoxYear, kd.yearShow)
         xNum(NumericUpDownWakuWidth, tg.zahyo.memorikanWidth, mmToPx)
         xNum(NumericUpDownYohakuWidth, tg.zahyo.memorikanYohaku, mmToPx)
 

@@ -178,7 +178,7 @@ Public Class Hdml
         strHdml &= "   <horizon show=" & tg.kadai.chiheiShow.ToString & " color=" & toHtmlColor(tg.kadai.ChiheiLineColor) & " width=" & tg.kadai.ChiheiLineWidth.ToString & " style=" & toLineStyleWave(tg.kadai.ChiheiLineStyle) & " />" & System.Environment.NewLine
         strHdml &= "   <compass show=" & tg.kadai.houiShow.ToString & " northShow=" & tg.kadai.kitaShow.ToString & " color=" & toHtmlColor(tg.kadai.fontColorHoui) & " size=" & Int(tg.kadai.fontSizeHoui * pxToPt + 0.3).ToString & " font=" & ControlChars.Quote & tg.kadai.fontNameHoui & ControlChars.Quote & " />" & System.Environment.NewLine
         strHdml &= "   <location show=" & tg.kadai.locationShow.ToString & " color=" & toHtmlColor(tg.kadai.fontColorLocation) & " size=" & tg.kadai.fontSizeLocation.ToString & " font=" & ControlChars.Quote & tg.kadai.fontNameLocation & ControlChars.Quote & " />" & System.Environment.NewLine
-        strHdml &= "   <yearMonth show=" & tg.kadai.yaerShow.ToString & " color=" & toHtmlColor(tg.kadai.fontColorYearMonth) & " size=" & tg.kadai.fontSizeYearMonth.ToString & " font=" & ControlChars.Quote & tg.kadai.fontNameYearMonth & ControlChars.Quote & " />" & System.Environment.NewLine
+        strHdml &= "   <yearMonth show=" & tg.kadai.yearShow.ToString & " color=" & toHtmlColor(tg.kadai.fontColorYearMonth) & " size=" & tg.kadai.fontSizeYearMonth.ToString & " font=" & ControlChars.Quote & tg.kadai.fontNameYearMonth & ControlChars.Quote & " />" & System.Environment.NewLine
         strHdml &= "   <latLong show=" & tg.kadai.latLongShow.ToString & " color=" & toHtmlColor(tg.kadai.fontColorLatLong) & " size=" & tg.kadai.fontSizeLatLong.ToString & " font=" & ControlChars.Quote & tg.kadai.fontNameLatLong & ControlChars.Quote & " />" & System.Environment.NewLine
         strHdml &= "   <legend show=" & tg.kadai.legendShow.ToString & " backColorIsBallColor=" & tg.kadai.legendBackColorIsTenkyuColor.ToString & " color=" & toHtmlColor(tg.kadai.fontColorLegend) & " size=" & tg.kadai.fontSizeLegend.ToString & " font=" & ControlChars.Quote & tg.kadai.fontNameLegend & ControlChars.Quote & " />" & System.Environment.NewLine
         strHdml &= "   <maker show=" & tg.kadai.makerShow.ToString & " userShow=" & tg.kadai.userShow.ToString & " user=" & ControlChars.Quote & tg.kadai.userText & ControlChars.Quote & " color=" & toHtmlColor(tg.kadai.fontColorMaker) & " size=" & tg.kadai.fontSizeMaker.ToString & " font=" & ControlChars.Quote & tg.kadai.fontNameMaker & ControlChars.Quote & " />" & System.Environment.NewLine
@@ -735,7 +735,7 @@ Public Class Hdml
                                 Case "size" : tg.kadai.fontSizeYearMonth = Val(hdmlTagAttributeTarget)
                                 Case "color" : tg.kadai.fontColorYearMonth = getColor(hdmlTagAttributeTarget)
                                 Case "font" : tg.kadai.fontNameYearMonth = hdmlTagAttributeTarget
-                                Case "show" : tg.kadai.yaerShow = getBoolean(hdmlTagAttributeTarget)
+                                Case "show" : tg.kadai.yearShow = getBoolean(hdmlTagAttributeTarget)
                             End Select
                         Case "maker"
                             Select Case hdmlTagAttributeValue.ToLower

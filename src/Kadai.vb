@@ -129,7 +129,7 @@ Public Class Kadai
             Return (bolChiheiShow)
         End Get
     End Property
-    Public Property yaerShow As Boolean
+    Public Property yearShow As Boolean
         Set(value As Boolean)
             bolYearShow = value
         End Set
