@@ -162,7 +162,7 @@ Public Class Hizuke
 
         ' toMemori は赤緯 -90°を半径 memoriR + memorikanWidth に置くので、環の幅を赤緯の度にすると
         ' 180·memorikanWidth / (memoriR + memorikanWidth)。
-        angFun = CSng(180 * myZahyo.memorikanWidth / (myZahyo.memoriR + myZahyo.memorikanWidth))
+        angFun = 180 * myZahyo.memorikanWidth / (myZahyo.memoriR + myZahyo.memorikanWidth)
         If Date.IsLeapYear(intYear) Then nissu = 366 Else nissu = 365
         For i = 0 To nissu - 1
             hi = New Date(intYear, 1, 1).AddDays(i)

@@ -963,7 +963,7 @@ Public Class Kadai
         Dim ts As Double
 
         rs = myZahyo.tenkyuR
-        ts = CDbl(myLocation.hokuiDo / 180 * Math.PI)
+        ts = myLocation.hokuiDo / 180 * Math.PI
         y0 = myZahyo.y0
         lw = myZahyo.memorikanWidth
         r2 = myZahyo.memoriR + myZahyo.memorikanYohaku
@@ -971,13 +971,13 @@ Public Class Kadai
         ' Here r2 + 2·lw equals r1 in draw, so x1 is the same horizon point as pos there. The
         ' segment runs in direction (sin ts, −cos ts) above y0 and is mirrored below, with length
         ' (r1 − rs·tan(ts))·sin(ts). Example: r1 60, rs 50 at 35° gives about 14.3.
-        x1 = CDbl(x + lw * 2 + r2 + rs * Math.Tan(ts))
-        x2 = CDbl(x1 + (r2 + lw * 2 - rs * Math.Tan(ts)) * Math.Sin(ts) * Math.Sin(ts))
+        x1 = x + lw * 2 + r2 + rs * Math.Tan(ts)
+        x2 = x1 + (r2 + lw * 2 - rs * Math.Tan(ts)) * Math.Sin(ts) * Math.Sin(ts)
         y1 = y
         If y < y0 Then
-            y2 = CDbl(y1 - (r2 + lw * 2 - rs * Math.Tan(ts)) * Math.Sin(ts) * Math.Cos(ts))
+            y2 = y1 - (r2 + lw * 2 - rs * Math.Tan(ts)) * Math.Sin(ts) * Math.Cos(ts)
         Else
-            y2 = CDbl(y1 + (r2 + lw * 2 - rs * Math.Tan(ts)) * Math.Sin(ts) * Math.Cos(ts))
+            y2 = y1 + (r2 + lw * 2 - rs * Math.Tan(ts)) * Math.Sin(ts) * Math.Cos(ts)
         End If
         g.DrawLine(pn, x1 * zoom, y1 * zoom, x2 * zoom, y2 * zoom)
     End Sub
@@ -999,9 +999,9 @@ Public Class Kadai
         ' Each is a chord spanning ±10°, lw deep, lying inside the circle. Example: r 100 gives
         ' marks about 34.7 long, with their outer edge 98.5 from the center. All coordinates below
         ' are already multiplied by zoom.
-        th = CDbl(10 / 180 * Math.PI)
-        r3 = CDbl(r * Math.Sin(th))
-        w2 = CDbl(r * Math.Cos(th))
+        th = 10 / 180 * Math.PI
+        r3 = r * Math.Sin(th)
+        w2 = r * Math.Cos(th)
         w = r3 * zoom
         h = lw * zoom
 
@@ -1072,12 +1072,12 @@ Public Class Kadai
         If rotateRight Then
             angle = 90
             ' The anchor sits 2 from x + w: to the left for a right turn, to the right otherwise.
-            x0 = CSng((x + w - 2) * zoom)
+            x0 = (x + w - 2) * zoom
         Else
             angle = -90
-            x0 = CSng((x + w + 2) * zoom)
+            x0 = (x + w + 2) * zoom
         End If
-        y0 = CSng(y * zoom)
+        y0 = y * zoom
         ps = New PointF(x0, y0)
 
         rm.Reset()
@@ -1478,13 +1478,13 @@ Public Class Kadai
                     w3 = sw / 5
 
                     If myKoses.fill Then
-                        g.FillEllipse(bsSpectrum, CSng(x1 - r1 + sw / 2), CSng(y1 - (r1 * 2) - w3), r1 * 2, r1 * 2)
+                        g.FillEllipse(bsSpectrum, x1 - r1 + sw / 2, y1 - (r1 * 2) - w3, r1 * 2, r1 * 2)
                     Else
-                        g.DrawEllipse(pnSpectrum, CSng(x1 - r1 + sw / 2), CSng(y1 - (r1 * 2) - w3), r1 * 2, r1 * 2)
+                        g.DrawEllipse(pnSpectrum, x1 - r1 + sw / 2, y1 - (r1 * 2) - w3, r1 * 2, r1 * 2)
                     End If
 
                     t1 = "　"
-                    y1 = CSng(y1 - (r1 * 2))
+                    y1 = y1 - (r1 * 2)
                 ElseIf (t1 = "Ｏ") Or (t1 = "Ｂ") Or (t1 = "Ａ") Or (t1 = "Ｆ") _
                    Or (t1 = "Ｇ") Or (t1 = "Ｋ") Or (t1 = "Ｍ") Then
 
@@ -1509,8 +1509,8 @@ Public Class Kadai
                     r1 = myKoses.getKoseR(1, myKoses.widthAsMagShow) * zoom
                     sw = fh * zoom
                     w3 = sw / 6
-                    g.FillEllipse(br0, CSng(x1 - r1 + sw / 2), CSng(y1 - (r1 * 2) - w3), r1 * 2, r1 * 2)
-                    y1 = CSng(y1 - (r1 * 2))
+                    g.FillEllipse(br0, x1 - r1 + sw / 2, y1 - (r1 * 2) - w3, r1 * 2, r1 * 2)
+                    y1 = y1 - (r1 * 2)
                 Else
                     If (t1 = "水") Or (t1 = "金") Or (t1 = "火") Or (t1 = "木") Or (t1 = "土") Then
                         r1 = myVenus.width / 2 * zoom
@@ -1643,8 +1643,8 @@ Public Class Kadai
                 stf1.Alignment = StringAlignment.Far
         End Select
 
-        x1 = CSng(x * zoom)
-        y1 = CSng(y * zoom)
+        x1 = x * zoom
+        y1 = y * zoom
         ps = New PointF(x1, y1)
         rm.Reset()
         rm.RotateAt(ang, ps, Drawing2D.MatrixOrder.Append)
