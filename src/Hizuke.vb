@@ -140,11 +140,11 @@ Public Class Hizuke
         Dim brushW As SolidBrush = New SolidBrush(Color.White)
 
         Select Case intLineStyle
-            Case 0
+            Case tenshogi.LineStyle.solid
                 myPen.DashStyle = Drawing2D.DashStyle.Solid
-            Case 1
+            Case tenshogi.LineStyle.dot
                 myPen.DashStyle = Drawing2D.DashStyle.Dot
-            Case 2
+            Case tenshogi.LineStyle.dash
                 myPen.DashStyle = Drawing2D.DashStyle.Dash
         End Select
 

@@ -731,22 +731,22 @@ Public Class Kadai
 
         ' Values other than 0 to 2 keep the pen's default style.
         Select Case intLineStyle
-            Case 0
+            Case tenshogi.LineStyle.solid
                 pnLine.DashStyle = Drawing2D.DashStyle.Solid
-            Case 1
+            Case tenshogi.LineStyle.dot
                 pnLine.DashStyle = Drawing2D.DashStyle.Dot
-            Case 2
+            Case tenshogi.LineStyle.dash
                 pnLine.DashStyle = Drawing2D.DashStyle.Dash
         End Select
         ' Style 3 uses a solid pen and sets bd, which turns the horizon into a wavy line.
         Select Case intChiheiLineStyle
-            Case 0
+            Case LineStyleWave.solid
                 pnChihei.DashStyle = Drawing2D.DashStyle.Solid
-            Case 1
+            Case LineStyleWave.dot
                 pnChihei.DashStyle = Drawing2D.DashStyle.Dot
-            Case 2
+            Case LineStyleWave.dash
                 pnChihei.DashStyle = Drawing2D.DashStyle.Dash
-            Case 3
+            Case LineStyleWave.wave
                 pnChihei.DashStyle = Drawing2D.DashStyle.Solid
                 bd = True
         End Select
