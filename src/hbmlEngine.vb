@@ -26,11 +26,11 @@ Public Class HbmlEngine
 
         Dim i As Integer
         Dim matchs, matchs_atr As System.Text.RegularExpressions.Match
-        Dim tag, atr, val, sub_htbml, tmp As String
+        Dim tag, atr, val, sub_htbml, atr_val As String
         ' Entries start at index 1 and end at the first Nothing, which is how the recursive call
         ' below reads its result. At most 500 entries fit.
         Dim ret(500) As String
-        Dim atr_val() As String
+        Dim sub_ret() As String
         Dim ret_i As Integer
         Dim j As Integer
 
@@ -56,18 +56,18 @@ Public Class HbmlEngine
             Do While (matchs_atr.Success)
                 ret_i = ret_i + 1
                 atr = matchs_atr.Groups(1).Value
-                tmp = matchs_atr.Groups(2).Value
-                ret(ret_i) = tag & ";" & atr & ";" & tmp
+                atr_val = matchs_atr.Groups(2).Value
+                ret(ret_i) = tag & ";" & atr & ";" & atr_val
                 matchs_atr = matchs_atr.NextMatch
             Loop
             ret_i = ret_i + 1
             ret(ret_i) = tag & ";value;" & val
             If sub_htbml <> Nothing Then
-                atr_val = getHtbml(sub_htbml)
+                sub_ret = getHtbml(sub_htbml)
                 j = 1
-                Do Until atr_val(j) = Nothing
+                Do Until sub_ret(j) = Nothing
                     ret_i = ret_i + 1
-                    ret(ret_i) = tag & ";" & atr_val(j)
+                    ret(ret_i) = tag & ";" & sub_ret(j)
                     j = j + 1
                 Loop
             End If
