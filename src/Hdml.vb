@@ -71,13 +71,11 @@ Public Class Hdml
     Public Function setHdml(ByVal str As String)
         Dim strAr() As String = str.Split(New String() {System.Environment.NewLine}, StringSplitOptions.None)
         Dim i, ii As Integer
-        Dim kaigyou As String
         ii = strAr.GetUpperBound(0)
         strHdml = ""
         For i = 0 To ii
             ' The lines are joined with no separator, so the input comes out with no line breaks.
-            kaigyou = strAr(i)
-            strHdml &= kaigyou
+            strHdml &= strAr(i)
         Next
         Return strHdml
     End Function
@@ -104,8 +102,8 @@ Public Class Hdml
     'hdmlファイルをパラメータ設定用画面に設定するためのパラメータ取得
     Public Sub getParam(ByVal tg As TenshogiMain)
         Dim i As Integer
-        Dim strTag As String
-        Dim strValue As String
+        Dim strXAttr As String
+        Dim strYAttr As String
 
         strHdml = "#天象儀工房 HDML:HayamiDamaMarkupLanguage" & System.Environment.NewLine
         ' setParam refuses any version other than "2.1". Changing this string needs the matching
@@ -201,22 +199,22 @@ Public Class Hdml
         imageN = tg.userImages.imageNum()
         For i = 1 To textN
             ' Each position is written as a distance from one edge, and the attribute name says
-            ' which edge. For texts, strTag holds the horizontal edge and strValue the vertical
+            ' which edge. For texts, strXAttr holds the horizontal edge and strYAttr the vertical
             ' one.
             If tg.userTexts(i).bottom = True Then
-                strValue = " bottom="
+                strYAttr = " bottom="
             Else
-                strValue = " top="
+                strYAttr = " top="
             End If
             If tg.userTexts(i).right = True Then
-                strTag = " right="
+                strXAttr = " right="
             Else
-                strTag = " left="
+                strXAttr = " left="
             End If
             ' Positions are rounded to whole millimetres, so 37.9 mm is saved as 38. Truncated, a whole
             ' millimetre read back into pixels (8.9999 mm for 9, or a whole pixel below it) lost a
             ' millimetre on the next save.
-            strHdml &= " <text page=" & tg.userTexts(i).page.ToString & " rotate90=" & tg.userTexts(i).rotate90.ToString & strTag & Math.Round(tg.userTexts(i).x * pxTomm).ToString & strValue & Math.Round(tg.userTexts(i).y * pxTomm).ToString
+            strHdml &= " <text page=" & tg.userTexts(i).page.ToString & " rotate90=" & tg.userTexts(i).rotate90.ToString & strXAttr & Math.Round(tg.userTexts(i).x * pxTomm).ToString & strYAttr & Math.Round(tg.userTexts(i).y * pxTomm).ToString
             strHdml &= " color=" & toHtmlColor(tg.userTexts(i).color) & " size=" & tg.userTexts(i).fontSize.ToString & " font=" & ControlChars.Quote & tg.userTexts(i).fontName & ControlChars.Quote & " >" & System.Environment.NewLine
             ' The text body goes on its own line, indented, between the open and close tags.
             strHdml &= "   " & tg.userTexts(i).text & System.Environment.NewLine
@@ -228,19 +226,19 @@ Public Class Hdml
         Next
         For i = 1 To imageN
             If tg.userImages(i).bottom = True Then
-                strValue = " bottom="
+                strYAttr = " bottom="
             Else
-                strValue = " top="
+                strYAttr = " top="
             End If
             If tg.userImages(i).right = True Then
-                strTag = " right="
+                strXAttr = " right="
             Else
-                strTag = " left="
+                strXAttr = " left="
             End If
             ' The vertical edge comes before the horizontal one here, the reverse of texts.
             ' setParam dispatches each attribute by name, so the order does not matter when
             ' reading.
-            strHdml &= " <image num=" & tg.userImages(i).imageNum.ToString & " page=" & tg.userImages(i).page.ToString & strValue & Math.Round(tg.userImages(i).y * pxTomm).ToString & strTag & Math.Round(tg.userImages(i).x * pxTomm).ToString
+            strHdml &= " <image num=" & tg.userImages(i).imageNum.ToString & " page=" & tg.userImages(i).page.ToString & strYAttr & Math.Round(tg.userImages(i).y * pxTomm).ToString & strXAttr & Math.Round(tg.userImages(i).x * pxTomm).ToString
             strHdml &= " zoom=" & tg.userImages(i).zoom.ToString & " />" & System.Environment.NewLine
         Next
         strHdml &= "</hdml>" & System.Environment.NewLine
@@ -292,9 +290,9 @@ Public Class Hdml
     ''' cases read hdmlTagAttributeTarget and flat cases read hdmlTagAttributeValue.
     ''' </summary>
     Public Sub setParam(ByVal op As Options, ByVal tg As TenshogiMain, ByVal lc As Locations)
-        Dim i, ii, prefNum, city_Num As Integer
+        Dim i, iLine, prefNum, city_Num As Integer
         Dim kugiri() As String
-        Dim iii, iiii As Integer
+        Dim iText, iImage As Integer
         Dim hdml(500) As String
         Dim hdmlValue As String
         Dim hdmlTagAttribute As String = ""
@@ -306,7 +304,7 @@ Public Class Hdml
         Dim hdmlTagExtra As String
         ' The text, line and image counters start at 1, so slot 0 of each array is never filled.
         ' Each counter ends one past the last entry used.
-        iii = 1 : ii = 1 : iiii = 1
+        iText = 1 : iLine = 1 : iImage = 1
         hdml = Engine.getHtbml(strHdml)
         ' The four fields are cleared before each entry, so an empty entry matches no Case and is
         ' skipped. The first non-empty entry whose first field is not "hdml" ends the loop, and
@@ -849,66 +847,66 @@ Public Class Hdml
                             ' "value" closes the current text entry. Attributes that arrive after
                             ' it go into the next slot, so a text's own attributes must come
                             ' before its value.
-                            userText(iii).text = hdmlTagAttributeValue
-                            iii += 1
-                        Case "rotate90" : userText(iii).rotate90 = getBoolean(hdmlTagAttributeValue)
+                            userText(iText).text = hdmlTagAttributeValue
+                            iText += 1
+                        Case "rotate90" : userText(iText).rotate90 = getBoolean(hdmlTagAttributeValue)
                         ' top and bottom each set the offset and the edge it is measured from. If
                         ' both appear, the later one wins. The same holds for left and right.
-                        Case "top" : userText(iii).y = Val(hdmlTagAttributeValue) * mmToPx : userText(iii).bottom = False
-                        Case "bottom" : userText(iii).y = Val(hdmlTagAttributeValue) * mmToPx : userText(iii).bottom = True
-                        Case "left" : userText(iii).x = Val(hdmlTagAttributeValue) * mmToPx : userText(iii).right = False
-                        Case "right" : userText(iii).x = Val(hdmlTagAttributeValue) * mmToPx : userText(iii).right = True
-                        Case "size" : userText(iii).fontSize = Val(hdmlTagAttributeValue)
-                        Case "color" : userText(iii).color = getColor(hdmlTagAttributeValue)
-                        Case "font" : userText(iii).fontName = hdmlTagAttributeValue
-                        Case "page" : userText(iii).page = Val(hdmlTagAttributeValue)
+                        Case "top" : userText(iText).y = Val(hdmlTagAttributeValue) * mmToPx : userText(iText).bottom = False
+                        Case "bottom" : userText(iText).y = Val(hdmlTagAttributeValue) * mmToPx : userText(iText).bottom = True
+                        Case "left" : userText(iText).x = Val(hdmlTagAttributeValue) * mmToPx : userText(iText).right = False
+                        Case "right" : userText(iText).x = Val(hdmlTagAttributeValue) * mmToPx : userText(iText).right = True
+                        Case "size" : userText(iText).fontSize = Val(hdmlTagAttributeValue)
+                        Case "color" : userText(iText).color = getColor(hdmlTagAttributeValue)
+                        Case "font" : userText(iText).fontName = hdmlTagAttributeValue
+                        Case "page" : userText(iText).page = Val(hdmlTagAttributeValue)
                     End Select
                 Case "line"
                     Select Case hdmlTagAttribute.ToLower
                         ' As with texts, "value" moves on to the next slot. Attributes after it
                         ' belong to the next line.
-                        Case "value" : ii += 1
-                        Case "x1" : userLine(ii).x1 = Val(hdmlTagAttributeValue) * mmToPx
-                        Case "y1" : userLine(ii).y1 = Val(hdmlTagAttributeValue) * mmToPx
-                        Case "x2" : userLine(ii).x2 = Val(hdmlTagAttributeValue) * mmToPx
-                        Case "y2" : userLine(ii).y2 = Val(hdmlTagAttributeValue) * mmToPx
-                        Case "color" : userLine(ii).color = getColor(hdmlTagAttributeValue)
-                        Case "width" : userLine(ii).width = Val(hdmlTagAttributeValue)
-                        Case "style" : userLine(ii).style = getStyle(hdmlTagAttributeValue)
-                        Case "page" : userLine(ii).page = Val(hdmlTagAttributeValue)
+                        Case "value" : iLine += 1
+                        Case "x1" : userLine(iLine).x1 = Val(hdmlTagAttributeValue) * mmToPx
+                        Case "y1" : userLine(iLine).y1 = Val(hdmlTagAttributeValue) * mmToPx
+                        Case "x2" : userLine(iLine).x2 = Val(hdmlTagAttributeValue) * mmToPx
+                        Case "y2" : userLine(iLine).y2 = Val(hdmlTagAttributeValue) * mmToPx
+                        Case "color" : userLine(iLine).color = getColor(hdmlTagAttributeValue)
+                        Case "width" : userLine(iLine).width = Val(hdmlTagAttributeValue)
+                        Case "style" : userLine(iLine).style = getStyle(hdmlTagAttributeValue)
+                        Case "page" : userLine(iLine).page = Val(hdmlTagAttributeValue)
                     End Select
                 Case "image"
                     Select Case hdmlTagAttribute.ToLower
                         ' As with texts, "value" moves on to the next slot. Attributes after it
                         ' belong to the next image.
-                        Case "value" : iiii += 1
-                        Case "num" : chuji(iiii).imageNum = Val(hdmlTagAttributeValue)
-                        Case "page" : chuji(iiii).page = Val(hdmlTagAttributeValue)
-                        Case "top" : chuji(iiii).y = Val(hdmlTagAttributeValue) * mmToPx : chuji(iiii).bottom = False
-                        Case "bottom" : chuji(iiii).y = Val(hdmlTagAttributeValue) * mmToPx : chuji(iiii).bottom = True
-                        Case "left" : chuji(iiii).x = Val(hdmlTagAttributeValue) * mmToPx : chuji(iiii).right = False
-                        Case "right" : chuji(iiii).x = Val(hdmlTagAttributeValue) * mmToPx : chuji(iiii).right = True
-                        Case "zoom" : chuji(iiii).zoom = Val(hdmlTagAttributeValue)
+                        Case "value" : iImage += 1
+                        Case "num" : chuji(iImage).imageNum = Val(hdmlTagAttributeValue)
+                        Case "page" : chuji(iImage).page = Val(hdmlTagAttributeValue)
+                        Case "top" : chuji(iImage).y = Val(hdmlTagAttributeValue) * mmToPx : chuji(iImage).bottom = False
+                        Case "bottom" : chuji(iImage).y = Val(hdmlTagAttributeValue) * mmToPx : chuji(iImage).bottom = True
+                        Case "left" : chuji(iImage).x = Val(hdmlTagAttributeValue) * mmToPx : chuji(iImage).right = False
+                        Case "right" : chuji(iImage).x = Val(hdmlTagAttributeValue) * mmToPx : chuji(iImage).right = True
+                        Case "zoom" : chuji(iImage).zoom = Val(hdmlTagAttributeValue)
                     End Select
             End Select
         Next
-        ' Each count is one less than its counter. Two text values leave iii at 3, which gives
+        ' Each count is one less than its counter. Two text values leave iText at 3, which gives
         ' maxUserText = 2.
         Dim maxUserText, maxUserLine, maxUserImage As Integer
-        maxUserText = iii - 1
-        maxUserLine = ii - 1
-        maxUserImage = iiii - 1
+        maxUserText = iText - 1
+        maxUserLine = iLine - 1
+        maxUserImage = iImage - 1
         ' The parsed items are appended through addText, addLine and addImage. This method removes
         ' nothing from the chart's existing collections.
-        For iii = 1 To maxUserText
-            tg.userTexts.addText(userText(iii))
+        For iText = 1 To maxUserText
+            tg.userTexts.addText(userText(iText))
         Next
-        For ii = 1 To maxUserLine
-            tg.userLines.addLine(userLine(ii))
+        For iLine = 1 To maxUserLine
+            tg.userLines.addLine(userLine(iLine))
         Next
 
-        For iiii = 1 To maxUserImage
-            tg.userImages.addImage(chuji(iiii))
+        For iImage = 1 To maxUserImage
+            tg.userImages.addImage(chuji(iImage))
         Next
 
 
