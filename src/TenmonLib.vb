@@ -311,7 +311,6 @@ Public Class TenmonLib
 		Dim lngYear, lngHour, lngMinute, lngSecond As Integer
 		Dim dblDeltaT As Double
 		Dim dblHourSecond As Double
-		Dim dblJi As Double
 		
 		lngYear = gregorianDayJST.Year
 		lngHour = gregorianDayJST.Hour
@@ -328,8 +327,7 @@ Public Class TenmonLib
 		dblHourSecond = (lngSecond + dblDeltaT) / 3600
 		' Hours after 0h UT of the calendar date, not a full date. The value can be negative
 		' before 9:00 JST.
-		dblJi = lngHour - 9 + lngMinute / 60 + dblHourSecond
-		rikigakuJi = dblJi
+		rikigakuJi = lngHour - 9 + lngMinute / 60 + dblHourSecond
 	End Function
 	
 	Public Function T(ByVal gregorianDayJST As Date) As Double
@@ -364,7 +362,7 @@ Public Class TenmonLib
 		jikakuDo = dblT * 15 - sekikeiJi * 15
     End Function
     Public Function getsurei(ByVal gregorianDayJST As Date) As Integer
-        Dim mynum As Integer
+        Dim myGetsurei As Integer
         Dim myYear As Integer
         Dim myMonth As Integer
         Dim myDay As Integer
@@ -375,15 +373,15 @@ Public Class TenmonLib
         ' VB Mod keeps the dividend's sign, so years before 2009 give negative remainders. The +30
         ' below fixes that, and the January/February +2 lets results reach 31. Example: an offset
         ' of 11 years with month 3 and day 15 gives (121 + 18) Mod 30 = 19.
-        mynum = (myYear - 2009) Mod 19
-        mynum = (mynum * 11 + myMonth + myDay) Mod 30
-        If mynum < 0 Then
-            mynum = mynum + 30
+        myGetsurei = (myYear - 2009) Mod 19
+        myGetsurei = (myGetsurei * 11 + myMonth + myDay) Mod 30
+        If myGetsurei < 0 Then
+            myGetsurei = myGetsurei + 30
         End If
         If (myMonth = 1) Or (myMonth = 2) Then
-            mynum = mynum + 2
+            myGetsurei = myGetsurei + 2
         End If
-        Return mynum
+        Return myGetsurei
     End Function
     Public Function getMoonAge(ByVal gregorianDay As Date) As Double
         Dim myJDay, myNewMoon As Double
@@ -464,16 +462,16 @@ Public Class TenmonLib
 		Dim sinH As Double
 		sinH = Math.Sin(dblIdoRad) * Math.Sin(dblSekiiRad) + Math.Cos(dblIdoRad) * Math.Cos(dblSekiiRad) * Math.Cos(dblJikakuRad)
 		
-		Dim sekkei, sekii, cosSekii As Double
+		Dim hoi, kodo, cosHoi As Double
 		
-		sekkei = Math.Atan2(sinA, cosA)
-		cosSekii = Math.Cos(sekkei)
+		hoi = Math.Atan2(sinA, cosA)
+		cosHoi = Math.Cos(hoi)
 		' cosA divided by cos(azimuth) gives back cos(altitude), which is never negative, so the
 		' altitude stays within ±90 degrees.
-		sekii = Math.Atan2(sinH, cosA / cosSekii)
+		kodo = Math.Atan2(sinH, cosA / cosHoi)
 		Dim myChihei As stcChiheiZahyo
-		myChihei.hoiJi = sekkei / PI * 12
-		myChihei.kodoDo = sekii / PI * 180
+		myChihei.hoiJi = hoi / PI * 12
+		myChihei.kodoDo = kodo / PI * 180
 		getChihei = myChihei
 	End Function
 	
@@ -506,14 +504,14 @@ Public Class TenmonLib
 	Function getTaiyoKoke2(ByVal intYear As Integer, ByVal intMonth As Integer, ByVal intDay As Integer, ByVal intHour As Integer, ByVal intMin As Integer, ByVal intSec As Integer) As Double
 		
 		Dim jj2000r, tirituRedian, sekkiTaiyoRikigakuJi, jj2000 As Double
-		Dim radEarth As Double
+		Dim deltaT As Double
 		
 		tirituRedian = PI / 180
-		radEarth = 57
+		deltaT = 57
 		jj2000r = (julianDay2(intYear, intMonth, intDay) - 2451545) / 36525 '・・世紀
 		' The clock time gets a fixed 57 seconds and has 9 hours taken off the hour, then it is
 		' divided into centuries and added to jj2000r.
-		sekkiTaiyoRikigakuJi = (intSec + radEarth) / 60
+		sekkiTaiyoRikigakuJi = (intSec + deltaT) / 60
 		sekkiTaiyoRikigakuJi = ((sekkiTaiyoRikigakuJi + intMin) / 60 + intHour - 9) / 24
 		sekkiTaiyoRikigakuJi = sekkiTaiyoRikigakuJi / 36525#
         jj2000 = jj2000r + sekkiTaiyoRikigakuJi
@@ -674,7 +672,7 @@ Public Class TenmonLib
 		'   太陽黄経を計算する
 		'                                ■■■■■■■■■■■■■■
 		Dim d, JS1900, Ax As Double
-		Dim radEarth As Double
+		Dim deltaT As Double
 		Dim radTir As Double
 		radTir = PI / 180
 		d = intHour * 60 * 60
@@ -684,11 +682,11 @@ Public Class TenmonLib
 		' clock.
 		d = d / 86400
 		
-		radEarth = 57 + 0.8 * (intYear - 1990)
-		radEarth = radEarth / 86400
+		deltaT = 57 + 0.8 * (intYear - 1990)
+		deltaT = deltaT / 86400
 		' ΔT is 57 seconds plus 0.8 seconds per year since 1990, given in days. JS1900 is in
 		' Julian years of 365.25 days from getJ2000's origin.
-		JS1900 = (getJ2000(intYear, intMonth, intDay) + d + radEarth) / 365.25
+		JS1900 = (getJ2000(intYear, intMonth, intDay) + d + deltaT) / 365.25
 		
 		Ax = 0.0003 * Math.Sin(radTir * angle(329.7 + 44.43 * JS1900))
 		Ax = Ax + 0.0003 * Math.Sin(radTir * angle(352.5 + 1079.97 * JS1900))
@@ -751,7 +749,7 @@ Public Class TenmonLib
 	Function gregorianDayJST(ByVal dblJday As Double) As Date
 		
 		Dim k, ri, i, ko, kk, y, g, Bf As Double
-		Dim hi, By, Bm, Bd As Integer
+		Dim hi, Bm, By, Bd As Integer
 		Dim ji, hun As Integer
 		
 		' The +0.875 is 0.5, which moves the Julian day's noon start to midnight, plus 0.375,
@@ -767,14 +765,14 @@ Public Class TenmonLib
 		k = Math.Floor(365.25 * ri)
 		i = Math.Floor((kk - k) / 30.6001)
 		hi = Math.Floor(kk - k - Math.Floor(30.6001 * i))
-		' Bm holds the year and By the month. i of 14 or 15 means January or February of the next
+		' By holds the year and Bm the month. i of 14 or 15 means January or February of the next
 		' year. Example: 2451544.5 gives ko 15, kk 2453082, ri 6715, i 14 and hi 1, which is
 		' 2000/1/1 9:00.
-		If i < 13.5 Then By = i - 1 Else By = i - 13
-		If By > 2.5 Then
-			Bm = ri - 4716
+		If i < 13.5 Then Bm = i - 1 Else Bm = i - 13
+		If Bm > 2.5 Then
+			By = ri - 4716
 		Else
-			Bm = ri - 4715
+			By = ri - 4715
 		End If
 		Bd = hi
 		Bf = g * 24
@@ -782,7 +780,7 @@ Public Class TenmonLib
 		' Minutes are rounded to the nearest whole minute and seconds are dropped. They are added
 		' to the hour, so a minute rounded up to 60 carries into the next hour.
 		hun = Math.Floor((Bf - ji) * 60 + 0.5)
-		gregorianDayJST = Date.Parse(Bm.ToString & "/" & By.ToString & "/" & Bd.ToString & " " & ji.ToString & ":00").AddMinutes(hun)
+		gregorianDayJST = Date.Parse(By.ToString & "/" & Bm.ToString & "/" & Bd.ToString & " " & ji.ToString & ":00").AddMinutes(hun)
 		
 	End Function
 End Class
