@@ -194,7 +194,7 @@ Public Class Moon
             g.DrawEllipse(New Pen(borderColor), x - r, y - r, r * 2, r * 2)
         End If
 
-        drawText(CStr(gdayJst.Day), CSng(x + r), y, CSng(fontSize * zoom), g)
+        drawText(CStr(gdayJst.Day), x + r, y, CSng(fontSize * zoom), g)
     End Sub
 
     ''' <summary>

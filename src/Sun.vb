@@ -150,11 +150,11 @@ Public Class Sun
     Public Overloads Sub draw(ByVal g As Graphics, ByVal zoom As Double)
         If Not show Then Exit Sub
         Dim r, x, y As Single
-        Dim d, x1, y1, degRotate As Single
+        Dim d, x1, y1 As Single
         Dim strText As String
         Dim myPen As New Pen(color)
         Dim mySBrush As New SolidBrush(color)
-        Dim sDayMD As String
+        Dim sDayM As String
         Dim sDayD As String
         Dim size As Single
 
@@ -165,20 +165,18 @@ Public Class Sun
         sekkei = getSekkei
         x = CSng(myZahyo.toTenkyugi(sekkeiSekii).pX * zoom)
         y = CSng(myZahyo.toTenkyugi(sekkeiSekii).pY * zoom)
-        Dim zahyo As TenmonLib.stcSekkeiSekiiZahyo
-        zahyo.setValue(sekkeiSekii.sekkeiJi, sekkeiSekii.sekiiDo - degRotate)
         x1 = CSng(myZahyo.toTenkyugi(sekkeiSekii).pX * zoom)
         ' The label starts r below the centre and is top-aligned, so it begins at the disc's lower
         ' edge.
         y1 = CSng(myZahyo.toTenkyugi(sekkeiSekii).pY * zoom + r)
-        sDayMD = CStr(gDayJst.Month)
+        sDayM = CStr(gDayJst.Month)
         sDayD = CStr(gDayJst.Day)
         If fill Then
-            g.FillEllipse(mySBrush, x - r, y - r, CSng(r * 2), CSng(r * 2))
+            g.FillEllipse(mySBrush, x - r, y - r, r * 2, r * 2)
         Else
-            g.DrawEllipse(myPen, x - r, y - r, CSng(r * 2), CSng(r * 2))
+            g.DrawEllipse(myPen, x - r, y - r, r * 2, r * 2)
         End If
-        strText = sDayMD & "月" & sDayD & "日"
+        strText = sDayM & "月" & sDayD & "日"
         size = CSng(fontSize * zoom)
 
         ' d is 0, so the date is drawn unrotated. The size is passed as an Integer, so
