@@ -124,7 +124,6 @@ Public Class Locations
     Dim myHokui As String = ""
     Dim tokei As String = ""
     Dim hokui As String = ""
-    Dim StrTokei As String = ""
 
 
     k = 0
@@ -183,8 +182,7 @@ Public Class Locations
         tokei = "E" + stk.ToString + "°" + kek.ToString + "′" + byo.ToString + "″"
         hokui = "N" + shk.ToString + "°" + snk.ToString + "′" + byo1.ToString + "″"
 
-        StrTokei = tokei + hokui
-        h(k, t).tokeiHokui = StrTokei
+        h(k, t).tokeiHokui = tokei + hokui
 
         k0 = k
       End While
@@ -192,23 +190,23 @@ Public Class Locations
       h(k, 0).shi = Str(t)
       FileClose(s)
     Catch ex As Exception
-      Dim y() As String
+      Dim strBuf() As String
       ' A file opened before the failure is closed, and the rows start again from the first.
       FileClose(s)
       k0 = 0
       t = 0
       ' Any failure opening or reading the file falls back to the embedded copy. Splitting on Cr
-      ' leaves each line's Lf at the front of tmp(0), which Val ignores. Index 0 is skipped as the
+      ' leaves each line's Lf at the front of strPara(0), which Val ignores. Index 0 is skipped as the
       ' header.
-      y = My.Resources.SHICHOSON.Split(ControlChars.Cr)
-      For a = 1 To y.GetUpperBound(0)
-        Dim tmp() As String = y(a).Split(","c)
-        myKenNo = tmp(0)
-        myKen = tmp(1)
-        myShi = tmp(2)
-        myYubin = tmp(3)
-        StrHokuiDo = tmp(4)
-        StrTokeiDo = tmp(5)
+      strBuf = My.Resources.SHICHOSON.Split(ControlChars.Cr)
+      For a = 1 To strBuf.GetUpperBound(0)
+        Dim strPara() As String = strBuf(a).Split(","c)
+        myKenNo = strPara(0)
+        myKen = strPara(1)
+        myShi = strPara(2)
+        myYubin = strPara(3)
+        StrHokuiDo = strPara(4)
+        StrTokeiDo = strPara(5)
 
 
         k = Val(myKenNo)
@@ -238,8 +236,7 @@ Public Class Locations
         tokei = "E" + stk.ToString + "°" + kek.ToString + "′" + byo.ToString + "″"
         hokui = "N" + shk.ToString + "°" + snk.ToString + "′" + byo1.ToString + "″"
 
-        StrTokei = tokei + hokui
-        h(k, t).tokeiHokui = StrTokei
+        h(k, t).tokeiHokui = tokei + hokui
 
         k0 = k
       Next
